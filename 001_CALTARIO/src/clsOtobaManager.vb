@@ -1,0 +1,3 @@
+Public Class clsOtobaManager
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmBelcho3
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,119 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.ComponentModel
+Imports CALTARIO.Module1
+Imports CALTARIO.basDocuWorks
+
+Partial Public Class frmPrintSelect
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtKingaku1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKingaku2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUchiwake1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUchiwake2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUchiwake3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUchiwake6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUchiwake5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUchiwake4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtYakushoku As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents chkChiku As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTacHouseNo As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTacChiku As System.Windows.Forms.CheckBox
+    Friend WithEvents txtPrintDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtRyoushuDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtToubaKingaku As System.Windows.Forms.TextBox
+    Friend WithEvents ckKeisho As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRyoushuTitle As System.Windows.Forms.TextBox
+
+    '領収書印刷
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Dim tmpFrm As frmPrintSara
+
+        Me.Cursor = Cursors.WaitCursor
+
+        ' These copies go into shared fields before the print form is created, so they are set by
+        ' the time it opens.
+        RDate = txtDate.Text
+        RKingaku1 = txtKingaku1.Text
+        RKingaku2 = txtKingaku2.Text
+        RName = txtName.Text
+        RUchiwake1 = txtUchiwake1.Text
+        RUchiwake2 = txtUchiwake2.Text
+        RUchiwake3 = txtUchiwake3.Text
+        RUchiwake4 = txtUchiwake4.Text
+        RUchiwake5 = txtUchiwake5.Text
+        RUchiwake6 = txtUchiwake6.Text
+        RYakushoku = txtYakushoku.Text
+        RChiku = chkChiku.Checked
+
+        ' Each value is written to the Startup section of caltario.ini beside the application. The
+        ' file path is rebuilt on every call.
+        WritePrivateProfileString("Startup", "RDate", txtDate.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RKingaku1", txtKingaku1.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RKingaku2", txtKingaku2.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RName", txtName.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RUchiwake1", txtUchiwake1.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RUchiwake2", txtUchiwake2.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RUchiwake3", txtUchiwake3.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RUchiwake4", txtUchiwake4.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RUchiwake5", txtUchiwake5.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RUchiwake6", txtUchiwake6.Text.ToString(), GetAppPath + "\caltario.ini")
+        WritePrivateProfileString("Startup", "RYakushoku", txtYakushoku.Text.ToString(), GetAppPath + "\caltario.ini")
+        ' Boolean.ToString stores the check state as the text "True" or "False".
+        WritePrivateProfileString("Startup", "RChiku", chkChiku.Checked.ToString(), GetAppPath + "\caltario.ini")
+
+
+        ' The report path and TextBox1's text are set before frmPrintSara is constructed and
+        ' shown.
+        PrintChuuinFileName = ReportsFilePath + "\領収書\領収興禅.rpt"
+
+        PrintfromTekiyou = TextBox1.Text
+
+        tmpFrm = New frmPrintSara
+        With tmpFrm
+            ' ShowDialog blocks until the print form closes, so the wait cursor stays for the
+            ' whole printing session.
+            .ShowDialog()
+            .Dispose()
+            .Close()
+        End With
+
+        '領収書印刷終了後はカーソルを元に戻す
+        Me.Cursor = Cursors.Default
+
+        '---共通設定クリア---
+        GroupBox4.Visible = False
+
+    End Sub
+
+    Private Sub chkChiku_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkChiku.CheckedChanged
+        ' Checking fills the name with fixed text. Unchecking does not restore the earlier name.
+        If chkChiku.Checked = True Then
+            txtName.Text = "地区備考欄"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' This clears only the print targets, dates, amount, honorific and title. The receipt date,
+    ''' amounts, name and breakdown fields keep their values.
+    ''' </summary>
+    Private Sub frmPrintSelect_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        '印刷対象クリア
+        chkTacChiku.Checked = False
+        chkTacHouseNo.Checked = False
+        chkTacChiku.Text = ""
+
+        txtPrintDate.Text = ""
+        txtRyoushuDate.Text = ""
+        txtToubaKingaku.Text = ""
+        ckKeisho.Checked = False
+        txtRyoushuTitle.Text = ""
+
+
+    End Sub
+End Class
