@@ -2,11 +2,11 @@ Option Strict Off
 Option Explicit On 
 Imports System.Data.OleDb
 Imports VB = Microsoft.VisualBasic
-Partial Module CommandDataSet
+Partial Public Class CommandDataSet
 
 #Region "新規登録：2005/06/29 modifying '"
     '新規レコードを登録する
-    Public Function RegisterSearchCreate( _
+    Public Shared Function RegisterSearchCreate( _
                             ByVal RegisterText As String, _
                             ByVal SelectText As String, _
                             ByVal SearchTableName As String, _
@@ -350,4 +350,4 @@ Partial Module CommandDataSet
 
     End Function
 #End Region
-End Module
+End Class
