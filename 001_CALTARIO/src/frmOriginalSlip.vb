@@ -143,7 +143,7 @@ Partial Public Class frmOriginalSlip
                                                                 "?, ?, ?, ?, ?, " & _
                                                                 "?, ?, ?, ?, ?, ?, " & _
                                                                 "?, ?, ?, ?, ?, ?, " & _
-                                                                "?, ?, ?, ?, ?, ?, ?);", KOleDbconnection)
+                                                                "?, ?, ?, ?, ?, ?);", KOleDbconnection)
 
                             With da.InsertCommand
                                 .CommandType = CommandType.Text
