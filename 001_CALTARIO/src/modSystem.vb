@@ -11,7 +11,7 @@ Module modSystem
 	Public Declare Auto Function GetPrivateProfileString Lib "kernel32" (<MarshalAs(UnmanagedType.LPTStr)> ByVal lpApplicationName As String, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpKeyName As String, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpDefault As String, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As UInteger, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpFileName As String) As UInteger
 
 	' GetPrivateProfileIntA -- ある項目の値を数値で返す
-	Public Declare Function GetPrivateProfileInt Lib "kernel32" Alias "GetPrivateProfileIntA" (ByVal IpApplicationName As String, ByVal IpKeyName As String, ByVal IpDefault As Integer, ByVal IpFileName As String) As Integer
+	Public Declare Function GetPrivateProfileInt Lib "kernel32" Alias "GetPrivateProfileIntA" (<MarshalAs(UnmanagedType.LPStr)> ByVal IpApplicationName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal IpKeyName As String, ByVal IpDefault As Integer, <MarshalAs(UnmanagedType.LPStr)> ByVal IpFileName As String) As Integer
 	
 	'
 	'■タイトル文字

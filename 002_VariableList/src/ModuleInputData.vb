@@ -8,9 +8,9 @@ Module ModuleInputData
 
 
     Declare Auto Function GetPrivateProfileString Lib "kernel32" Alias _
-    "GetPrivateProfileString" (ByVal lpApplicationName As String, _
-     ByVal lpKeyName As String, ByVal lpDefault As String, _
+    "GetPrivateProfileString" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpApplicationName As String, _
+     <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpKeyName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpDefault As String, _
      ByVal lpReturnedString As System.Text.StringBuilder, _
-     ByVal nSize As UInt32, ByVal lpFileName As String) As UInt32
+     ByVal nSize As UInt32, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpFileName As String) As UInt32
 
 End Module

@@ -102,14 +102,12 @@ P1(int, creat64, (const char *path, mode_t m), (path, m))
 P1(FILE *, fopen, (const char *path, const char *m), (path, m))
 P1(FILE *, fopen64, (const char *path, const char *m), (path, m))
 P1(FILE *, freopen, (const char *path, const char *m, FILE *f), (path, m, f))
-P1(int, stat, (const char *path, struct stat *s), (path, s))
 P1(int, stat64, (const char *path, struct stat64 *s), (path, s))
 P1(int, lstat, (const char *path, struct stat *s), (path, s))
 P1(int, lstat64, (const char *path, struct stat64 *s), (path, s))
 P1(int, fstatat, (int d, const char *path, struct stat *s, int f), (d, path, s, f))
 P1(int, fstatat64, (int d, const char *path, struct stat64 *s, int f), (d, path, s, f))
 P1(int, statx, (int d, const char *path, int f, unsigned m, struct statx *s), (d, path, f, m, s))
-P1(int, access, (const char *path, int m), (path, m))
 P1(int, faccessat, (int d, const char *path, int m, int f), (d, path, m, f))
 P1(int, rmdir, (const char *path), (path))
 P1(int, unlink, (const char *path), (path))
@@ -135,6 +133,49 @@ P2(int, link, (const char *from, const char *to), (from, to))
 int symlink(const char *target, const char *path) { REAL(symlink); char b[PATH_MAX]; return real(target, map(path, b)); }
 int renameat(int fd, const char *from, int td, const char *to)
 { REAL(renameat); char b[PATH_MAX], c[PATH_MAX]; return real(fd, map(from, b), td, map(to, c)); }
+
+/* Mono 6.8 finds xdg-open for Process.Start of a URL or a document but then gives up before running it, so
+ * such a name gets there through here: it passes for a program and its exec runs xdg-open with it. A document
+ * named "C:\x\y.pdf" reaches here as "/x/y.pdf", Mono having dropped the drive. */
+static const char *shell_target(const char *p, char *out)
+{
+    static const char *url[] = { "/http:/", "/https:/", "/mailto:" }, *ext = ".pdf.xls.xlsx.csv.txt.doc.docx.htm.html.rpt.xml.jpg.gif.png.";
+    for (int i = 0; i < 3; i++) { const char *s = strstr(p, url[i]); if (s) return s + 1; }
+    const char *dot = strrchr(p, '.'), *e;
+    char x[16];
+    if (*p != '/' || !dot || strchr(dot, '/') || strlen(dot) > 6) return NULL;
+    snprintf(x, sizeof x, "%s.", dot);
+    if (!(e = strcasestr(ext, x))) return NULL;
+    REAL(access);
+    if (!real(p, F_OK)) return p;
+    char w[PATH_MAX];
+    snprintf(w, sizeof w, "C:%s", p);
+    const char *m = map(w, out);
+    return m != w && !real(m, F_OK) ? m : NULL;
+}
+int access(const char *path, int m)
+{
+    REAL(access);
+    char b[PATH_MAX];
+    return (m & X_OK) && shell_target(path, b) ? 0 : real(map(path, b), m);
+}
+int stat(const char *path, struct stat *s)
+{
+    REAL(stat);
+    char b[PATH_MAX];
+    const char *t = shell_target(path, b);
+    if (t && t != path && t != b) { memset(s, 0, sizeof *s); s->st_mode = S_IFREG | 0755; return 0; }
+    return real(t == b ? b : map(path, b), s);
+}
+int execve(const char *path, char *const argv[], char *const envp[])
+{
+    REAL(execve);
+    char b[PATH_MAX];
+    const char *t = shell_target(path, b);
+    if (!t) return real(path, argv, envp);
+    char *const a[] = { "xdg-open", (char *)t, NULL };
+    return execvpe("xdg-open", a, envp);
+}
 
 /* Binaries built before glibc 2.33 reach stat through these. */
 #define XSTAT(name, st) int name(int v, const char *path, struct st *s) \
@@ -406,6 +447,9 @@ int Unlha(void *hwnd, const char *cmdline, char *out, int size)
     running = 1;
     char cmd = tok[0][0] | 32;
     if (cmd == 'a' || cmd == 'u') {
+        char bak[PATH_MAX + 4]; /* jlha keeps the archive it adds to as name.bak */
+        snprintf(bak, sizeof bak, "%.*s.bak", (int)(strrchr(arc, '.') > strrchr(arc, '/') ? strrchr(arc, '.') - arc : (long)strlen(arc)), arc);
+        int had = !access(bak, F_OK);
         for (int i = 0; i < ns && !rc; i++) {
             char full[PATH_MAX], m[PATH_MAX], cwd[PATH_MAX], *argv[1024] = { "jlha", cmd == 'a' ? "ay" : "uy", arc };
             int na = 3;
@@ -433,6 +477,7 @@ int Unlha(void *hwnd, const char *cmdline, char *out, int size)
             rc = na == 3 ? 2 : jlha(cwd, argv, log, sizeof log, &len);
             if (!rc && strstr(log, "Cannot access")) rc = 2;
         }
+        if (!had) unlink(bak);
     } else if (cmd == 'x' || cmd == 'e' || cmd == 'l' || cmd == 'v' || cmd == 't') {
         char *argv[80] = { "jlha", cmd == 'x' ? "xfy" : cmd == 'e' ? "xfyi" : cmd == 't' ? "ty" : "ly", arc }, cwd[PATH_MAX];
         int na = 3;
