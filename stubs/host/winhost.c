@@ -163,9 +163,12 @@ int stat(const char *path, struct stat *s)
 {
     REAL(stat);
     char b[PATH_MAX];
-    const char *t = shell_target(path, b);
-    if (t && t != path && t != b) { memset(s, 0, sizeof *s); s->st_mode = S_IFREG | 0755; return 0; }
-    return real(t == b ? b : map(path, b), s);
+    int r = real(map(path, b), s), e = errno;
+    const char *t = r && e == ENOENT ? shell_target(path, b) : NULL;
+    if (t == b) return real(b, s);
+    if (t && t != path) { memset(s, 0, sizeof *s); s->st_mode = S_IFREG | 0755; return 0; }
+    errno = e;
+    return r;
 }
 int execve(const char *path, char *const argv[], char *const envp[])
 {
@@ -423,7 +426,7 @@ static void absolute(const char *p, char *out)
  * "x [-switches] archive [dest\] [patterns...]"; -x1 keeps the names' folders below base\. */
 int Unlha(void *hwnd, const char *cmdline, char *out, int size)
 {
-    char c[8192], *tok[64], arc[PATH_MAX] = "", dir[PATH_MAX] = "", *spec[64], log[65536];
+    char c[8192], *tok[64], arc[PATH_MAX] = "", dir[PATH_MAX] = "", *dirtok = NULL, *spec[64], log[65536];
     int nt = 0, ns = 0, keep = 0, rc = 0;
     size_t len = 0;
     (void)hwnd;
@@ -440,7 +443,10 @@ int Unlha(void *hwnd, const char *cmdline, char *out, int size)
         size_t l = strlen(tok[i]);
         if (tok[i][0] == '-') { if (tok[i][1] == 'x' && tok[i][2] != '0') keep = 1; }
         else if (!*arc) absolute(tok[i], arc);
-        else if (!*dir && !ns && l && (tok[i][l - 1] == '\\' || tok[i][l - 1] == '/')) absolute(tok[i], dir);
+        else if (!*dir && !ns && l && (tok[i][l - 1] == '\\' || tok[i][l - 1] == '/')) {
+            absolute(dirtok = tok[i], dir);
+            for (size_t k = strlen(dir); k > 1 && dir[k - 1] == '/'; k--) dir[k - 1] = 0;
+        }
         else spec[ns++] = tok[i];
     }
     if (!nt || !*arc) return 1;
@@ -453,7 +459,7 @@ int Unlha(void *hwnd, const char *cmdline, char *out, int size)
         for (int i = 0; i < ns && !rc; i++) {
             char full[PATH_MAX], m[PATH_MAX], cwd[PATH_MAX], *argv[1024] = { "jlha", cmd == 'a' ? "ay" : "uy", arc };
             int na = 3;
-            snprintf(full, sizeof full, "%s%s%s", *dir ? dir : "", *dir ? "/" : "", spec[i]);
+            snprintf(full, sizeof full, "%s%s", dirtok ? dirtok : "", spec[i]);
             absolute(full, m);
             const char *rel;
             if (*dir && keep) { snprintf(cwd, sizeof cwd, "%s", dir); rel = m + strlen(dir) + 1; }
