@@ -12,7 +12,9 @@ if [ ! -f "$lib" ] || [ "$host/winhost.c" -nt "$lib" ]; then
   mkdir -p "$host/obj"
   gcc -shared -fPIC -O2 -Wl,-soname,libwinhost.so -o "$lib" "$host/winhost.c" -ldl || return 1
 fi
-mkdir -p "$WINHOST_ROOT"
+mkdir -p "$WINHOST_ROOT/CALTARIO"
+# An install leaves the archiver DLL in C:\CALTARIO (the backup screen copies it to the system folder): here the stand-in.
+ln -sf "$lib" "$WINHOST_ROOT/CALTARIO/UNLHA32.DLL"
 winhost_env=(env LD_PRELOAD="$lib" LD_LIBRARY_PATH="$host/obj${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
   WINHOST_ROOT="$(cd "$WINHOST_ROOT" && pwd)" MONO_IOMAP=all PATH="$host/bin:$PATH"
   WINHOST_OPEN_LOG="${WINHOST_OPEN_LOG:-$WINHOST_ROOT/opened.log}" FONTCONFIG_FILE="$host/fonts.conf")

@@ -15,6 +15,7 @@
 #include <iconv.h>
 #include <ifaddrs.h>
 #include <limits.h>
+#include <pthread.h>
 #include <net/if.h>
 #include <stdarg.h>
 #include <stdio.h>
@@ -32,6 +33,29 @@
 #define REAL(f) static __typeof__(f) *real; if (!real) real = (__typeof__(f) *)dlsym(RTLD_NEXT, #f)
 
 /* ---- paths ---- */
+/* Is name (up to '/' or '\\') in this machine's root folder? Its names are read once. */
+static char top[16384] = "/";
+static void read_top(void)
+{
+    REAL(opendir);
+    DIR *d = real("/");
+    struct dirent *e;
+    size_t n = 1;
+    while (d && (e = readdir(d)))
+        if (n + strlen(e->d_name) + 2 < sizeof top) n += sprintf(top + n, "%s/", e->d_name);
+    if (d) closedir(d);
+}
+static int at_top(const char *name)
+{
+    static pthread_once_t once = PTHREAD_ONCE_INIT;
+    char key[NAME_MAX + 3];
+    size_t k = strcspn(name, "/\\");
+    pthread_once(&once, read_top);
+    if (k > NAME_MAX) return 1;
+    snprintf(key, sizeof key, "/%.*s/", (int)k, name);
+    return strstr(top, key) != NULL;
+}
+
 static const char *drive_rest(const char *p)
 {
     if (!p) return NULL;
@@ -39,6 +63,9 @@ static const char *drive_rest(const char *p)
         return p[2] ? p + 3 : p + 2;
     for (const char *q = p; (q = strchr(q, '/')); q++)
         if (((q[1] | 32) >= 'a' && (q[1] | 32) <= 'z') && q[2] == ':' && (q[3] == '\\' || q[3] == '/')) return q + 4;
+    /* A backslash first names the root of the current drive; Mono (MONO_IOMAP) hands that on as "/x", and its
+     * process code drops the drive of "C:\x" the same way: a rooted name that this machine's root lacks. */
+    if (p[0] == '/' && p[1] && p[1] != '/' && getenv("WINHOST_ROOT") && !at_top(p + 1)) return p + 1;
     return NULL;
 }
 
@@ -135,23 +162,19 @@ int renameat(int fd, const char *from, int td, const char *to)
 { REAL(renameat); char b[PATH_MAX], c[PATH_MAX]; return real(fd, map(from, b), td, map(to, c)); }
 
 /* Mono 6.8 finds xdg-open for Process.Start of a URL or a document but then gives up before running it, so
- * such a name gets there through here: it passes for a program and its exec runs xdg-open with it. A document
- * named "C:\x\y.pdf" reaches here as "/x/y.pdf", Mono having dropped the drive. */
+ * such a name gets there through here: it passes for a program and its exec runs xdg-open with it. */
 static const char *shell_target(const char *p, char *out)
 {
     static const char *url[] = { "/http:/", "/https:/", "/mailto:" }, *ext = ".pdf.xls.xlsx.csv.txt.doc.docx.htm.html.rpt.xml.jpg.gif.png.";
     for (int i = 0; i < 3; i++) { const char *s = strstr(p, url[i]); if (s) return s + 1; }
-    const char *dot = strrchr(p, '.'), *e;
+    const char *dot = strrchr(p, '.');
     char x[16];
-    if (*p != '/' || !dot || strchr(dot, '/') || strlen(dot) > 6) return NULL;
+    if (!dot || strchr(dot, '/') || strlen(dot) > 6) return NULL;
     snprintf(x, sizeof x, "%s.", dot);
-    if (!(e = strcasestr(ext, x))) return NULL;
+    if (!strcasestr(ext, x)) return NULL;
     REAL(access);
-    if (!real(p, F_OK)) return p;
-    char w[PATH_MAX];
-    snprintf(w, sizeof w, "C:%s", p);
-    const char *m = map(w, out);
-    return m != w && !real(m, F_OK) ? m : NULL;
+    const char *m = map(p, out);
+    return real(m, F_OK) ? NULL : m;
 }
 int access(const char *path, int m)
 {
@@ -165,8 +188,7 @@ int stat(const char *path, struct stat *s)
     char b[PATH_MAX];
     int r = real(map(path, b), s), e = errno;
     const char *t = r && e == ENOENT ? shell_target(path, b) : NULL;
-    if (t == b) return real(b, s);
-    if (t && t != path) { memset(s, 0, sizeof *s); s->st_mode = S_IFREG | 0755; return 0; }
+    if (t && t != b && t != path) { memset(s, 0, sizeof *s); s->st_mode = S_IFREG | 0755; return 0; } /* a URL */
     errno = e;
     return r;
 }
