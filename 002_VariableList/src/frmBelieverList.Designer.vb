@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmBelieverList
 	Inherits System.Windows.Forms.Form
 #Region " Windows フォーム デザイナーで生成されたコード "
