@@ -193,4 +193,15 @@ Public Class VariableListPrintTests
         Assert.Equal({"釈三", "3", ""}, {"A2", "B2", "A3"}.Select(Function(a) Text(book, "2", a)))
     End Sub
 
+    <Fact>
+    Public Sub FamilyBookStartsEachHouseOnItsOwnSheet()
+        Snapshot("c:\caltario\bin\reports\BelieverPrint.xml", "Believer", "HouseNo:Int32,FamilyName,Name")
+        Snapshot("c:\caltario\bin\reports\GenzaiPrint.xml", "Genzai", "ID:Int32,HouseNo:Int32,DankaNo:Int32,FamilyName,Name,FamilyNameKana,NameKana,PostalCode,Address1,Address2,Telephone,PTelephone,Yakushoku1,Yakushoku2,Yakushoku3,Zokugara,Seibetsu,Wareki,JapanYear,BirthNen,BirthTuki,BirthHi,BirthDay,Nenrei,Eto,SeizenKaimyou,SeizenKaimyouKana,SeizenKaimyouDate,Koumoku1,Koumoku2,Koumoku3,Koumoku4,Koumoku5,Koumoku6,Koumoku7,Koumoku8,Koumoku9,Bikou1,Bikou2",
+                 "ID=31|HouseNo=5|DankaNo=2|FamilyName=山田|Name=花子", "ID=32|HouseNo=5|DankaNo=1|FamilyName=山田|Name=一郎", "ID=33|HouseNo=6|DankaNo=1|Name=三郎")
+        Dim book = Print(New VariableList.FrmHousespecificFamilyBook(), Template("家族台帳.xls", "Sheet1",
+            "A2", "**通番1", "B2", "**氏名1", "A3", "**通番2", "B3", "**氏名2"))
+        Assert.Equal({"32", "山田　一郎", "31", "山田　花子"}, {"A2", "B2", "A3", "B3"}.Select(Function(a) Text(book, "1", a)))
+        Assert.Equal({"33", "三郎", ""}, {"A2", "B2", "A3"}.Select(Function(a) Text(book, "2", a)))
+    End Sub
+
 End Class
