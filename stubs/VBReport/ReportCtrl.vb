@@ -4,10 +4,11 @@
 ' Page.Begin(sheet, name) takes that sheet as the page template; each page (Page.Start, or the first
 ' write) is a copy of it, closed by Page.Next and Page.End. Cell("**Marker"[, dx, dy]) writes to the
 ' cell that holds the marker text in the template, moved by dx columns and dy rows; Pos(col, row)
-' writes by 0-based position. Markers left unwritten are blanked when a page closes, and the template
-' sheet is dropped from the output at Page.End. Out.PreView and Out.DoPrint save the merged workbook
-' next to the template (in TempPath when it is set) as <Name>_out.xls[x], and hand it to the document
-' opener, since there is neither a preview window nor a printer here.
+' writes by 0-based position; a marker the template lacks takes no value. Markers left unwritten are
+' blanked when a page closes, and the template sheet is dropped from the output at Page.End.
+' Out.PreView and Out.DoPrint save the merged workbook next to the template (in TempPath when it is
+' set) as <Name>_out.xls[x] and hand it to the document opener, since there is neither a preview
+' window nor a printer here.
 Imports NPOI.SS.UserModel
 
 Namespace VBReport
