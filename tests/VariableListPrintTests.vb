@@ -16,8 +16,11 @@ Public Class VariableListPrintTests
 
     Public Sub New()
         Directory.CreateDirectory(dir)
-        ' The forms read their snapshots from c:\caltario\bin\reports\…; they are kept in this folder.
+        ' The forms read their snapshots from c:\caltario\bin\reports\…: in this folder, or where the host's path mapper puts that folder.
         Environment.CurrentDirectory = dir
+        For Each d As String In {"c:\caltario", "c:\caltario\bin", "c:\caltario\bin\reports"}
+            Directory.CreateDirectory(d)
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
