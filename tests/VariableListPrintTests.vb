@@ -73,17 +73,20 @@ Public Class VariableListPrintTests
                                     Next
                                 End Sub
         closer.Start()
-        Using form
-            form.Show()
-            Application.DoEvents()
-            form.Controls.Find("txtFileName", True)(0).Text = template
-            For i As Integer = 0 To fields.Length - 1 Step 2
-                form.Controls.Find(fields(i), True)(0).Text = fields(i + 1)
-            Next
-            CType(form.Controls.Find("btnPrint", True)(0), Button).PerformClick()
-            form.Close()
-        End Using
-        closer.Dispose()
+        Try
+            Using form
+                form.Show()
+                Application.DoEvents()
+                form.Controls.Find("txtFileName", True)(0).Text = template
+                For i As Integer = 0 To fields.Length - 1 Step 2
+                    form.Controls.Find(fields(i), True)(0).Text = fields(i + 1)
+                Next
+                CType(form.Controls.Find("btnPrint", True)(0), Button).PerformClick()
+                form.Close()
+            End Using
+        Finally
+            closer.Dispose()
+        End Try
         Assert.Empty(shown)
         Dim outFile As String = Path.Combine(Path.GetDirectoryName(template), Path.GetFileNameWithoutExtension(template) & "_out" & Path.GetExtension(template))
         Using s As New FileStream(outFile, FileMode.Open)
