@@ -1041,7 +1041,7 @@ Partial Public Class frmOldEdit
     Friend WithEvents txtSectionNameOld As TextBox
     Friend WithEvents txtSectionCD As TextBox
     Friend WithEvents txtID As Label
-    Friend WithEvents MainMenu1 As MainMenu
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents MenuItem1 As MenuItem
     Friend WithEvents MenuItem2 As MenuItem
     Friend WithEvents MenuItem6 As MenuItem

@@ -10,6 +10,7 @@ Partial Public Class frmOldEdit
     Private Shared txtUseWeek() As System.Windows.Forms.TextBox
     Private Shared lblChuuinYear() As System.Windows.Forms.Label
     Private Shared txtScheduleDay() As System.Windows.Forms.TextBox
+    Private Shared ckScheduleKB() As System.Windows.Forms.CheckBox
     Private Shared dethdateloadfg As Boolean
 
     '命日計算

@@ -1,6 +1,62 @@
 Partial Public Class frmOriginalSlip
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents btnYakusou As System.Windows.Forms.Button
+    Friend WithEvents btnCompany As System.Windows.Forms.Button
+    Friend WithEvents lblItem1 As System.Windows.Forms.Label
+    Friend WithEvents lblItem2 As System.Windows.Forms.Label
+    Friend WithEvents lblItem3 As System.Windows.Forms.Label
+    Friend WithEvents lblItem4 As System.Windows.Forms.Label
+    Friend WithEvents lblItem5 As System.Windows.Forms.Label
+    Friend WithEvents lblItem6 As System.Windows.Forms.Label
+    Friend WithEvents lblItem7 As System.Windows.Forms.Label
+    Friend WithEvents numKingaku1 As GrapeCity.Win.Input.Number
+    Friend WithEvents numKingaku2 As GrapeCity.Win.Input.Number
+    Friend WithEvents numKingaku3 As GrapeCity.Win.Input.Number
+    Friend WithEvents numKingaku4 As GrapeCity.Win.Input.Number
+    Friend WithEvents numKingaku5 As GrapeCity.Win.Input.Number
+    Friend WithEvents numKingaku6 As GrapeCity.Win.Input.Number
+    Friend WithEvents numKingaku7 As GrapeCity.Win.Input.Number
+    Friend WithEvents txtMemo1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents btnNotRegister As System.Windows.Forms.Button
+    Friend WithEvents btnNextRegister As System.Windows.Forms.Button
+    Friend WithEvents btnRegister As System.Windows.Forms.Button
+    Friend WithEvents btnSelectHuman As System.Windows.Forms.Button
+    Friend WithEvents lblKamokuID1 As System.Windows.Forms.Label
+    Friend WithEvents lblKamokuID2 As System.Windows.Forms.Label
+    Friend WithEvents lblKamokuID3 As System.Windows.Forms.Label
+    Friend WithEvents lblKamokuID4 As System.Windows.Forms.Label
+    Friend WithEvents lblKamokuID5 As System.Windows.Forms.Label
+    Friend WithEvents lblKamokuID6 As System.Windows.Forms.Label
+    Friend WithEvents lblKamokuID7 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID1 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID2 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID3 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID4 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID5 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID6 As System.Windows.Forms.Label
+    Friend WithEvents lblKouzaID7 As System.Windows.Forms.Label
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+
 #Region " Windows フォーム デザイナで生成されたコード "
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
