@@ -1,6 +1,11 @@
 Partial Public Class frmGenzaiEdit
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label

@@ -77,7 +77,7 @@ Partial Public Class frmGenzaiEdit
     '　概要：家族登録検索フォームを起動する
     '　備考：家族登録フォームへ排他処理のメソッドを追加
     '******************************************************
-    Private Sub btnSetaiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSetaiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetaiEdit.Click
 
         If Me.txtHouseNo.Text = "" Then
             SearchMstNo = 0
@@ -108,7 +108,7 @@ Partial Public Class frmGenzaiEdit
     '******************************************************
     '　概要：郵便番号検索ボタン押下後処理
     '******************************************************
-    Private Sub btnPostalCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPostalCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPostalCode.Click
 
         If Me.txtPostalCode.Text = "" Then
             MessageBox.Show("郵便番号を入力して下さい。", "郵便番号辞書", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -142,7 +142,7 @@ Partial Public Class frmGenzaiEdit
     '******************************************************
     '　概要：住所検索ボタン押下後処理
     '******************************************************
-    Private Sub btnAddressCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddressCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddressCode.Click
 
         If Me.txtAddress1.Text = "" Then
             MessageBox.Show("住所を入力して下さい。", "郵便番号辞書", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -174,7 +174,7 @@ Partial Public Class frmGenzaiEdit
     ''' SearchMstNo picks Summary record 1 and BikouNo 1 marks the first note field as the target.
     ''' btnBikou2 uses 2 for both.
     ''' </summary>
-    Private Sub btnBikou1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBikou1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou1.Click
 
         'マスターの参照先テーブル名を代入
         SearchMstName = "Summary"
@@ -196,7 +196,7 @@ Partial Public Class frmGenzaiEdit
 
     End Sub
 
-    Private Sub btnBikou2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBikou2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou2.Click
 
         'マスターの参照先テーブル名を代入
         SearchMstName = "Summary"
@@ -222,11 +222,11 @@ Partial Public Class frmGenzaiEdit
     ''' Every change to the day text reruns the computation from all the birth inputs and the sex
     ''' selection, including partial entries typed along the way.
     ''' </summary>
-    Private Sub txtBDay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBDay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBDay.TextChanged
         clsHoshi.ComputeHoshiData(Me.txtNenrei, Me.txtEto, Me.txtKyuuSei, Me.txtKuyou1, Me.txtKuyou2, Me.txtTounenSei, Me.txtShichiSei, Me.txtBYear, Me.txtBMonth, Me.txtBDay, Me.cmbJapanYear, Me.chklstSex)
     End Sub
 
-    Private Sub btnSelectHuman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectHuman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectHuman.Click
 
         OldNewBelieverNew = False
         FormName = "frmGenzaiEdit"
@@ -250,7 +250,7 @@ Partial Public Class frmGenzaiEdit
         Me.txtFamilyName.Focus()
     End Sub
 
-    Private Sub btnBuddhist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuddhist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuddhist.Click
         ' The Houdic connection is opened only while the dictionary form is shown and is closed
         ' right after it.
         SetOleDbconnection.ConnectionText("Houdic")
@@ -262,7 +262,7 @@ Partial Public Class frmGenzaiEdit
         SetOleDbconnection.ConnectionClose("Houdic")
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' The relation text is prefilled with the householder's name and の, and the list is shown
         ' so the relation can be completed from it.
         Me.txtZokugara.Text = Me.txtHholderName.Text & "の"
@@ -270,7 +270,7 @@ Partial Public Class frmGenzaiEdit
         Me.lstZokugara.Focus()
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
         ' EditLineFlg starts False, so cancelling the confirmation leaves the form open with the
         ' flag unset.
@@ -294,7 +294,7 @@ Partial Public Class frmGenzaiEdit
     '******************************************************
     '　概要：生年月日クリアボタン押下後処理：生年月日のクリア
     '******************************************************
-    Private Sub btnBirthClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBirthClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBirthClear.Click
         'クリア
         Me.cmbJapanYear.SelectedIndex = 0               '元号クリア
         Me.txtBYear.Text = ""                           '生年クリア
@@ -303,7 +303,7 @@ Partial Public Class frmGenzaiEdit
 
     End Sub
 
-    Private Sub btnHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory.Click
 
         '++++++++++++++++++++++++++++++++++++++++++++++++++
         'ジャーナルコメント対応
@@ -345,7 +345,7 @@ Partial Public Class frmGenzaiEdit
             MessageBox.Show(ex.Message, "ウィキペディア表示", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
     End Sub
-    Private Sub btnPrintAwardCertificate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintAwardCertificate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintAwardCertificate.Click
         Dim dataAdapter As OleDb.OleDbDataAdapter
         ' The SELECT below reads the table only after RegisterGenzai has run.
         Call RegisterGenzai()
@@ -386,7 +386,7 @@ Partial Public Class frmGenzaiEdit
 
     End Sub
 
-    Private Sub TabControl1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.Click
         Dim RecordString As String
         ' Only the first three characters of the tab caption are compared. A caption that begins
         ' with メモ2 focuses txtSeizenKaimyou, and every other tab focuses txtBikou1.
@@ -399,14 +399,14 @@ Partial Public Class frmGenzaiEdit
         End If
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         'URL名　指定
         Dim libr As String = "http://jp.portal.example"
         'ブラウザ立ち上げ、ＵＲＬ指定
         System.Diagnostics.Process.Start(libr)
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
 
         Dim fn As String = "C:\CALTARIO\enkaku.exe"
 
@@ -422,7 +422,7 @@ Partial Public Class frmGenzaiEdit
         End If
     End Sub
 
-    Private Sub frmGenzaiEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmGenzaiEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.btnBuddhist.Visible = AppJiten
         Select Case AppSoftID
             ' The certificate button is shown only for these AppSoftID codes and hidden for all
@@ -523,7 +523,7 @@ Partial Public Class frmGenzaiEdit
     ''' ItemCheck raised by SetItemChecked sees CurrentValue Checked, so it does not clear anything
     ''' further.
     ''' </summary>
-    Private Sub chklstSex_ItemCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs)
+    Private Sub chklstSex_ItemCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles chklstSex.ItemCheck
 
         If e.CurrentValue = CheckState.Unchecked Then
 
@@ -547,7 +547,7 @@ Partial Public Class frmGenzaiEdit
     End Sub
 
 #End Region
-    Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
         '行を反転させる
         EditLineFlg = True
 
@@ -558,7 +558,7 @@ Partial Public Class frmGenzaiEdit
     ''' CameraNo chooses photo slot 1, 2 or 3 for this house number. FormInitPicData reloads the
     ''' pictures after the dialog closes, so changes made there show up here.
     ''' </summary>
-    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
         'テーブル名
         FormName4 = "Genzai"
         'カメラ番号
@@ -574,7 +574,7 @@ Partial Public Class frmGenzaiEdit
 
     End Sub
 
-    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
         'テーブル名
         FormName4 = "Genzai"
         'カメラ番号
@@ -589,7 +589,7 @@ Partial Public Class frmGenzaiEdit
         FormInitPicData()
     End Sub
 
-    Private Sub Label14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label14.Click
         'テーブル名
         FormName4 = "Genzai"
         'カメラ番号

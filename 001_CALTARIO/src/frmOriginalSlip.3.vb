@@ -201,13 +201,13 @@ Partial Public Class frmOriginalSlip
         End Try
     End Function
 
-    Private Sub MenuItem2_Click(sender As Object, e As EventArgs)
+    Private Sub MenuItem2_Click(sender As Object, e As EventArgs) Handles MenuItem2.Click
         '2016.11.28
         System.Diagnostics.Process.Start("http://support.vendor.example")
     End Sub
 
 #Region " 遠隔サポート起動処理　0.00.181015 "
-    Private Sub MenuItem4_Click(sender As Object, e As EventArgs)
+    Private Sub MenuItem4_Click(sender As Object, e As EventArgs) Handles MenuItem4.Click
         '遠隔サポートプログラム　ファイル
         Dim strAppName As String = "C:\CALTARIO\enkaku.exe"
 
@@ -226,7 +226,7 @@ Partial Public Class frmOriginalSlip
     End Sub
 #End Region
 
-    Private Sub frmOriginalSlip_Load(sender As Object, e As EventArgs)
+    Private Sub frmOriginalSlip_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormloadFg = False
         EditLineFlg = False
         ' The area label comes from the initial values and is not reset by btnNextRegister.
@@ -240,14 +240,14 @@ Partial Public Class frmOriginalSlip
         FormloadFg = True
     End Sub
 
-    Private Sub MonthCalendar1_DateSelected(sender As Object, e As DateRangeEventArgs)
+    Private Sub MonthCalendar1_DateSelected(sender As Object, e As DateRangeEventArgs) Handles MonthCalendar1.DateSelected
         ' A picked date is written as a short date string so that DateTime.Parse in SetData_xlsx
         ' can read it back.
         txtMeisaiDate.Text = MonthCalendar1.SelectionRange.Start.ToShortDateString()
         txtSetainushi.Focus()
     End Sub
 
-    Private Sub numKingaku_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub numKingaku_ValueChanged(sender As Object, e As EventArgs) Handles numKingaku1.ValueChanged, numKingaku2.ValueChanged, numKingaku3.ValueChanged, numKingaku4.ValueChanged, numKingaku5.ValueChanged, numKingaku6.ValueChanged, numKingaku7.ValueChanged
         If FormloadFg = False Then
             Exit Sub
         End If
@@ -270,7 +270,7 @@ Partial Public Class frmOriginalSlip
     ''' Yes validates, registers, optionally prints and closes. No closes without saving. Cancel
     ''' keeps the form open.
     ''' </summary>
-    Private Sub btnRegister_Click(sender As Object, e As EventArgs)
+    Private Sub btnRegister_Click(sender As Object, e As EventArgs) Handles btnRegister.Click
         If EditLineFlg = True Then
 
         Else
@@ -312,7 +312,7 @@ Partial Public Class frmOriginalSlip
     ''' <summary>
     ''' This saves like btnRegister but keeps the form open and resets it for the next slip.
     ''' </summary>
-    Private Sub btnNextRegister_Click(sender As Object, e As EventArgs)
+    Private Sub btnNextRegister_Click(sender As Object, e As EventArgs) Handles btnNextRegister.Click
         If EditLineFlg = True Then
 
         Else
@@ -352,13 +352,13 @@ Partial Public Class frmOriginalSlip
         FormloadFg = True
     End Sub
 
-    Private Sub btnNotRegister_Click(sender As Object, e As EventArgs)
+    Private Sub btnNotRegister_Click(sender As Object, e As EventArgs) Handles btnNotRegister.Click
         EditLineFlg = True
         Me.Close()
     End Sub
 
     ''' <remarks>フォームクロージング時にRepoertの破棄を行うと再度入る　MDIのフォームはこれをするに関わらずクローズされない。親のMDIの処理？</remarks>
-    Private Sub frmMeisaiInput_Closing(sender As Object, e As CancelEventArgs)
+    Private Sub frmMeisaiInput_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         '明細入力画面
         If EditLineFlg = True Then
 

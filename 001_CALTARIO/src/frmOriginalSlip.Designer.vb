@@ -1,6 +1,11 @@
 Partial Public Class frmOriginalSlip
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents btnYakusou As System.Windows.Forms.Button
