@@ -693,7 +693,6 @@ Partial Class frmPrintSelect
         '
         'frmPrintSelect
         '
-        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(1000, 640)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
