@@ -11,12 +11,12 @@ Partial Public Class frmItemSetting
 #End Region
 
 #Region "フォームイベント"
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Dim hyper As String = "http://www.vendor.example"
         System.Diagnostics.Process.Start(hyper)
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Dim strFilePath As String = "C:\CALTARIO\enkaku.exe"
         System.IO.Path.GetFullPath(strFilePath)
         If System.IO.File.Exists(strFilePath) Then
@@ -35,7 +35,7 @@ Partial Public Class frmItemSetting
 
 
     'フォームロードイベント----------------------------------------------------------
-    Private Sub frmItemSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmItemSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "[" & SuitouKaikeiName & "]" & "オリジナル伝票項目設定"
 
         'イベント処理
@@ -47,7 +47,7 @@ Partial Public Class frmItemSetting
     End Sub
 
     '検索ボタンクリックイベント------------------------------------------------------
-    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch1.Click, btnSearch2.Click, btnSearch3.Click, btnSearch4.Click, btnSearch5.Click, btnSearch6.Click, btnSearch7.Click
         FormName = "frmItemSetting"
 
         ' The last character of the button name is its row digit, so the naming only covers
@@ -78,7 +78,7 @@ Partial Public Class frmItemSetting
     End Sub
 
     '行の行き先を無くすボタンクリックイベント-----------------------------------------------
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete1.Click, btnDelete2.Click, btnDelete3.Click, btnDelete4.Click, btnDelete5.Click, btnDelete6.Click, btnDelete7.Click
         Dim btnName As String = Microsoft.VisualBasic.Strings.Right(CType(sender, Button).Name, 1)
 
         ' Button suffixes start at 1 and the arrays start at 0. For example, btnDelete2 clears
@@ -95,7 +95,7 @@ Partial Public Class frmItemSetting
     End Sub
 
 #Region "エクセルファイル選択処理"
-    Private Sub btnSelectxls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectxls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectxls.Click
         Dim OpenFileDialog1 As New OpenFileDialog()
 
         OpenFileDialog1.InitialDirectory = xlsUserFilePath
@@ -113,7 +113,7 @@ Partial Public Class frmItemSetting
 
 #Region "ファイル編集処理"
     '編集ボタンを押されたら、インポートされたExcelファイルを編集できる処理
-    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         Dim ret As DialogResult
         If txtFileName.Text = "" Then
             ret = MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -127,7 +127,7 @@ Partial Public Class frmItemSetting
 #Region "初期設定登録処理(実行）"
     '登録処理------------------------------------------------------------------------
     '登録ボタンをクリック
-    Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
 
         ' True means the close was already decided, so Closing skips the save prompt.
         If EditLineFlg = True Then
@@ -157,13 +157,13 @@ Partial Public Class frmItemSetting
 
 
     '「登録しない」ボタンクリックで、登録処理を飛ばして画面遷移する。
-    Private Sub btnNotRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNotRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotRegister.Click
         EditLineFlg = True
         Me.Close()
     End Sub
 
     'フォームの閉じるをクリック
-    Private Sub frmItemSetting_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmItemSetting_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If EditLineFlg = True Then
             '何もする必要なし 
 

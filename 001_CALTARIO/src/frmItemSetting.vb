@@ -400,4 +400,17 @@ Partial Public Class frmItemSetting
 
     End Function
 
+
+    ''' <summary>
+    ''' Points the row arrays at the seven rows of controls, row 1 at index 0.
+    ''' </summary>
+    Private Sub FormInitIndex()
+        txtItem = New System.Windows.Forms.TextBox() {txtItem1, txtItem2, txtItem3, txtItem4, txtItem5, txtItem6, txtItem7}
+        txtDKamoku = New System.Windows.Forms.TextBox() {txtDKamoku1, txtDKamoku2, txtDKamoku3, txtDKamoku4, txtDKamoku5, txtDKamoku6, txtDKamoku7}
+        txtCKamoku = New System.Windows.Forms.TextBox() {txtCKamoku1, txtCKamoku2, txtCKamoku3, txtCKamoku4, txtCKamoku5, txtCKamoku6, txtCKamoku7}
+        txtSKamoku = New System.Windows.Forms.TextBox() {txtSKamoku1, txtSKamoku2, txtSKamoku3, txtSKamoku4, txtSKamoku5, txtSKamoku6, txtSKamoku7}
+        cmbKouza = New System.Windows.Forms.ComboBox() {cmbKouza1, cmbKouza2, cmbKouza3, cmbKouza4, cmbKouza5, cmbKouza6, cmbKouza7}
+        lblKamokuID = New System.Windows.Forms.Label() {lblKamokuID1, lblKamokuID2, lblKamokuID3, lblKamokuID4, lblKamokuID5, lblKamokuID6, lblKamokuID7}
+    End Sub
+
 End Class

@@ -401,4 +401,16 @@ Partial Public Class frmOriginalSlip
         ' Any late ValueChanged events during teardown no longer touch the controls.
         FormloadFg = False
     End Sub
+
+    ''' <summary>
+    ''' Points the line arrays at the seven lines of controls, line 1 at index 0.
+    ''' </summary>
+    Private Sub FormInitIndex()
+        lblItem = New Label() {lblItem1, lblItem2, lblItem3, lblItem4, lblItem5, lblItem6, lblItem7}
+        lblKamokuID = New Label() {lblKamokuID1, lblKamokuID2, lblKamokuID3, lblKamokuID4, lblKamokuID5, lblKamokuID6, lblKamokuID7}
+        lblKouzaID = New Label() {lblKouzaID1, lblKouzaID2, lblKouzaID3, lblKouzaID4, lblKouzaID5, lblKouzaID6, lblKouzaID7}
+        numKingaku = New GrapeCity.Win.Input.Number() {numKingaku1, numKingaku2, numKingaku3, numKingaku4, numKingaku5, numKingaku6, numKingaku7}
+        txtMemo = New TextBox() {txtMemo1, txtMemo2, txtMemo3, txtMemo4, txtMemo5, txtMemo6, txtMemo7}
+    End Sub
+
 End Class
