@@ -1,6 +1,99 @@
 Partial Public Class frmGenzaiEdit
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents txtPTelephone As System.Windows.Forms.TextBox
+    Friend WithEvents lblMapRegist1 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents btnYakushoku3 As System.Windows.Forms.Button
+    Friend WithEvents txtYakushoku3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnHistory As System.Windows.Forms.Button
+    Friend WithEvents btnBirthClear As System.Windows.Forms.Button
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents btnKazoe As System.Windows.Forms.Button
+    Friend WithEvents btnMan As System.Windows.Forms.Button
+    Friend WithEvents GB1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSetainushi As System.Windows.Forms.TextBox
+    Friend WithEvents txtSectionName As System.Windows.Forms.TextBox
+    Friend WithEvents btnSetaiEdit As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblSetainushi As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents chkKoumoku3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblSetainushiName As System.Windows.Forms.Label
+    Friend WithEvents btnYakushoku2 As System.Windows.Forms.Button
+    Friend WithEvents btnYakushoku1 As System.Windows.Forms.Button
+    Friend WithEvents CheckKana As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSectionCD As System.Windows.Forms.Label
+    Friend WithEvents txtYakushoku2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtYakushoku1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTelephone As System.Windows.Forms.TextBox
+    Friend WithEvents txtNameKana As System.Windows.Forms.TextBox
+    Friend WithEvents txtFamilyNameKana As System.Windows.Forms.TextBox
+    Friend WithEvents lblSetainushiKB As System.Windows.Forms.Label
+    Friend WithEvents btnSelectHuman As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents btnAddressCode As System.Windows.Forms.Button
+    Friend WithEvents btnPostalCode As System.Windows.Forms.Button
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtSeizenKaimyouKana As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtDankaNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents btnBikou2 As System.Windows.Forms.Button
+    Friend WithEvents btnBikou1 As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents txtBikou2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents lblMapRegist2 As System.Windows.Forms.Label
+    Friend WithEvents lblMapRegist3 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents dtSeizenKaimyouDate As GrapeCity.Win.Input.Date
+
     'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタを使って変更しないでください。
