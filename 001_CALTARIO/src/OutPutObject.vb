@@ -2542,7 +2542,7 @@ Friend Class OutPutObject
                     Case "-3"
                         writer.WriteString("")
                     Case Else
-                        writer.WriteString(Module1.kanji(ds.Tables("Old").DefaultView(i)("DeathAge").ToString))
+                        writer.WriteString(VariableList.Module1.kanji(ds.Tables("Old").DefaultView(i)("DeathAge").ToString))
                 End Select
 
                 '要素を閉じる</ExtensionItem>
@@ -2643,13 +2643,13 @@ Friend Class OutPutObject
                 ' kanji(3) & "月". Month 0 with day 7 gives kanji(7) & "日". Both 0 give an
                 ' empty string.
                 If intDay <> 0 Then
-                    strDay = Module1.kanji(CStr(intDay)) & "日"
+                    strDay = VariableList.Module1.kanji(CStr(intDay)) & "日"
                 End If
 
                 If intMonth = 0 Then
                     strDate = strDay
                 Else
-                    strDate = Module1.kanji(CStr(intMonth)) & "月" & strDay
+                    strDate = VariableList.Module1.kanji(CStr(intMonth)) & "月" & strDay
                 End If
                 ' strDate is assigned on every row and is used again below, after JapanYear,
                 ' in X-Note2. It must not be changed between here and there.

@@ -616,7 +616,7 @@ Public Class frmScheduleWeek
         CalanderClear()
 
         ' 当月にする
-        tm_ptr = DateSerial(Year(Now), Month(Now), Day(Now))
+        tm_ptr = DateSerial(Year(Now), Month(Now), Microsoft.VisualBasic.Day(Now))
 
         ' カレンダー設定
         Set_CalenderWeek(tm_ptr)

@@ -208,23 +208,23 @@ Public Class frmSort
             Dim path As Object = Module1.SaraPath & "\caltario.ini"
             Select Case Module1.SortFormName
                 Case "frmKako"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveOld", Module1.SortSaveOld, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveOld", Module1.SortSaveOld, path.ToString)
                 Case "frmSearchPrint"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveBel", Module1.SortSaveBel, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveBel", Module1.SortSaveBel, path.ToString)
                 Case "frmGenzai"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveGenzai", Module1.SortSaveGenzai, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveGenzai", Module1.SortSaveGenzai, path.ToString)
                 Case "frmNenki"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveNenki", Module1.SortSaveNenki, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveNenki", Module1.SortSaveNenki, path.ToString)
                 Case "frmScheduleList"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveSchedule", Module1.SortSaveSchedule, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveSchedule", Module1.SortSaveSchedule, path.ToString)
                 Case "frmBiborokuList"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveBiboroku", Module1.SortSaveBiboroku, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveBiboroku", Module1.SortSaveBiboroku, path.ToString)
                 Case "frmGakkiList"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveGakki", Module1.SortSaveGakki, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveGakki", Module1.SortSaveGakki, path.ToString)
                 Case "frmHoshi"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveHoshi", Module1.SortSaveHoshi, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveHoshi", Module1.SortSaveHoshi, path.ToString)
                 Case "frmKakoCheck"
-                    Module1.WritePrivateProfileString("Startup", "SortSaveOldCheck", Module1.SortSaveOldCheck, path.ToString)
+                    VariableList.Module1.WritePrivateProfileString("Startup", "SortSaveOldCheck", Module1.SortSaveOldCheck, path.ToString)
             End Select
 
         Catch ex As Exception

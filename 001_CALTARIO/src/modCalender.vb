@@ -114,7 +114,7 @@ Module modCalender
 		tm_ptr = cur_time
 		yy = Year(tm_ptr)
 		mm = Month(tm_ptr)
-		dd = Day(tm_ptr)
+		dd = Microsoft.VisualBasic.Day(tm_ptr)
 		ww = Weekday(tm_ptr)
 	End Sub
 

@@ -2,7 +2,7 @@
 ''' Module members are shared, so callers use them without creating an instance or qualifying them
 ''' by Module1.
 ''' </summary>
-Module Module1
+Public Module Module1
     ''' <summary>
     ''' The "A" alias picks the ANSI entry point. Every argument is converted from a .NET Unicode
     ''' string to the system ANSI code page before writing, so characters that code page lacks are

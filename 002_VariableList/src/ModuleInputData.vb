@@ -1,4 +1,4 @@
-Module ModuleInputData
+Public Module ModuleInputData
     Public SaraPath As String = "C:\CALTARIO"
 
     ''' <summary>
