@@ -123,4 +123,35 @@ Public Class clsHoshi
         End Try
 
     End Function
+    ''' <summary>
+    ''' From the birth date (era, year, month, day) fills the age, the branch of the birth year (干支),
+    ''' its nine-star (九星) and its seven-star (七星). An empty or rejected year leaves the boxes as
+    ''' ComputeFirstYear leaves them.
+    ''' </summary>
+    Public Shared Sub ComputeHoshiData(ByVal txtNenrei As System.Windows.Forms.TextBox, ByVal txtEto As System.Windows.Forms.TextBox, ByVal txtKyuuSei As System.Windows.Forms.TextBox, ByVal txtKuyou1 As System.Windows.Forms.TextBox, ByVal txtKuyou2 As System.Windows.Forms.TextBox, ByVal txtTounenSei As System.Windows.Forms.TextBox, ByVal txtShichiSei As System.Windows.Forms.TextBox, ByVal txtBYear As System.Windows.Forms.TextBox, ByVal txtBMonth As System.Windows.Forms.TextBox, ByVal txtBDay As System.Windows.Forms.TextBox, ByVal cmbJapanYear As System.Windows.Forms.ComboBox, ByVal chklstSex As System.Windows.Forms.CheckedListBox)
+        Dim strFirstYear As String = ComputeFirstYear(txtBYear.Text, txtNenrei, txtEto, txtKyuuSei, txtKuyou1, txtKuyou2, txtShichiSei, txtTounenSei, txtBYear, cmbJapanYear)
+        If strFirstYear = "" Then Exit Sub
+
+        '西暦の生年
+        Dim intYear As Integer = CInt(strFirstYear) + CInt(txtBYear.Text)
+        Dim SetSeirekiBirthDay As DateTime = DateTime.MinValue
+        If IsNumeric(txtBMonth.Text) And IsNumeric(txtBDay.Text) Then
+            Dim intMonth As Integer = CInt(txtBMonth.Text)
+            Dim intDay As Integer = CInt(txtBDay.Text)
+            If intMonth >= 1 And intMonth <= 12 Then
+                If intDay >= 1 And intDay <= DateTime.DaysInMonth(intYear, intMonth) Then
+                    SetSeirekiBirthDay = New DateTime(intYear, intMonth, intDay)
+                End If
+            End If
+        End If
+
+        '年齢
+        ComputeMonthDifference(SetSeirekiBirthDay, DateTime.Now.Year, intYear, txtNenrei)
+        '干支（子年は西暦を12で割って4余る年）
+        txtEto.Text = Mid("子丑寅卯辰巳午未申酉戌亥", ((intYear - 4) Mod 12) + 1, 1)
+        '九星
+        txtKyuuSei.Text = VariableList.Search_Hoshi.InitKuyoSei(intYear)
+        '七星
+        txtShichiSei.Text = Search_Hoshi.InitNanaSei(txtEto.Text)
+    End Sub
 End Class

@@ -48,7 +48,7 @@ Partial Public Class frmItemSetting
             ' Kaikei4-10, and 16-25 read Kaikei11-20. For example, edition 8, row 0 reads
             ' Kaikei4KamokuID1, Kaikei4KouzaID1 and Kaikei4Item1. Values with no case (4-7, 15 and
             ' others) leave every row as it was and go straight to the file path.
-            Select Case JALRIBEXSoftName
+            Select Case SARASoftName
                 Case 1 '會計12用
                     For i = 0 To 6
                         strKamokuID = InitialValues.IniKeiri_InitialValues("Kaikei1KamokuID" + CStr(i + 1)).ToString()

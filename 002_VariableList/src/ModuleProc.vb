@@ -308,7 +308,7 @@ Public Class CommandDataSet
     End Function
 End Class
 
-Friend Class Search_Hoshi
+Public Class Search_Hoshi
 
     Public Shared Function InitNanaSei(ByVal Eto As String) As String
         '星を設定する(99.11.18)
