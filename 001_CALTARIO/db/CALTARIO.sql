@@ -384,6 +384,12 @@ CREATE TABLE TanaMeisai (
   EndTimeH INTEGER,
   EndTimeM INTEGER
 );
+CREATE TABLE MasterEidaiType (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE,
+  SpringDate DATETIME,
+  AutumnDate DATETIME
+);
 CREATE TABLE MasterFamilyRelation (
   ID INTEGER,
   FamilyRelation TEXT(50) COLLATE NOCASE
