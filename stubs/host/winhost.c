@@ -503,7 +503,7 @@ int Unlha(void *hwnd, const char *cmdline, char *out, int size)
             } else argv[na++] = (char *)rel;
             argv[na] = NULL;
             rc = na == 3 ? 2 : jlha(cwd, argv, log, sizeof log, &len);
-            if (!rc && strstr(log, "Cannot access")) rc = 2;
+            if (!rc && (strstr(log, "Cannot access") || strstr(log, "Exception") || access(arc, F_OK))) rc = 2;
         }
         if (!had) unlink(bak);
     } else if (cmd == 'x' || cmd == 'e' || cmd == 'l' || cmd == 'v' || cmd == 't') {
