@@ -1,21 +1,54 @@
-' Jobs that go through the Windows host: settings in caltario.ini (the kernel32 INI calls) and files under
-' C:\CALTARIO named in either case. tests/run maps C:\ onto a temporary folder (stubs/host).
+Imports System.Windows.Forms
+
+' Jobs that go through the Windows host: settings in caltario.ini (the kernel32 INI calls), files under
+' C:\CALTARIO named in either case, documents handed to the desktop. tests/run maps C:\ onto a temporary
+' folder and logs what is handed to the desktop (stubs/host).
 Public Class HostJobsTests
 
-    ' VariableList's own declaration of the kernel32 call, as its settings screens save with it.
-    Private Shared Function WritePrivateProfileString(app As String, key As String, value As String, file As String) As Integer
-        Dim m = GetType(VariableList.InitialValues).Assembly.GetType("VariableList.Module1").GetMethod("WritePrivateProfileString")
-        Return CInt(m.Invoke(Nothing, New Object() {app, key, value, file}))
-    End Function
+    ' Answers the next message box the code shows with the given button.
+    Private Shared Sub AnswerNextMessageBox(answer As DialogResult)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal Then t.Dispose() : f.DialogResult = answer : Exit For
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
 
     <Fact>
-    Public Sub SettingWrittenUnderOneSpellingIsReadBackByTheSettingsReaders()
+    Public Sub SlipDesignFilesSavedToTheIniAreReadBackBySettingsReaders()
         Directory.CreateDirectory("C:\CALTARIO")
         Dim slip = "C:\CALTARIO\xls_user\入金伝票" & Guid.NewGuid().ToString("N") & ".xlsx"
-        Assert.NotEqual(0, WritePrivateProfileString("startup", "FilePathReceivingSlip", slip, "c:\caltario\CALTARIO.INI"))
+        Using frm As New VariableList.frmSlipDesignSetup()
+            frm.Show()
+            frm.Controls.Find("txtFileName1", True)(0).Text = slip
+            AnswerNextMessageBox(DialogResult.Yes)
+            CType(frm.Controls.Find("btnRegist", True)(0), Button).PerformClick()
+        End Using
         Assert.Equal(slip, VariableList.InitialValues.IniSara_InitialValues("FilePathReceivingSlip"))
         ' A key the file lacks gives the reader's default.
         Assert.Equal("墓地管理費", VariableList.InitialValues.IniSara_InitialValues("BelBochikanri"))
+        Using again As New VariableList.frmSlipDesignSetup()
+            again.Show()
+            Assert.Equal(slip, again.Controls.Find("txtFileName1", True)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ManualIsFoundWhateverTheCaseOfItsNameAndOpened()
+        Directory.CreateDirectory("c:\caltario\PDF")
+        File.WriteAllText("c:\caltario\PDF\KeiriSaraKansu.pdf", "%PDF-1.4")
+        Dim log = Environment.GetEnvironmentVariable("WINHOST_OPEN_LOG")
+        Using frm As New VariableList.frmSlipDesignSetup()
+            frm.Show()
+            frm.Menu.MenuItems(0).MenuItems(0).PerformClick()
+        End Using
+        For i = 1 To 100
+            If File.Exists(log) AndAlso File.ReadAllText(log).Contains("/PDF/KeiriSaraKansu.pdf") Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.Contains("/PDF/KeiriSaraKansu.pdf", File.ReadAllText(log))
     End Sub
 
 End Class
