@@ -80,7 +80,7 @@ static const char *map(const char *p, char *out)
     int missing = 0;
     while (*r) {
         size_t k = strcspn(r, "\\/");
-        if (k == 0 || (k == 1 && r[0] == '.')) { r += k ? 1 : 1; continue; }
+        if (k == 0 || (k == 1 && r[0] == '.')) { r++; continue; }
         if (k == 2 && r[0] == '.' && r[1] == '.') {
             while (n > top && out[n - 1] != '/') n--;
             if (n > top) n--;
@@ -106,8 +106,6 @@ static const char *map(const char *p, char *out)
     }
     return out;
 }
-
-const char *winhost_map(const char *p, char *out) { return map(p, out); }
 
 #define P1(ret, name, params, args) \
     ret name params { REAL(name); char b[PATH_MAX]; path = map(path, b); return real args; }
