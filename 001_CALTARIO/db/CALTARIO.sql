@@ -417,3 +417,32 @@ INSERT INTO MasterFamilyRelation (ID, FamilyRelation) VALUES
   (26, '姪'),
   (27, '本人'),
   (28, 'その他');
+-- The masters that frmSearchMaster lists; remarks (MasterSummary) per calling form (FormID) and remark field (BikouNo)
+CREATE TABLE MasterSummary (
+  ID INTEGER,
+  FormID INTEGER,
+  BikouNo INTEGER,
+  Name TEXT(255) COLLATE NOCASE
+);
+CREATE TABLE MasterSection (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE
+);
+CREATE TABLE MasterAcre (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE
+);
+CREATE TABLE MasterAssortment (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE
+);
+CREATE TABLE MasterPost (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE
+);
+CREATE TABLE MasterEidaiType (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE,
+  SpringDate DATETIME,
+  AutumnDate DATETIME
+);

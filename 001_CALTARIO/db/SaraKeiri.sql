@@ -63,3 +63,12 @@ CREATE TABLE MasterKouza (
   Ryakushou TEXT(50) COLLATE NOCASE
 );
 INSERT INTO MasterKouza (ID, Ryakushou) VALUES (1, '現金');
+-- The counterparts that frmSearchMaster lists for a journal line (companies, assistant priests)
+CREATE TABLE MasterCompany (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE
+);
+CREATE TABLE MasterYakusou (
+  ID INTEGER,
+  Name TEXT(50) COLLATE NOCASE
+);

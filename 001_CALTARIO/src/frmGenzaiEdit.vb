@@ -7,6 +7,20 @@ Partial Public Class frmGenzaiEdit
     Private WithEvents clsTextBox1Furi2 As IMEComp.Furigana
     Private WithEvents clsTextBox1Furi1 As IMEComp.Furigana
     Private WithEvents clsTextBox1Furi As IMEComp.Furigana
+
+    ' The reading typed into the name boxes and the Buddhist name given in life is added to
+    ' the matching kana box.
+    Private Sub clsTextBox1Furi_Converted(ByVal sender As System.Object, ByVal e As IMEComp.ConvertedEventArgs) Handles clsTextBox1Furi.Converted
+        Me.txtSeizenKaimyouKana.Text = Me.txtSeizenKaimyouKana.Text & e.FuriganaString
+    End Sub
+
+    Private Sub clsTextBox1Furi1_Converted(ByVal sender As System.Object, ByVal e As IMEComp.ConvertedEventArgs) Handles clsTextBox1Furi1.Converted
+        Me.txtFamilyNameKana.Text = Me.txtFamilyNameKana.Text & e.FuriganaString
+    End Sub
+
+    Private Sub clsTextBox1Furi2_Converted(ByVal sender As System.Object, ByVal e As IMEComp.ConvertedEventArgs) Handles clsTextBox1Furi2.Converted
+        Me.txtNameKana.Text = Me.txtNameKana.Text & e.FuriganaString
+    End Sub
     ''' <summary>
     ''' This is shared by every instance of the form and is passed to DeleteSearchCreate with the
     ''' DELETE statement.

@@ -563,6 +563,15 @@ Partial Public Class frmOldEdit
     Private WithEvents clsTextBox1Furi1 As IMEComp.Furigana
     Private WithEvents clsTextBox1Furi2 As IMEComp.Furigana
 
+    ' The reading typed into the Buddhist name and the believer name is added to its kana box.
+    Private Sub clsTextBox1Furi1_Converted(ByVal sender As System.Object, ByVal e As IMEComp.ConvertedEventArgs) Handles clsTextBox1Furi1.Converted
+        txtBuddhistNameKana.Text = txtBuddhistNameKana.Text & e.FuriganaString
+    End Sub
+
+    Private Sub clsTextBox1Furi2_Converted(ByVal sender As System.Object, ByVal e As IMEComp.ConvertedEventArgs) Handles clsTextBox1Furi2.Converted
+        txtBelieverNameKana.Text = txtBelieverNameKana.Text & e.FuriganaString
+    End Sub
+
     ''' <summary>
     ''' Sets button and menu labels by caller and mode, attaches furigana helpers, and fills the
     ''' screen by calling the FormInit variant that matches FormName2.

@@ -1,0 +1,117 @@
+Option Explicit On
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSearchBank
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents dgvBank As System.Windows.Forms.DataGridView
+    Friend WithEvents btnSelect As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.txtSearch = New System.Windows.Forms.TextBox
+        Me.btnSearch = New System.Windows.Forms.Button
+        Me.dgvBank = New System.Windows.Forms.DataGridView
+        Me.btnSelect = New System.Windows.Forms.Button
+        Me.btnClose = New System.Windows.Forms.Button
+        CType(Me.dgvBank, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.Label1.Location = New System.Drawing.Point(8, 12)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(88, 20)
+        Me.Label1.Text = "銀行・支店"
+        '
+        'txtSearch
+        '
+        Me.txtSearch.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.txtSearch.Location = New System.Drawing.Point(96, 8)
+        Me.txtSearch.Name = "txtSearch"
+        Me.txtSearch.Size = New System.Drawing.Size(240, 23)
+        Me.txtSearch.TabIndex = 0
+        '
+        'btnSearch
+        '
+        Me.btnSearch.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.btnSearch.Location = New System.Drawing.Point(344, 6)
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(88, 28)
+        Me.btnSearch.TabIndex = 1
+        Me.btnSearch.Text = "検索"
+        '
+        'dgvBank
+        '
+        Me.dgvBank.AllowUserToAddRows = False
+        Me.dgvBank.AllowUserToDeleteRows = False
+        Me.dgvBank.Location = New System.Drawing.Point(8, 40)
+        Me.dgvBank.MultiSelect = False
+        Me.dgvBank.Name = "dgvBank"
+        Me.dgvBank.ReadOnly = True
+        Me.dgvBank.RowHeadersVisible = False
+        Me.dgvBank.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgvBank.Size = New System.Drawing.Size(624, 336)
+        Me.dgvBank.TabIndex = 2
+        '
+        'btnSelect
+        '
+        Me.btnSelect.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.btnSelect.Location = New System.Drawing.Point(416, 384)
+        Me.btnSelect.Name = "btnSelect"
+        Me.btnSelect.Size = New System.Drawing.Size(104, 32)
+        Me.btnSelect.TabIndex = 3
+        Me.btnSelect.Text = "選択"
+        '
+        'btnClose
+        '
+        Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnClose.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.btnClose.Location = New System.Drawing.Point(528, 384)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(104, 32)
+        Me.btnClose.TabIndex = 4
+        Me.btnClose.Text = "閉じる"
+        '
+        'frmSearchBank
+        '
+        Me.AcceptButton = Me.btnSearch
+        Me.CancelButton = Me.btnClose
+        Me.ClientSize = New System.Drawing.Size(640, 424)
+        Me.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.btnSelect)
+        Me.Controls.Add(Me.dgvBank)
+        Me.Controls.Add(Me.btnSearch)
+        Me.Controls.Add(Me.txtSearch)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmSearchBank"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "銀行選択"
+        CType(Me.dgvBank, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class
