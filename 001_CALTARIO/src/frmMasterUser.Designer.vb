@@ -353,7 +353,7 @@ Partial Class frmMasterUser
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmMasterUser"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "寺院情報"
         Me.ResumeLayout(False)
         Me.PerformLayout()

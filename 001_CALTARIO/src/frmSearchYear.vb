@@ -8,10 +8,10 @@ Imports System.Data.OleDb
 Public Class frmSearchYear
 
     Private Sub frmSearchYear_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblJapanYear.Text = OwnerJapanYear
         txtSeireki.Text = OwnerSeireki
         txtMonth.Text = OwnerMonth
         txtDay.Text = OwnerDay
-        lblJapanYear.Text = OwnerJapanYear
     End Sub
 
     Private Sub txtDate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSeireki.TextChanged, txtMonth.TextChanged, txtDay.TextChanged
