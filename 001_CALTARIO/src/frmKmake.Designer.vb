@@ -47,9 +47,9 @@ Partial Class frmKmake
         'Label1
         '
         Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label1.Location = New System.Drawing.Point(8, 12)
+        Me.Label1.Location = New System.Drawing.Point(8, 10)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(48, 20)
+        Me.Label1.Size = New System.Drawing.Size(48, 24)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "読み"
         '
@@ -86,9 +86,9 @@ Partial Class frmKmake
         'Label2
         '
         Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label2.Location = New System.Drawing.Point(8, 324)
+        Me.Label2.Location = New System.Drawing.Point(8, 322)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(48, 20)
+        Me.Label2.Size = New System.Drawing.Size(48, 24)
         Me.Label2.TabIndex = 4
         Me.Label2.Text = "法名"
         '
@@ -103,9 +103,9 @@ Partial Class frmKmake
         'Label3
         '
         Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label3.Location = New System.Drawing.Point(8, 356)
+        Me.Label3.Location = New System.Drawing.Point(8, 354)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(48, 20)
+        Me.Label3.Size = New System.Drawing.Size(48, 24)
         Me.Label3.TabIndex = 6
         Me.Label3.Text = "カナ"
         '

@@ -80,9 +80,9 @@ Partial Class frmMasterUser
         'lblSect
         '
         Me.lblSect.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblSect.Location = New System.Drawing.Point(8, 12)
+        Me.lblSect.Location = New System.Drawing.Point(8, 10)
         Me.lblSect.Name = "lblSect"
-        Me.lblSect.Size = New System.Drawing.Size(96, 20)
+        Me.lblSect.Size = New System.Drawing.Size(96, 24)
         Me.lblSect.TabIndex = 0
         Me.lblSect.Text = "宗派"
         '
@@ -97,9 +97,9 @@ Partial Class frmMasterUser
         'lblMountainTitle
         '
         Me.lblMountainTitle.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblMountainTitle.Location = New System.Drawing.Point(8, 40)
+        Me.lblMountainTitle.Location = New System.Drawing.Point(8, 38)
         Me.lblMountainTitle.Name = "lblMountainTitle"
-        Me.lblMountainTitle.Size = New System.Drawing.Size(96, 20)
+        Me.lblMountainTitle.Size = New System.Drawing.Size(96, 24)
         Me.lblMountainTitle.TabIndex = 2
         Me.lblMountainTitle.Text = "山号"
         '
@@ -114,9 +114,9 @@ Partial Class frmMasterUser
         'lblTempleName
         '
         Me.lblTempleName.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblTempleName.Location = New System.Drawing.Point(8, 68)
+        Me.lblTempleName.Location = New System.Drawing.Point(8, 66)
         Me.lblTempleName.Name = "lblTempleName"
-        Me.lblTempleName.Size = New System.Drawing.Size(96, 20)
+        Me.lblTempleName.Size = New System.Drawing.Size(96, 24)
         Me.lblTempleName.TabIndex = 4
         Me.lblTempleName.Text = "寺院名"
         '
@@ -131,9 +131,9 @@ Partial Class frmMasterUser
         'lblBuddhistTemple
         '
         Me.lblBuddhistTemple.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblBuddhistTemple.Location = New System.Drawing.Point(8, 96)
+        Me.lblBuddhistTemple.Location = New System.Drawing.Point(8, 94)
         Me.lblBuddhistTemple.Name = "lblBuddhistTemple"
-        Me.lblBuddhistTemple.Size = New System.Drawing.Size(96, 20)
+        Me.lblBuddhistTemple.Size = New System.Drawing.Size(96, 24)
         Me.lblBuddhistTemple.TabIndex = 6
         Me.lblBuddhistTemple.Text = "住職"
         '
@@ -148,9 +148,9 @@ Partial Class frmMasterUser
         'lblPostalCode
         '
         Me.lblPostalCode.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblPostalCode.Location = New System.Drawing.Point(8, 124)
+        Me.lblPostalCode.Location = New System.Drawing.Point(8, 122)
         Me.lblPostalCode.Name = "lblPostalCode"
-        Me.lblPostalCode.Size = New System.Drawing.Size(96, 20)
+        Me.lblPostalCode.Size = New System.Drawing.Size(96, 24)
         Me.lblPostalCode.TabIndex = 8
         Me.lblPostalCode.Text = "郵便番号"
         '
@@ -165,9 +165,9 @@ Partial Class frmMasterUser
         'lblAddress1
         '
         Me.lblAddress1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblAddress1.Location = New System.Drawing.Point(8, 152)
+        Me.lblAddress1.Location = New System.Drawing.Point(8, 150)
         Me.lblAddress1.Name = "lblAddress1"
-        Me.lblAddress1.Size = New System.Drawing.Size(96, 20)
+        Me.lblAddress1.Size = New System.Drawing.Size(96, 24)
         Me.lblAddress1.TabIndex = 10
         Me.lblAddress1.Text = "住所1"
         '
@@ -182,9 +182,9 @@ Partial Class frmMasterUser
         'lblAddress2
         '
         Me.lblAddress2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblAddress2.Location = New System.Drawing.Point(8, 180)
+        Me.lblAddress2.Location = New System.Drawing.Point(8, 178)
         Me.lblAddress2.Name = "lblAddress2"
-        Me.lblAddress2.Size = New System.Drawing.Size(96, 20)
+        Me.lblAddress2.Size = New System.Drawing.Size(96, 24)
         Me.lblAddress2.TabIndex = 12
         Me.lblAddress2.Text = "住所2"
         '
@@ -199,9 +199,9 @@ Partial Class frmMasterUser
         'lblTel1
         '
         Me.lblTel1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblTel1.Location = New System.Drawing.Point(8, 208)
+        Me.lblTel1.Location = New System.Drawing.Point(8, 206)
         Me.lblTel1.Name = "lblTel1"
-        Me.lblTel1.Size = New System.Drawing.Size(96, 20)
+        Me.lblTel1.Size = New System.Drawing.Size(96, 24)
         Me.lblTel1.TabIndex = 14
         Me.lblTel1.Text = "電話1"
         '
@@ -216,9 +216,9 @@ Partial Class frmMasterUser
         'lblTel2
         '
         Me.lblTel2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblTel2.Location = New System.Drawing.Point(8, 236)
+        Me.lblTel2.Location = New System.Drawing.Point(8, 234)
         Me.lblTel2.Name = "lblTel2"
-        Me.lblTel2.Size = New System.Drawing.Size(96, 20)
+        Me.lblTel2.Size = New System.Drawing.Size(96, 24)
         Me.lblTel2.TabIndex = 16
         Me.lblTel2.Text = "電話2"
         '
@@ -233,9 +233,9 @@ Partial Class frmMasterUser
         'lblTel3
         '
         Me.lblTel3.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblTel3.Location = New System.Drawing.Point(8, 264)
+        Me.lblTel3.Location = New System.Drawing.Point(8, 262)
         Me.lblTel3.Name = "lblTel3"
-        Me.lblTel3.Size = New System.Drawing.Size(96, 20)
+        Me.lblTel3.Size = New System.Drawing.Size(96, 24)
         Me.lblTel3.TabIndex = 18
         Me.lblTel3.Text = "電話3"
         '
@@ -250,9 +250,9 @@ Partial Class frmMasterUser
         'lblFax1
         '
         Me.lblFax1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblFax1.Location = New System.Drawing.Point(8, 292)
+        Me.lblFax1.Location = New System.Drawing.Point(8, 290)
         Me.lblFax1.Name = "lblFax1"
-        Me.lblFax1.Size = New System.Drawing.Size(96, 20)
+        Me.lblFax1.Size = New System.Drawing.Size(96, 24)
         Me.lblFax1.TabIndex = 20
         Me.lblFax1.Text = "FAX1"
         '
@@ -267,9 +267,9 @@ Partial Class frmMasterUser
         'lblFax2
         '
         Me.lblFax2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblFax2.Location = New System.Drawing.Point(8, 320)
+        Me.lblFax2.Location = New System.Drawing.Point(8, 318)
         Me.lblFax2.Name = "lblFax2"
-        Me.lblFax2.Size = New System.Drawing.Size(96, 20)
+        Me.lblFax2.Size = New System.Drawing.Size(96, 24)
         Me.lblFax2.TabIndex = 22
         Me.lblFax2.Text = "FAX2"
         '
@@ -284,9 +284,9 @@ Partial Class frmMasterUser
         'lblFax3
         '
         Me.lblFax3.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblFax3.Location = New System.Drawing.Point(8, 348)
+        Me.lblFax3.Location = New System.Drawing.Point(8, 346)
         Me.lblFax3.Name = "lblFax3"
-        Me.lblFax3.Size = New System.Drawing.Size(96, 20)
+        Me.lblFax3.Size = New System.Drawing.Size(96, 24)
         Me.lblFax3.TabIndex = 24
         Me.lblFax3.Text = "FAX3"
         '

@@ -37,9 +37,9 @@ Partial Class frmSearchBank
         'Label1
         '
         Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label1.Location = New System.Drawing.Point(8, 12)
+        Me.Label1.Location = New System.Drawing.Point(8, 10)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(88, 20)
+        Me.Label1.Size = New System.Drawing.Size(88, 24)
         Me.Label1.Text = "銀行・支店"
         '
         'txtSearch

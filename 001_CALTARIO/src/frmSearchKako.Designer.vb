@@ -35,9 +35,9 @@ Partial Class frmSearchKako
         'lblHouseNo
         '
         Me.lblHouseNo.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblHouseNo.Location = New System.Drawing.Point(8, 12)
+        Me.lblHouseNo.Location = New System.Drawing.Point(8, 10)
         Me.lblHouseNo.Name = "lblHouseNo"
-        Me.lblHouseNo.Size = New System.Drawing.Size(88, 20)
+        Me.lblHouseNo.Size = New System.Drawing.Size(88, 24)
         Me.lblHouseNo.Text = ""
         '
         'lblFamilyName
@@ -45,7 +45,7 @@ Partial Class frmSearchKako
         Me.lblFamilyName.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
         Me.lblFamilyName.Location = New System.Drawing.Point(96, 8)
         Me.lblFamilyName.Name = "lblFamilyName"
-        Me.lblFamilyName.Size = New System.Drawing.Size(240, 23)
+        Me.lblFamilyName.Size = New System.Drawing.Size(240, 24)
         Me.lblFamilyName.TabIndex = 0
         '
         'dgvKako

@@ -44,9 +44,9 @@ Partial Class frmSearchYear
         'Label1
         '
         Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label1.Location = New System.Drawing.Point(8, 20)
+        Me.Label1.Location = New System.Drawing.Point(8, 18)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(48, 20)
+        Me.Label1.Size = New System.Drawing.Size(48, 24)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "命日"
         '
@@ -63,9 +63,9 @@ Partial Class frmSearchYear
         'Label2
         '
         Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label2.Location = New System.Drawing.Point(112, 20)
+        Me.Label2.Location = New System.Drawing.Point(112, 18)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(24, 20)
+        Me.Label2.Size = New System.Drawing.Size(24, 24)
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "年"
         '
@@ -82,9 +82,9 @@ Partial Class frmSearchYear
         'Label3
         '
         Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label3.Location = New System.Drawing.Point(168, 20)
+        Me.Label3.Location = New System.Drawing.Point(168, 18)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(24, 20)
+        Me.Label3.Size = New System.Drawing.Size(24, 24)
         Me.Label3.TabIndex = 4
         Me.Label3.Text = "月"
         '
@@ -101,18 +101,18 @@ Partial Class frmSearchYear
         'Label4
         '
         Me.Label4.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.Label4.Location = New System.Drawing.Point(224, 20)
+        Me.Label4.Location = New System.Drawing.Point(224, 18)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(24, 20)
+        Me.Label4.Size = New System.Drawing.Size(24, 24)
         Me.Label4.TabIndex = 6
         Me.Label4.Text = "日"
         '
         'lblJapanYear
         '
         Me.lblJapanYear.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.lblJapanYear.Location = New System.Drawing.Point(56, 52)
+        Me.lblJapanYear.Location = New System.Drawing.Point(56, 50)
         Me.lblJapanYear.Name = "lblJapanYear"
-        Me.lblJapanYear.Size = New System.Drawing.Size(200, 20)
+        Me.lblJapanYear.Size = New System.Drawing.Size(200, 24)
         Me.lblJapanYear.TabIndex = 7
         Me.lblJapanYear.Text = ""
         '
