@@ -560,6 +560,7 @@ Module modSystem
 		'環境設定ファイル～	DRO, DB Plus ,LIFEPOST,FTP ,通信方法, PowerPointファイルオープン
 
         Call CreatingXML.CreateAIniFile_XML() 'INIFileReadで環境設定ファイルcaltario.iniをロードした後CreateAIniFile_XMLを実行する
+        splash.Close()
 
 		Dim Cmd() As String
 		Cmd = System.Environment.GetCommandLineArgs()
