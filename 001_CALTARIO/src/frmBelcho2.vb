@@ -68,6 +68,7 @@ Public Class frmBelcho2
     End Function
 
     Private Sub ShowEdit(ByVal frm As Form)
+        If frm Is Nothing Then Exit Sub
         frm.ShowDialog(Me)
         frm.Dispose()
         FormInitDataSet()
@@ -77,36 +78,37 @@ Public Class frmBelcho2
         FormName = "frmBelcho2"
         FormName2 = "frmBelcho2"
         KB = True
-        ShowEdit(New frmBelcho3)
+        ShowEdit(mainmenu.NewScreen("frmBelcho3"))
     End Sub
 
     Private Sub btnOldNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOldNew.Click
-        If SetEditMode(dgOld, False) Then ShowEdit(New frmOldEdit)
+        If SetEditMode(dgOld, False) Then ShowEdit(mainmenu.NewScreen("frmOldEdit"))
     End Sub
 
     Private Sub btnOldEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOldEdit.Click, dgOld.DoubleClick
-        If SetEditMode(dgOld, True) Then ShowEdit(New frmOldEdit)
+        If SetEditMode(dgOld, True) Then ShowEdit(mainmenu.NewScreen("frmOldEdit"))
     End Sub
 
     Private Sub btnGenzaiNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenzaiNew.Click
-        If SetEditMode(dgGenzai, False) Then ShowEdit(New frmGenzaiEdit)
+        If SetEditMode(dgGenzai, False) Then ShowEdit(mainmenu.NewScreen("frmGenzaiEdit"))
     End Sub
 
     Private Sub btnGenzaiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenzaiEdit.Click, dgGenzai.DoubleClick
-        If SetEditMode(dgGenzai, True) Then ShowEdit(New frmGenzaiEdit)
+        If SetEditMode(dgGenzai, True) Then ShowEdit(mainmenu.NewScreen("frmGenzaiEdit"))
     End Sub
 
     Private Sub btnGakkiNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGakkiNew.Click
         SetEditMode(dgGakki, False)
-        Dim frm As New frmGakkiEdit
+        Dim frm As Form = mainmenu.NewScreen("frmGakkiEdit")
+        If frm Is Nothing Then Exit Sub
         ' frmGakkiEdit keeps the household head set here when FormName is frmBelcho2.
-        frm.txtHouseNo.Text = ID.ToString
-        frm.txtSetainushi.Text = lblSetainushi.Text
+        frm.Controls.Find("txtHouseNo", True)(0).Text = ID.ToString
+        frm.Controls.Find("txtSetainushi", True)(0).Text = lblSetainushi.Text
         ShowEdit(frm)
     End Sub
 
     Private Sub btnGakkiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGakkiEdit.Click, dgGakki.DoubleClick
-        If SetEditMode(dgGakki, True) Then ShowEdit(New frmGakkiEdit)
+        If SetEditMode(dgGakki, True) Then ShowEdit(mainmenu.NewScreen("frmGakkiEdit"))
     End Sub
 
     Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click

@@ -168,10 +168,10 @@ Public Class frmMeisaiInput
         FormName2 = "frmMeisaiInput"
         MKamokuKB = Not cmbKamoku.SelectedValue Is Nothing
         MKamokuID = IIf(MKamokuKB, cmbKamoku.SelectedValue, 0)
-        With New frmKamokuSettingEdit
-            .ShowDialog(Me)
-            .Dispose()
-        End With
+        Dim frm As Form = mainmenu.NewScreen("frmKamokuSettingEdit")
+        If frm Is Nothing Then Exit Sub
+        frm.ShowDialog(Me)
+        frm.Dispose()
         FormInitKamoku()
     End Sub
 

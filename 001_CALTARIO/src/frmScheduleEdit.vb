@@ -87,10 +87,10 @@ Public Class frmScheduleEdit
 
     Private Sub btnTravel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTravel.Click
         KB = False
-        With New frmScheduleTravelEdit
-            .ShowDialog(Me)
-            .Dispose()
-        End With
+        Dim frm As Form = mainmenu.NewScreen("frmScheduleTravelEdit")
+        If frm Is Nothing Then Exit Sub
+        frm.ShowDialog(Me)
+        frm.Dispose()
         FormInitDataSet()
     End Sub
 

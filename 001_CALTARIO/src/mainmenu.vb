@@ -83,11 +83,20 @@ Public Class mainmenu
         Next
     End Sub
 
+    ''' <summary>A new instance of the screen named (CALTARIO's, or VariableList.X), or Nothing when this build lacks it.</summary>
+    Friend Shared Function NewScreen(ByVal Screen As String) As Object
+        Dim frmType As Type = Type.GetType(IIf(Screen.StartsWith("VariableList."), Screen & ", VariableList", "CALTARIO." & Screen))
+        If frmType Is Nothing Then
+            MessageBox.Show(Screen & " はこの版にありません。", "CALTARIO", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return Nothing
+        End If
+        Return Activator.CreateInstance(frmType)
+    End Function
+
     ''' <summary>Opens the screen of one entry, setting what its code reads.</summary>
     Friend Function OpenScreen(ByVal Entry As String, Optional ByVal Modal As Boolean = True) As Form
         Dim Part() As String = (Entry & "|||").Split("|"c)
         Dim Screen As String = Part(2)
-        Dim frmType As Type
         Dim frm As Object
 
         Clear_Variable.ClearScreenTransitionVariable()
@@ -104,12 +113,8 @@ Public Class mainmenu
         PrintfromFG = Part(3)
         PrintfromFormName = IIf(Screen = "frmPrintFile", Part(3), Part(4))
 
-        frmType = Type.GetType(IIf(Screen.StartsWith("VariableList."), Screen & ", VariableList", "CALTARIO." & Screen))
-        If frmType Is Nothing Then
-            MessageBox.Show(Screen & " はこの版にありません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Return Nothing
-        End If
-        frm = Activator.CreateInstance(frmType)
+        frm = NewScreen(Screen)
+        If frm Is Nothing Then Return Nothing
         Select Case Screen
             Case "clsDatabase_Utility"
                 frm.MDB_Optimisation()
