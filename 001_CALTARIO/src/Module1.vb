@@ -299,4 +299,21 @@ Partial Module Module1
     Public NDay1, NDay3, NDay7, NDay13, NDay17, NDay23, NDay25, NDay27, NDay33, NDay37, NDay43, NDay47, NDay50, NDay70 As String
     Public NYear1, NYear3, NYear7, NYear13, NYear17, NYear23, NYear25, NYear27, NYear33, NYear37, NYear43, NYear47, NYear50, NYear70 As String
 
+    '■オリジナル伝票の設定（caltario.ini の KaikeiN… キー）
+    ''' <summary>
+    ''' The N of the KaikeiN… keys for the installed edition, as frmItemSetting.FormInitDataSet reads them: 1-3 as
+    ''' they are, 8-14 give 4-10, 16-25 give 11-20; 0 for an edition with no original slip.
+    ''' </summary>
+    Public Function KaikeiIniNo() As Integer
+        Select Case SARASoftName
+            Case 1 To 3
+                Return SARASoftName
+            Case 8 To 14
+                Return SARASoftName - 4
+            Case 16 To 25
+                Return SARASoftName - 5
+            Case Else
+                Return 0
+        End Select
+    End Function
 End Module

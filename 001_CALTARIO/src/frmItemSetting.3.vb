@@ -60,18 +60,7 @@ Partial Public Class frmItemSetting
     'FormInitDataSet が読むのと同じキー（KaikeiN…）に書く。失敗したら True を返し画面を閉じない。
     Private Function RegisterInitialValues() As Boolean
         Dim strIniFileName As String = SaraPath & "\caltario.ini"
-        Dim intKaikei As Integer
-
-        Select Case SARASoftName
-            Case 1 To 3
-                intKaikei = SARASoftName
-            Case 8 To 14
-                intKaikei = SARASoftName - 4
-            Case 16 To 25
-                intKaikei = SARASoftName - 5
-            Case Else
-                intKaikei = 0
-        End Select
+        Dim intKaikei As Integer = KaikeiIniNo()
 
         Try
             If intKaikei <> 0 Then
