@@ -125,6 +125,17 @@ Partial Public Class frmOldEdit
     Private Sub FormInit_IndexSetting()
         '検索番号と記録
 
+        ' The control arrays are made here, before they are filled: ten Chuuin rows and 27
+        ' anniversary rows.
+        lblChuuinName = New Label(9) {}
+        txtUseDay = New System.Windows.Forms.TextBox(9) {}
+        txtUseWeek = New System.Windows.Forms.TextBox(9) {}
+        ckScheduleKB = New System.Windows.Forms.CheckBox(9) {}
+        lblChuuinYear = New System.Windows.Forms.Label(9) {}
+        boolUseChuuin = New Boolean(9) {}
+        txtScheduleDay = New System.Windows.Forms.TextBox(9) {}
+        lblNenkiYear = New Label(26) {}
+        txtNenkiYear = New TextBox(26) {}
         lblChuuinName(0) = lblDayName1
         lblChuuinName(1) = lblDayName2
         lblChuuinName(2) = lblDayName3
