@@ -446,9 +446,3 @@ CREATE TABLE MasterPost (
   ID INTEGER,
   Name TEXT(50) COLLATE NOCASE
 );
-CREATE TABLE MasterEidaiType (
-  ID INTEGER,
-  Name TEXT(50) COLLATE NOCASE,
-  SpringDate DATETIME,
-  AutumnDate DATETIME
-);
