@@ -1,5 +1,5 @@
-' Stands in for the maker's postal-code dictionary assembly (PostalcodeDictionary: modData and
-' frmPostalCodeSearch), written from its callers in frmGenzaiEdit, frmBelcho3.3 and clsPostalcode.
+' Stands in for the maker's postal-code dictionary assembly (PostalcodeDictionary.frmPostalCodeSearch;
+' its modData is in modData.vb), written from its callers in frmGenzaiEdit, frmBelcho3.3 and clsPostalcode.
 ' The caller puts the postal code (cmdPostalCode) or the address (cmdAddress) into modData and shows
 ' frmPostalCodeSearch, which looks it up in the table PostalCode (PostalCode, Address) of
 ' C:\CALTARIO\PostalcodeDictionary.mdb (a SQLite file, schema in 001_CALTARIO/db) through
@@ -9,13 +9,6 @@
 Imports Mono.Data.Sqlite
 
 Namespace PostalcodeDictionary
-
-    Public Module modData
-        Public cmdPostalCode As String
-        Public cmdAddress As String
-        Public PostalCodeAcquisition As String
-        Public AddressAcquisition As String
-    End Module
 
     Public Class frmPostalCodeSearch
         Inherits System.Windows.Forms.Form
