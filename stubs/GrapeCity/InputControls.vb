@@ -58,8 +58,10 @@ Namespace GrapeCity.Win.Input
             Set(ByVal v As Object)
                 If v Is Nothing OrElse IsDBNull(v) Then
                     m_value = Nothing
+                ElseIf TypeOf v Is String Then
+                    m_value = ParseNumber(CStr(v))
                 Else
-                    m_value = ParseNumber(v.ToString())
+                    m_value = Convert.ToDecimal(v)
                 End If
                 ShowValue()
             End Set
