@@ -97,7 +97,8 @@ Public Class mainmenu
     Friend Function OpenScreen(ByVal Entry As String, Optional ByVal Modal As Boolean = True) As Form
         Dim Part() As String = (Entry & "|||").Split("|"c)
         Dim Screen As String = Part(2)
-        Dim frm As Object
+        Dim Obj As Object
+        Dim frm As Form
 
         Clear_Variable.ClearScreenTransitionVariable()
         ' The accounting screens and contexts work on the chosen cash book.
@@ -113,11 +114,12 @@ Public Class mainmenu
         PrintfromFG = Part(3)
         PrintfromFormName = IIf(Screen = "frmPrintFile", Part(3), Part(4))
 
-        frm = NewScreen(Screen)
-        If frm Is Nothing Then Return Nothing
+        Obj = NewScreen(Screen)
+        If Obj Is Nothing Then Return Nothing
+        frm = Obj
         Select Case Screen
             Case "clsDatabase_Utility"
-                frm.MDB_Optimisation()
+                Obj.MDB_Optimisation()
                 frm.Dispose()
                 Return Nothing
             Case "frmCSV"
