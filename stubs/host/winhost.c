@@ -80,7 +80,7 @@ static const char *map(const char *p, char *out)
     int missing = 0;
     while (*r) {
         size_t k = strcspn(r, "\\/");
-        if (k == 0 || (k == 1 && r[0] == '.')) { r += k ? 1 : 1; continue; }
+        if (k == 0 || (k == 1 && r[0] == '.')) { r++; continue; }
         if (k == 2 && r[0] == '.' && r[1] == '.') {
             while (n > top && out[n - 1] != '/') n--;
             if (n > top) n--;
@@ -106,8 +106,6 @@ static const char *map(const char *p, char *out)
     }
     return out;
 }
-
-const char *winhost_map(const char *p, char *out) { return map(p, out); }
 
 #define P1(ret, name, params, args) \
     ret name params { REAL(name); char b[PATH_MAX]; path = map(path, b); return real args; }
@@ -503,7 +501,7 @@ int Unlha(void *hwnd, const char *cmdline, char *out, int size)
             } else argv[na++] = (char *)rel;
             argv[na] = NULL;
             rc = na == 3 ? 2 : jlha(cwd, argv, log, sizeof log, &len);
-            if (!rc && strstr(log, "Cannot access")) rc = 2;
+            if (!rc && (strstr(log, "Cannot access") || strstr(log, "Exception") || access(arc, F_OK))) rc = 2;
         }
         if (!had) unlink(bak);
     } else if (cmd == 'x' || cmd == 'e' || cmd == 'l' || cmd == 'v' || cmd == 't') {
