@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Builds the program's databases from the schema files beside this script, as the installer leaves
 # them in C:\CALTARIO\SaraBackUpData: build.sh <folder> writes <folder>/<name>.mdb (SQLite files,
-# opened through stubs/OleDb) for each <name>.sql, and SaraKeiriA … SaraKeiriS from SaraKeiri.sql.
+# opened through stubs/OleDb) for each <name>.sql, and SaraKeiriA … SaraKeiriS from SaraKeiri.sql; and
+# sarajiinlist.xml, the temple list MDBcheck also copies (no code here reads it: an empty list).
 # Needs Debian's sqlite3.
 set -eu
 out=${1:?usage: build.sh <folder>}
@@ -15,3 +16,4 @@ done
 for x in A B C D E F G H I J K L M N O P Q R S; do
   cp "$out/SaraKeiri.mdb" "$out/SaraKeiri$x.mdb"
 done
+cp "$here/sarajiinlist.xml" "$out/"
