@@ -3,26 +3,35 @@
 Imports System.Windows.Forms
 
 Public Class OleDbJobsTests
+    Implements IDisposable
 
     Private Shared ReadOnly Program As Reflection.Assembly = GetType(CALTARIO.CommandDataSet).Assembly
-    Private ReadOnly Data As String = BuildDatabases()
+    Private Const Ini As String = "C:\CALTARIO\caltario.ini"
+    Private ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "caltario-db-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly OldIni As String = If(File.Exists(Ini), File.ReadAllText(Ini), Nothing)
 
     ''' <summary>Builds the shipped databases into a new folder for each test and points caltario.ini at them.</summary>
-    Private Shared Function BuildDatabases() As String
+    Public Sub New()
         Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-        Dim dir = Path.Combine(Path.GetTempPath(), "caltario-db-" & Guid.NewGuid().ToString("N"))
-        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", """" & top & "/001_CALTARIO/db/build.sh"" """ & dir & """") With {.UseShellExecute = False})
+        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", """" & top & "/001_CALTARIO/db/build.sh"" """ & Data & """") With {.UseShellExecute = False})
             p.WaitForExit()
             If p.ExitCode <> 0 Then Throw New InvalidOperationException("build.sh failed")
         End Using
         Directory.CreateDirectory("C:\CALTARIO")
-        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf &
-            "SaraFileName=" & dir & "/CALTARIO.mdb" & vbCrLf & "GenzaiFileName=" & dir & "/Genzai2004.mdb" & vbCrLf &
-            "SqldataFileName=" & dir & "/Sqldata.mdb" & vbCrLf & "KeiriAFileName=" & dir & "/SaraKeiriA.mdb" & vbCrLf &
-            "IEFileName=" & dir & "/IE.mdb" & vbCrLf & "MasterYearAnniversary=" & dir & "/MasterYearAnniversary.mdb" & vbCrLf)
+        File.WriteAllText(Ini, "[Startup]" & vbCrLf &
+            "SaraFileName=" & Data & "/CALTARIO.mdb" & vbCrLf & "GenzaiFileName=" & Data & "/Genzai2004.mdb" & vbCrLf &
+            "SqldataFileName=" & Data & "/Sqldata.mdb" & vbCrLf & "KeiriAFileName=" & Data & "/SaraKeiriA.mdb" & vbCrLf &
+            "IEFileName=" & Data & "/IE.mdb" & vbCrLf & "MasterYearAnniversary=" & Data & "/MasterYearAnniversary.mdb" & vbCrLf)
         Module1("SARASoftName", 0)
-        Return dir
-    End Function
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If OldIni Is Nothing Then File.Delete(Ini) Else File.WriteAllText(Ini, OldIni)
+        Directory.Delete(Data, True)
+        Module1("SARASoftName", 0)
+        Module1("objOleDbconnection", Nothing)
+        Module1("KOleDbconnection", Nothing)
+    End Sub
 
     ''' <summary>Sets a field of CALTARIO's Module1 (the program's shared connections and edition).</summary>
     Private Shared Sub Module1(field As String, value As Object)
