@@ -27,6 +27,7 @@ Public Class HostJobsTests
             CType(frm.Controls.Find("btnRegist", True)(0), Button).PerformClick()
         End Using
         Assert.Equal(slip, VariableList.InitialValues.IniSara_InitialValues("FilePathReceivingSlip"))
+        Assert.Equal(slip, CALTARIO.InitialValues.IniSettingFile_InitialValues("String", "FilePathReceivingSlip", ""))
         ' A key the file lacks gives the reader's default.
         Assert.Equal("墓地管理費", VariableList.InitialValues.IniSara_InitialValues("BelBochikanri"))
         Using again As New VariableList.frmSlipDesignSetup()
@@ -49,6 +50,20 @@ Public Class HostJobsTests
             Threading.Thread.Sleep(50)
         Next
         Assert.Contains("/PDF/KeiriSaraKansu.pdf", File.ReadAllText(log))
+    End Sub
+
+    <Fact>
+    Public Sub BackupArchiveWrittenThroughUnlhaIsUnpackedByTheRestore()
+        Directory.CreateDirectory("C:\CALTARIO")
+        Dim name = "Save" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        File.WriteAllText("C:\CALTARIO\" & name & ".mdb", "台帳")
+        Dim arc = "C:\CALTARIO\" & name & ".lzh"
+        Assert.Equal(0L, CALTARIO.SaraSave.Unlha(0, "a " & arc & " c:\caltario\" & name.ToUpper() & ".MDB", Nothing, 5000))
+        CALTARIO.frmFukugen.LhaExtractArchive(arc, "C:\CALTARIO\" & name)
+        Assert.Equal("台帳", File.ReadAllText("c:\caltario\" & name & "\" & name & ".mdb"))
+        ' A file that is no archive is refused.
+        Dim ex = Assert.Throws(Of ApplicationException)(Sub() CALTARIO.frmFukugen.LhaExtractArchive("C:\CALTARIO\" & name & ".mdb", "C:\CALTARIO\" & name))
+        Assert.Equal("対応書庫ではありません", ex.Message)
     End Sub
 
 End Class

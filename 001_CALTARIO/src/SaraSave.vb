@@ -48,7 +48,7 @@ Public Class SaraSave
     End Sub
 
     Declare Function Unlha Lib "unlha32" (ByVal hWindows As Long, _
-    ByVal CmdLine As String, ByVal Console As String, ByVal size As Long) As Long
+    <MarshalAs(UnmanagedType.LPStr)> ByVal CmdLine As String, <MarshalAs(UnmanagedType.LPStr)> ByVal Console As String, ByVal size As Long) As Long
 
     Private Shared Function LenB(ByVal str As String) As Integer
 

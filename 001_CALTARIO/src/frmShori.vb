@@ -9,7 +9,7 @@ Public Class frmShori
 
     '↓Unlha32.DLL
     '   Unlha32.DLLの３つの関数のうちの使える関数 Unlha!!
-    Public Declare Function Unlha Lib "unlha32" Alias "Unlha" (ByVal hWindows As Long, ByVal CmdLine As String, ByVal Console As String, ByVal Size As Long) As Long
+    Public Declare Function Unlha Lib "unlha32" Alias "Unlha" (ByVal hWindows As Long, <MarshalAs(UnmanagedType.LPStr)> ByVal CmdLine As String, <MarshalAs(UnmanagedType.LPStr)> ByVal Console As String, ByVal Size As Long) As Long
     ''' <summary>
     ''' This is the byte length in code page 932 (Shift_JIS): "あa" gives 3, two bytes for the kana
     ''' and one for the ASCII letter.
