@@ -25,7 +25,8 @@ dotnet build "$top/001_CALTARIO/src/CALTARIO.vbproj" -nologo -v:q -clp:ErrorsOnl
 exe="$top/001_CALTARIO/src/bin/Debug/net48/CALTARIO.exe"
 [ -f "$exe" ] || { echo "CALTARIO.exe is not built yet (CALTARIO still builds as a library)" >&2; exit 1; }
 cd "$data"
-cmd=("${winhost_env[@]}" LANG="${LANG:-ja_JP.UTF-8}" mono "$exe" "$@")
+# One culture always, the one the program was written for: the trial end date it stores is read back in it.
+cmd=("${winhost_env[@]}" LANG=ja_JP.UTF-8 LC_ALL=ja_JP.UTF-8 mono "$exe" "$@")
 if [ -z "${DISPLAY:-}" ]; then
   exec xvfb-run -a -s "-screen 0 1280x1024x24" "${cmd[@]}"
 fi
