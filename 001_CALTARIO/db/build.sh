@@ -15,3 +15,5 @@ done
 for x in A B C D E F G H I J K L M N O P Q R S; do
   cp "$out/SaraKeiri.mdb" "$out/SaraKeiri$x.mdb"
 done
+# The temple list MDBcheck also copies from there (nothing reads it; it ships empty).
+cp "$here/sarajiinlist.xml" "$out/sarajiinlist.xml"
