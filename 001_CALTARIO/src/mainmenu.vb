@@ -74,7 +74,11 @@ Public Class mainmenu
     End Sub
 
     Private Sub MenuEntry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        OpenScreen(CStr(CType(sender, MenuItem).Tag))
+        Try
+            OpenScreen(CStr(CType(sender, MenuItem).Tag))
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, CType(sender, MenuItem).Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub SetLabel(ByVal frm As Form, ByVal Name As String, ByVal Value As String)
