@@ -11,6 +11,14 @@ Namespace GrapeCity.Win.Input
 
     Public Class Number
         Inherits System.Windows.Forms.TextBox
+        Implements System.ComponentModel.ISupportInitialize
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+
 
         Private m_value As Decimal?
         Private m_setting As Boolean
@@ -114,6 +122,14 @@ Namespace GrapeCity.Win.Input
 
     Public Class [Date]
         Inherits System.Windows.Forms.TextBox
+        Implements System.ComponentModel.ISupportInitialize
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+
 
         Private m_value As DateTimeEx
         Private m_setting As Boolean
