@@ -1,5 +1,6 @@
-' The start of the program: the start-up password dialog that CheckRegist opens, and the one-household
-' screen that Sub Main opens for a house number, through the program's own code.
+' The start of the program and the screens it opens that no other file defines: the start-up password
+' dialog that CheckRegist opens, the one-household screen that Sub Main opens for a house number, and the
+' cash book's entry and deposit dialogs, through the program's own code.
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 
@@ -32,15 +33,11 @@ Public Class StartJobsTests
 
     <Fact>
     Public Sub AHouseNumberShowsThatHouseholdWithItsDeceasedLivingMembersAndVisits()
-        Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-        Dim dir = Path.Combine(Path.GetTempPath(), "caltario-db-" & Guid.NewGuid().ToString("N"))
-        Run("bash", """" & top & "/001_CALTARIO/db/build.sh"" """ & dir & """")
-        Directory.CreateDirectory("C:\CALTARIO")
-        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=" & dir & "/CALTARIO.mdb" & vbCrLf & "GenzaiFileName=" & dir & "/Genzai2004.mdb" & vbCrLf)
+        Dim dir = Databases()
         Run("sqlite3", """" & dir & "/CALTARIO.mdb"" ""INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (12, '山田', '太郎'); " &
             "INSERT INTO Old (ID, HouseNo, BuddhistName) VALUES (1, 12, '釈浄信'), (2, 13, '釈妙華'); INSERT INTO GakkiMeisai (HouseNo, Tantou) VALUES (12, '住職');""")
         Run("sqlite3", """" & dir & "/Genzai2004.mdb"" ""INSERT INTO Genzai (ID, HouseNo, FamilyName, Name) VALUES (1, 12, '山田', '花子'), (2, 14, '佐藤', '一郎');""")
-        Program.GetType("CALTARIO.Module1").GetField("ID").SetValue(Nothing, 12L)
+        Module1("ID", 12L)
 
         Using household As New CALTARIO.frmBelcho2
             household.Show()
@@ -52,12 +49,86 @@ Public Class StartJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ANewCashBookLineIsSavedForTheBooksAccount()
+        Dim dir = Databases()
+        Run("sqlite3", """" & dir & "/SaraKeiriA.mdb"" ""INSERT INTO MasterKoumoku (ID, ShuushiKB, DkamokuNo, CkamokuNo, SkamokuNo, DkamokuName, CkamokuName, SkamokuName) VALUES (3, 1, 1, 1, 1, '収入', '寺院収入', 'お布施');""")
+        CashBookA(dir)
+        Module1("KB", False)
+        Using book = CashBook(), line As New CALTARIO.frmMeisaiInput
+            line.Show(book)
+            Ctl(line, "txtMeisaiDate").Text = "2026/04/08"
+            Ctl(line, "numKingaku").Text = "5000"
+            CType(Ctl(line, "btnRegister"), Button).PerformClick()
+        End Using
+        Assert.Equal("1|5000|0|お布施|3|現金", Query(dir & "/SaraKeiriA.mdb", "SELECT ID, Shuunyuukingaku, Shishutukingaku, SkoumokuName, KamokuID, Kouza FROM Meisai"))
+    End Sub
+
+    <Fact>
+    Public Sub ADepositMovesTheAmountFromTheBooksAccountIntoTheBank()
+        Dim dir = Databases()
+        Run("sqlite3", """" & dir & "/SaraKeiriA.mdb"" ""INSERT INTO MasterKouza (ID, Ryakushou) VALUES (2, '銀行');""")
+        CashBookA(dir)
+        Using book = CashBook(), deposit As New CALTARIO.frmGinkouEdit
+            Ctl(deposit, "lblAddKB").Text = "False"
+            Ctl(deposit, "lblKB").Text = "預金"
+            Ctl(deposit, "txtMeisaiDate").Text = "2026/04/08"
+            deposit.Show(book)
+            CType(Ctl(deposit, "cmbKouza"), ComboBox).SelectedValue = 2
+            Ctl(deposit, "numKingaku").Text = "30000"
+            CType(Ctl(deposit, "btnRegister"), Button).PerformClick()
+        End Using
+        Assert.Equal("1|1|0|30000|99|1" & vbLf & "2|2|30000|0|88|1", Query(dir & "/SaraKeiriA.mdb", "SELECT ID, KouzaID, Shuunyuukingaku, Shishutukingaku, SkamokuNo, YSID FROM Meisai ORDER BY ID"))
+    End Sub
+
+    ''' <summary>Builds the shipped databases into a new folder and points caltario.ini at them.</summary>
+    Private Shared Function Databases() As String
+        Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        Dim dir = Path.Combine(Path.GetTempPath(), "caltario-db-" & Guid.NewGuid().ToString("N"))
+        Run("bash", """" & top & "/001_CALTARIO/db/build.sh"" """ & dir & """")
+        Directory.CreateDirectory("C:\CALTARIO")
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=" & dir & "/CALTARIO.mdb" & vbCrLf &
+            "GenzaiFileName=" & dir & "/Genzai2004.mdb" & vbCrLf & "KeiriAFileName=" & dir & "/SaraKeiriA.mdb" & vbCrLf)
+        Return dir
+    End Function
+
+    ''' <summary>Cash book A chosen, as the main menu chooses it through clsCashbookDatabaseInformation.</summary>
+    Private Shared Sub CashBookA(dir As String)
+        Module1("KOleDbCon", dir & "/SaraKeiriA.mdb")
+        Module1("SARASoftName", 2)
+    End Sub
+
+    ''' <summary>The cash book screen's account list, as frmKeiri holds it, showing account 1 (現金).</summary>
+    Private Shared Function CashBook() As Form
+        Dim book As New Form
+        Dim accounts As New DataTable
+        accounts.Columns.Add("ID", GetType(Integer))
+        accounts.Columns.Add("Ryakushou", GetType(String))
+        accounts.Rows.Add(1, "現金")
+        book.Controls.Add(New ComboBox With {.Name = "lstKouza", .DisplayMember = "Ryakushou", .ValueMember = "ID", .DataSource = accounts})
+        book.Show()
+        Return book
+    End Function
+
+    Private Shared Sub Module1(field As String, value As Object)
+        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
+    End Sub
+
     Private Shared Function Ctl(form As Form, name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function
 
     Private Shared Function Rows(form As Form, grid As String) As IEnumerable(Of DataRow)
         Return CType(CType(Ctl(form, grid), DataGridView).DataSource, DataTable).Rows.Cast(Of DataRow)()
+    End Function
+
+    Private Shared Function Query(db As String, sql As String) As String
+        Dim info As New Diagnostics.ProcessStartInfo("sqlite3", """" & db & """ """ & sql & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Diagnostics.Process.Start(info)
+            Dim text = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text.Trim()
+        End Using
     End Function
 
     Private Shared Sub Run(file As String, args As String)
