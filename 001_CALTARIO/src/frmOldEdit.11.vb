@@ -24,7 +24,7 @@ Partial Public Class frmOldEdit
     End Sub
 
     '早見表の印刷
-    Private Sub btnPrintNenki_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintNenki_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintNenki.Click
 
         PrintNenki()
 
@@ -32,7 +32,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub btnTanzaku_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnTanzaku_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTanzaku.Click
         ' Tablet printing needs the era year, month and day of death.
         If txtJapanYear.Text = "" Or txtMonth.Text = "" Or txtDay.Text = "" Then
             MessageBox.Show("中陰表印刷には命日の入力が必要です。", "未入力です。", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -106,7 +106,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub btnSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSchedule.Click
         Dim SchDay(26) As String, intLastDay As Integer
         Dim dtToday As Date
         Dim Syokan As Integer, Month As Integer, Seireki As Integer
@@ -321,13 +321,13 @@ Partial Public Class frmOldEdit
     ''' <summary>
     ''' Mode 0 selects counted age (数え).
     ''' </summary>
-    Private Sub btnKazoe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnKazoe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnKazoe.Click
         txtBDay_TextChanged(0)
     End Sub
     ''' <summary>
     ''' Mode 1 selects full age (満).
     ''' </summary>
-    Private Sub btnMan_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnMan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMan.Click
         txtBDay_TextChanged(1)
     End Sub
     '生年月日が入力されたら表示する
@@ -523,7 +523,7 @@ Partial Public Class frmOldEdit
             MessageBox.Show(ex.Message, "年齢計算", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
-    Private Sub TabControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
         Select Case VB.Left(TabControl1.SelectedTab.Text, 3)
             Case "中陰表"
                 btnTaiya.Focus()

@@ -6,7 +6,7 @@ Partial Public Class frmOldEdit
 
     Private Shared FormLoad As Boolean 'フォームロードフラグ
 
-    Private Sub txtSeireki_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSeireki_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSeireki.TextChanged
         ' Not binds tighter than And, so this exits only when the form is not loaded and
         ' dethdateloadfg is set.
         If Not FormLoad And dethdateloadfg Then Exit Sub
@@ -24,7 +24,7 @@ Partial Public Class frmOldEdit
         End If
     End Sub
 
-    Private Sub txtMonth_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMonth_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMonth.TextChanged
         If Not FormLoad And dethdateloadfg Then Exit Sub
         If txtSeireki.Text <> "" Then
             AnniversaryOfTheDeathOfTheCalculation()
@@ -38,7 +38,7 @@ Partial Public Class frmOldEdit
         End If
     End Sub
 
-    Private Sub txtDay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDay.TextChanged
         If Not FormLoad And dethdateloadfg Then Exit Sub
         If txtSeireki.Text <> "" Then
             AnniversaryOfTheDeathOfTheCalculation()
@@ -52,7 +52,7 @@ Partial Public Class frmOldEdit
         End If
     End Sub
 
-    Private Sub chklstSex_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs)
+    Private Sub chklstSex_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles chklstSex.ItemCheck
         ' ItemCheck fires before the state changes, so CurrentValue is the old state; checking one
         ' item unchecks every other, keeping at most one sex selected.
         If e.CurrentValue = CheckState.Unchecked Then
@@ -67,7 +67,7 @@ Partial Public Class frmOldEdit
         End If
     End Sub
 
-    Private Sub txtFamilyName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtFamilyName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFamilyName.Validating
         If Not FormLoad Then Exit Sub
         Dim CultName As String
         ' An empty or "0" household number means no household is linked and the name may be typed
@@ -83,7 +83,7 @@ Partial Public Class frmOldEdit
         End Select
     End Sub
 
-    Private Sub btnRegist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRegist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegist.Click
         Dim FormName2 As String
         ' Yes saves, No closes without saving and Cancel stays on the form.
         Select Case MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
@@ -124,7 +124,7 @@ Partial Public Class frmOldEdit
         Me.Close()
     End Sub
 
-    Private Sub btnNextRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNextRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextRegister.Click
         Dim FormName2 As String
 
         Select Case MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
@@ -193,14 +193,14 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
 
         EditLineFlg = True
 
         Me.Close()
     End Sub
 
-    Private Sub frmOldEdit_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmOldEdit_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         'V2.1.0.1追加　ここから─────
         '2003/02/07()
         If txtSeireki.Text <> "" And txtMonth.Text <> "" And txtDay.Text <> "" Then
@@ -213,7 +213,7 @@ Partial Public Class frmOldEdit
         'V2.1.0.1追加　ここまで─────
     End Sub
 
-    Private Sub frmOldEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmOldEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim i As Integer
         Dim ues As Exception
         Dim FormName2 As String
@@ -280,7 +280,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click
         ' CameraNo picks which picture slot the map form handles for this household.
         FormName4 = "Kako"
         CameraNo = "1"
@@ -293,7 +293,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
         FormName4 = "Kako"
         CameraNo = "2"
         PicId = txtHouseNo.Text

@@ -157,6 +157,74 @@ Partial Public Class frmOldEdit
     End Sub
 #End Region
 
+#Region "現在帳からの死亡処理"
+    ''' <summary>
+    ''' A new death record made from a living member (Genzai): the fields are cleared, then the
+    ''' member's house, names, relation, sex, district and birth date are taken from the Genzai row
+    ''' (SearchMstNo when opened from frmBelcho2Genzai, ID otherwise). lblGenzaiID keeps the row and
+    ''' DeathTreatmentFg is raised, so that registering deletes the member from Genzai
+    ''' (InitDeleteGenzaiData). With no such row the screen stays a blank new record.
+    ''' </summary>
+    Private Sub FormInitGenzai()
+        Dim da As OleDbDataAdapter = Nothing
+        Dim ds As New DataSet()
+
+        FormInit()
+        Try
+            If Module1.GOleDbconnection Is Nothing OrElse Module1.GOleDbconnection.DataSource = "" Then
+                SetOleDbconnection.ConnectionText("Genzai")
+            End If
+            da = New OleDbDataAdapter("SELECT * FROM Genzai WHERE ID=?", GOleDbconnection)
+            da.SelectCommand.Parameters.AddWithValue("@ID", IIf(FormName2 = "frmBelcho2Genzai", SearchMstNo, ID))
+            da.Fill(ds, "Genzai")
+            If ds.Tables("Genzai").DefaultView.Count <> 0 Then
+                With ds.Tables("Genzai").DefaultView(0)
+                    lblGenzaiID.Text = .Item("ID").ToString
+                    txtHouseNo.Text = IIf(.Item("HouseNo").ToString = "0", "", .Item("HouseNo").ToString).ToString
+                    txtFamilyName.Text = .Item("Setainushi").ToString
+                    lblFamilyName.Text = .Item("FamilyName").ToString
+                    txtBelieverName.Text = Trim(.Item("FamilyName").ToString & "　" & .Item("Name").ToString)
+                    txtBelieverNameKana.Text = Trim(.Item("FamilyNameKana").ToString & "　" & .Item("NameKana").ToString)
+                    txtZokugara.Text = .Item("Zokugara").ToString
+                    txtSectionCD.Text = IIf(.Item("SectionCD").ToString = "0", "", .Item("SectionCD").ToString).ToString
+                    txtSectionName.Text = .Item("SectionName").ToString
+                    txtSectionNameOld.Text = .Item("SectionName").ToString
+                    Select Case .Item("Seibetsu").ToString
+                        Case "男"
+                            chklstSex.SetItemChecked(0, True)
+                        Case "女"
+                            chklstSex.SetItemChecked(1, True)
+                    End Select
+                    Try
+                        cmbJapanYear.SelectedItem = Trim(.Item("Wareki").ToString)
+                    Catch ex As Exception
+                    End Try
+                    txtBYear.Text = IIf(.Item("JapanYear").ToString = "0", "", .Item("JapanYear").ToString).ToString
+                    txtBMonth.Text = IIf(.Item("BirthTuki").ToString = "0", "", .Item("BirthTuki").ToString).ToString
+                    txtBDay.Text = IIf(.Item("BirthHi").ToString = "0", "", .Item("BirthHi").ToString).ToString
+                    lblBYear.Text = IIf(.Item("BirthNen").ToString = "0", "", .Item("BirthNen").ToString).ToString
+                End With
+                DeathTreatmentFg = True
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            If Not GOleDbconnection Is Nothing Then GOleDbconnection.Close()
+            If Not da Is Nothing Then da.Dispose()
+            ds.Dispose()
+        End Try
+        FormInitPicData()
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Hands the saved record back to the anniversary list (frmNenki) that opened this screen. That
+    ''' list is not part of this program: mainmenu opens the screen for a new record in the frmNenki
+    ''' context, with no list waiting for it, so there is nothing to hand back.
+    ''' </summary>
+    Private Sub PassValue_Nenki()
+    End Sub
+
 #Region "年忌の年"
     ''' <summary>
     ''' From the western year of death (and its month and day, when given) sets each anniversary's

@@ -14,7 +14,7 @@ Partial Public Class frmOldEdit
     ''' frmSearchMaster opens. Buttons 2–7 differ only in SearchMstNo/BikouNo and in which box gets
     ''' focus afterwards.
     ''' </summary>
-    Private Sub btnBikou2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBikou2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou2.Click
         SearchMstName = "Summary"
         SearchMstNo = 2
         FormName = "frmOldEdit"
@@ -26,7 +26,7 @@ Partial Public Class frmOldEdit
         frmSearchMaster.Dispose()
     End Sub
 
-    Private Sub btnBikou3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBikou3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou3.Click
         SearchMstName = "Summary"
         SearchMstNo = 3
         FormName = "frmOldEdit"
@@ -40,7 +40,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub btnBikou4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBikou4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou4.Click
         SearchMstName = "Summary"
         SearchMstNo = 4
         FormName = "frmOldEdit"
@@ -86,7 +86,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub btnBikou7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBikou7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou7.Click
         SearchMstName = "Summary"
         SearchMstNo = 7
         FormName = "frmOldEdit"
@@ -101,7 +101,7 @@ Partial Public Class frmOldEdit
         txtSougiTeraName.Focus()
 
     End Sub
-    Private Sub btnSetaiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSetaiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetaiEdit.Click
 
 
         ' An empty or "0" household number opens frmBelcho3 for a new household. Any other value
@@ -127,7 +127,7 @@ Partial Public Class frmOldEdit
 
 
     End Sub
-    Private Sub btnEidaiType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEidaiType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEidaiType.Click
 
         SearchMstName = "EidaiType"
         SearchMstNo = 0
@@ -143,14 +143,14 @@ Partial Public Class frmOldEdit
         txtKakoMoji1.Focus()
 
     End Sub
-    Private Sub btnDeleteEver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteEver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteEver.Click
 
         txtEver.Text = ""
         lblEverID.Text = "0"
 
 
     End Sub
-    Private Sub btnSelectHuman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectHuman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectHuman.Click
 
         OldNewBelieverNew = False
         FormName = "frmOldEdit"
@@ -166,7 +166,7 @@ Partial Public Class frmOldEdit
         txtZokugara.Focus()
 
     End Sub
-    Private Sub btnBuddhist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuddhist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuddhist.Click
         ' The Houdic connection is opened only for the time frmKmake is shown and is closed once
         ' it returns.
         Call SetOleDbconnection.ConnectionText("Houdic") 'Connect先の指定：Houdic
@@ -178,7 +178,7 @@ Partial Public Class frmOldEdit
 
 
     End Sub
-    Private Sub btnSelectYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectYear.Click
 
         ' The current death-date fields are copied to the Owner values before the year dialog
         ' opens.
@@ -223,17 +223,17 @@ Partial Public Class frmOldEdit
 
 
     End Sub
-    Private Sub btnHumei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHumei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHumei.Click
 
         txtDeathAge.Text = "不明"
     End Sub
 
-    Private Sub btnTousai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTousai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTousai.Click
 
         txtDeathAge.Text = "当"
     End Sub
 
-    Private Sub btnChuin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChuin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChuin.Click
 
         ' `And` does not short-circuit, but all three tests are plain comparisons. Any one empty
         ' field skips the calculation entirely.
@@ -247,7 +247,7 @@ Partial Public Class frmOldEdit
 
         End If
     End Sub
-    Private Sub btnTaiya_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTaiya_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTaiya.Click
 
         If txtSeireki.Text <> "" And txtMonth.Text <> "" And txtDay.Text <> "" Then
             ' Same as btnChuin except every offset is one day earlier and the last argument is 1.
@@ -257,7 +257,7 @@ Partial Public Class frmOldEdit
 
         End If
     End Sub
-    Private Sub btnAllsche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAllsche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllsche.Click
 
         'ini関連
         If Boolean.Parse(IniChuuin_InitialValues("Day7boolean").ToString()) = True Then CB1.Checked = True Else CB1.Checked = False
@@ -285,7 +285,7 @@ Partial Public Class frmOldEdit
     ''' Each chkN is paired with the YearN key of the same number. The keys are not read in numeric
     ''' order, so a new anniversary needs its own line here.
     ''' </summary>
-    Private Sub btnAllsche2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAllsche2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllsche2.Click
         'ini関連NenkiIni.ini
         If Boolean.Parse(IniNenki_InitialValues("Year1boolean").ToString()) = True Then chk1.Checked = True Else chk1.Checked = False
 
@@ -343,7 +343,7 @@ Partial Public Class frmOldEdit
 
 
     End Sub
-    Private Sub btnDelMeinichi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelMeinichi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelMeinichi.Click
         Dim i As Integer
 
         txtJapanYear.Text = ""
@@ -390,7 +390,7 @@ Partial Public Class frmOldEdit
         txtYear55.Text = ""
 
     End Sub
-    Private Sub btnHistory1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHistory1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory1.Click
 
         ' An empty or "0" Western year does nothing.
         If txtSeireki.Text = "" Or txtSeireki.Text = "0" Then
@@ -430,7 +430,7 @@ Partial Public Class frmOldEdit
 
 
     End Sub
-    Private Sub btnHistory2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHistory2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory2.Click
 
         ' An empty era, an empty year or a year of "0" opens nothing.
         If cmbJapanYear.Text = "" Or txtBYear.Text = "" Then
@@ -482,37 +482,37 @@ Partial Public Class frmOldEdit
         End If
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         ' Both chuuin menus share one routine. They differ only in the ini report ID/address keys
         ' and the pattern number, 1 or 2.
         PrintChuuinSetUp(IniSara_InitialValues("ReportIDChuuin").ToString(), IniSara_InitialValues("ReportAddressChuuin").ToString(), 1)
     End Sub
 
-    Private Sub MenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         PrintChuuinSetUp(IniSara_InitialValues("ReportIDChuuin2").ToString(), IniSara_InitialValues("ReportAddressChuuin2").ToString(), 2)
     End Sub
 
 
-    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         PrintNenki()
     End Sub
 
 
-    Private Sub MenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         ' Setting EditLineFlg before printing means a later close through MenuItem5 will not ask
         ' to save.
         EditLineFlg = True
         PrintChuuin("Pselect", 1)
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
         EditLineFlg = True
         PrintChuuin("Pselect", 2)
 
     End Sub
 
 
-    Private Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         '削除処理        
         EditLineFlg = False
 
@@ -555,7 +555,7 @@ Partial Public Class frmOldEdit
     End Sub
 
 
-    Private Sub MenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         ' The save prompt appears only while EditLineFlg is False. Every print, register and
         ' successful delete path sets it True first.
         If EditLineFlg = False Then
@@ -599,7 +599,7 @@ Partial Public Class frmOldEdit
 
     End Sub
 
-    Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
 
 
         RegisterOldEdit()
