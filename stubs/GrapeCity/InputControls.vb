@@ -1,7 +1,7 @@
 ' Stands in for the Number and Date input controls of GrapeCity InputMan (GrapeCity.Win.Input.Number
 ' and GrapeCity.Win.Input.Date), written from the forms that use them, on the framework's TextBox.
 ' The user types a number or a date; Value holds it (Nothing when the box is empty), updated as the
-' text changes, so the form's code reads back what was typed. While the box has the focus it shows
+' text changes (Number raises ValueChanged when it changes), so the form's code reads back what was typed. While the box has the focus it shows
 ' Value through Format, otherwise through DisplayFormat. Number takes only what a number can hold and
 ' keeps Value between MinValue and MaxValue when the focus leaves; Date reads "2015/06/10",
 ' "20150610" or the era form "平成27年6月10日". The KeyPress handlers of the form run before the
@@ -11,6 +11,11 @@ Namespace GrapeCity.Win.Input
 
     Public Class Number
         Inherits System.Windows.Forms.TextBox
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Private m_value As Decimal?
         Private m_setting As Boolean
@@ -57,15 +62,24 @@ Namespace GrapeCity.Win.Input
             End Get
             Set(ByVal v As Object)
                 If v Is Nothing OrElse IsDBNull(v) Then
-                    m_value = Nothing
+                    SetNumber(Nothing)
                 ElseIf TypeOf v Is String Then
-                    m_value = ParseNumber(CStr(v))
+                    SetNumber(ParseNumber(CStr(v)))
                 Else
-                    m_value = Convert.ToDecimal(v)
+                    SetNumber(Convert.ToDecimal(v))
                 End If
                 ShowValue()
             End Set
         End Property
+
+        ''' <summary>Raised when the number changes, whether typed or set.</summary>
+        Public Event ValueChanged As EventHandler
+
+        Private Sub SetNumber(ByVal v As Decimal?)
+            Dim changed As Boolean = Not Nullable.Equals(m_value, v)
+            m_value = v
+            If changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+        End Sub
 
         Private Shared Function ParseNumber(ByVal s As String) As Decimal?
             Dim d As Decimal
@@ -83,7 +97,7 @@ Namespace GrapeCity.Win.Input
         End Sub
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            If Not m_setting Then m_value = ParseNumber(Text)
+            If Not m_setting Then SetNumber(ParseNumber(Text))
             MyBase.OnTextChanged(e)
         End Sub
 
@@ -104,8 +118,8 @@ Namespace GrapeCity.Win.Input
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
             m_editing = False
             If m_value.HasValue Then
-                If m_value.Value > MaxValue Then m_value = MaxValue
-                If m_value.Value < MinValue Then m_value = MinValue
+                If m_value.Value > MaxValue Then SetNumber(MaxValue)
+                If m_value.Value < MinValue Then SetNumber(MinValue)
             End If
             ShowValue()
             MyBase.OnLeave(e)
@@ -114,6 +128,11 @@ Namespace GrapeCity.Win.Input
 
     Public Class [Date]
         Inherits System.Windows.Forms.TextBox
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Private m_value As DateTimeEx
         Private m_setting As Boolean
