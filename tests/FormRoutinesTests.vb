@@ -1,11 +1,12 @@
 Imports System.Windows.Forms
 
-' The setting of the original slip (オリジナル伝票項目設定): the seven lines (item, account, bank
-' account) are stored in caltario.ini under the keys of the edition, and the screen shows them again.
+' The entry screens through their own routines: a new household (frmBelcho3) and a new death record
+' (frmOldEdit) registered into the database, the original-slip lines set on frmItemSetting and kept in
+' caltario.ini, and an original slip (frmOriginalSlip) registered into the cash book.
 Public Class FormRoutinesTests
 
     Private Shared ReadOnly Program As Reflection.Assembly = GetType(CALTARIO.frmItemSetting).Assembly
-    Private ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "caltario-slip-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "caltario-forms-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
@@ -13,27 +14,41 @@ Public Class FormRoutinesTests
             p.WaitForExit()
         End Using
         Directory.CreateDirectory("C:\CALTARIO")
-        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf)
-        Module1("SARASoftName", 2)
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf &
+            "SaraFileName=" & Data & "/CALTARIO.mdb" & vbCrLf & "GenzaiFileName=" & Data & "/Genzai2004.mdb" & vbCrLf &
+            "KeiriAFileName=" & Data & "/SaraKeiriA.mdb" & vbCrLf & "IEFileName=" & Data & "/IE.mdb" & vbCrLf &
+            "MasterYearAnniversary=" & Data & "/MasterYearAnniversary.mdb" & vbCrLf)
+        Module1("SARASoftName", 0)
+        Module1("FormName2", "")
+        Module1("KB", False)
         Module1("KOleDbconnection", Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Data & "/SaraKeiriA.mdb;"))
-        Sql("INSERT INTO MasterKouza (ID, Ryakushou) VALUES (1, '現金')")
-        Sql("INSERT INTO MasterKouza (ID, Ryakushou) VALUES (7, '郵便局')")
-        Sql("INSERT INTO MasterKoumoku (ID, DkamokuName, CkamokuName, SkamokuName) VALUES (5, '収入', '寄付金', '布施')")
+        Program.GetType("CALTARIO.SetOleDbconnection").GetMethod("ConnectionText").Invoke(Nothing, {"Sara"})
+        Sql("SaraKeiriA", "INSERT INTO MasterKouza (ID, Ryakushou) VALUES (1, '現金')")
+        Sql("SaraKeiriA", "INSERT INTO MasterKouza (ID, Ryakushou) VALUES (7, '郵便局')")
+        Sql("SaraKeiriA", "INSERT INTO MasterKoumoku (ID, DkamokuNo, CkamokuNo, SkamokuNo, DkamokuName, CkamokuName, SkamokuName) VALUES (5, 1, 2, 3, '収入', '寄付金', '布施')")
     End Sub
 
     Private Shared Sub Module1(field As String, value As Object)
         Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
     End Sub
 
-    Private Sub Sql(text As String)
-        Dim conn = Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Data & "/SaraKeiriA.mdb;")
+    ''' <summary>Runs SQL on a database; a SELECT gives its rows as "a|b|…" lines.</summary>
+    Private Function Sql(db As String, text As String) As List(Of String)
+        Dim rows As New List(Of String)
+        Dim conn = Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Data & "/" & db & ".mdb;")
         conn.Open()
         Try
-            Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbCommand"), text, conn).ExecuteNonQuery()
+            Dim cmd = Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbCommand"), text, conn)
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    rows.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) r.GetValue(i).ToString())))
+                End While
+            End Using
         Finally
             conn.Close()
         End Try
-    End Sub
+        Return rows
+    End Function
 
     ''' <summary>Answers the message boxes the screen shows, in turn, and keeps their captions.</summary>
     Private Shared Function Answer(shown As List(Of String), ParamArray answers() As DialogResult) As Timer
@@ -56,7 +71,47 @@ Public Class FormRoutinesTests
     End Function
 
     <Fact>
+    Public Sub NewHouseholdIsRegisteredUnderTheNextHouseNumber()
+        Dim shown As New List(Of String)
+        Using Answer(shown, DialogResult.Yes)
+            Using frm As New CALTARIO.frmBelcho3()
+                frm.Show()
+                Assert.Equal("1", Find(frm, "txtHouseNo").Text)
+                Find(frm, "txtFamilyName").Text = "山田"
+                Find(frm, "txtName").Text = "太郎"
+                Find(frm, "txtAddress1").Text = "京都市"
+                CType(Find(frm, "btnRegister"), Button).PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"保存の確認"}, shown.ToArray())
+        Assert.Equal({"1|山田|太郎|京都市"}, Sql("CALTARIO", "SELECT HouseNo, FamilyName, Name, Address1 FROM Believer").ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub NewDeathRecordIsRegisteredWithItsDateOfDeath()
+        Module1("FormName2", "frmKako")
+        Dim shown As New List(Of String)
+        Using Answer(shown, DialogResult.Yes)
+            Using frm As New CALTARIO.frmOldEdit()
+                frm.Show()
+                Find(frm, "txtBuddhistName").Text = "釋浄心"
+                Find(frm, "txtSeireki").Text = "2020"
+                Find(frm, "txtMonth").Text = "3"
+                Find(frm, "txtDay").Text = "15"
+                Find(frm, "txtDeathAge").Text = "不明"
+                Assert.Equal("2021", Find(frm, "lblYear1").Text)
+                CType(Find(frm, "btnRegist"), Button).PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"保存の確認"}, shown.ToArray())
+        Dim row = Sql("CALTARIO", "SELECT ID, BuddhistName, Seireki, Tuki, Hi, DeathAge, DeathDate FROM Old").Single().Split("|"c)
+        Assert.Equal({"1", "釋浄心", "2020", "3", "15", "-1"}, row.Take(6).ToArray())
+        Assert.Equal(#3/15/2020#, CDate(row(6)).Date)
+    End Sub
+
+    <Fact>
     Public Sub OriginalSlipLinesAreStoredForTheEditionAndShownAgain()
+        Module1("SARASoftName", 2)
         Dim shown As New List(Of String)
         Using Answer(shown, DialogResult.Yes)
             Using frm As New CALTARIO.frmItemSetting()
@@ -78,6 +133,44 @@ Public Class FormRoutinesTests
             Assert.Equal(7, CType(Find(again, "cmbKouza1"), ComboBox).SelectedValue)
             Assert.Equal(0, CType(Find(again, "cmbKouza2"), ComboBox).SelectedIndex)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub OriginalSlipRegistersTheAmountOfAConfiguredLineInTheCashBook()
+        Module1("SARASoftName", 2)
+        File.AppendAllText("C:\CALTARIO\caltario.ini", "Kaikei2Item1=御布施" & vbCrLf & "Kaikei2KamokuID1=5" & vbCrLf & "Kaikei2KouzaID1=0" & vbCrLf)
+        Dim shown As New List(Of String)
+        Using Answer(shown, DialogResult.Yes)
+            Using frm As New CALTARIO.frmOriginalSlip()
+                frm.Show()
+                Assert.Equal("御布施", Find(frm, "lblItem1").Text)
+                Find(frm, "txtMeisaiDate").Text = "2024/04/08"
+                Find(frm, "numKingaku1").Text = "3000"
+                CType(Find(frm, "chkPrint"), CheckBox).Checked = False
+                CType(Find(frm, "btnRegister"), Button).PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"保存の確認"}, shown.ToArray())
+        Dim row = Sql("SaraKeiriA", "SELECT KamokuID, CkamokuName, Shuunyuukingaku, YGenkinKB, MeisaiDate FROM Meisai").Single().Split("|"c)
+        Assert.Equal({"5", "寄付金", "3000", "True"}, {row(0), row(1), CLng(CDec(row(2))).ToString(), row(3)})
+        Assert.Equal(#4/8/2024#, CDate(row(4)).Date)
+    End Sub
+
+    <Fact>
+    Public Sub AnAmountOnASlipLineWithNoAccountIsRefused()
+        Module1("SARASoftName", 2)
+        Dim shown As New List(Of String)
+        Using Answer(shown, DialogResult.Yes, DialogResult.OK, DialogResult.No)
+            Using frm As New CALTARIO.frmOriginalSlip()
+                frm.Show()
+                Find(frm, "numKingaku2").Text = "500"
+                CType(Find(frm, "btnRegister"), Button).PerformClick()
+                Assert.True(frm.Visible)
+                frm.Close()
+            End Using
+        End Using
+        Assert.Equal({"保存の確認", "ERROR", "保存の確認"}, shown.ToArray())
+        Assert.Empty(Sql("SaraKeiriA", "SELECT ID FROM Meisai"))
     End Sub
 
 End Class

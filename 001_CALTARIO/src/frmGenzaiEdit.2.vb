@@ -154,6 +154,7 @@ Partial Public Class frmGenzaiEdit
         Dim strSex As String = ""
         Dim intLoop As Integer
         Dim blnNew As Boolean
+        Dim strBirthNen As String = lblBirthNen()
 
         If chklstSex.CheckedItems.Count <> 0 Then strSex = chklstSex.CheckedItems(0).ToString
 
@@ -179,14 +180,14 @@ Partial Public Class frmGenzaiEdit
                 .AddWithValue("@SectionCD", IIf(IsNumeric(lblSectionCD.Text), Val(lblSectionCD.Text), 0))
                 .AddWithValue("@SectionName", txtSectionName.Text)
                 .AddWithValue("@Zokugara", txtZokugara.Text)
-                If IsNumeric(lblBirthNen()) And IsNumeric(txtBMonth.Text) And IsNumeric(txtBDay.Text) AndAlso IsDate(lblBirthNen() & "/" & txtBMonth.Text & "/" & txtBDay.Text) Then
-                    .AddWithValue("@BirthDay", CDate(lblBirthNen() & "/" & txtBMonth.Text & "/" & txtBDay.Text))
+                If IsNumeric(strBirthNen) And IsNumeric(txtBMonth.Text) And IsNumeric(txtBDay.Text) AndAlso IsDate(strBirthNen & "/" & txtBMonth.Text & "/" & txtBDay.Text) Then
+                    .AddWithValue("@BirthDay", CDate(strBirthNen & "/" & txtBMonth.Text & "/" & txtBDay.Text))
                 Else
                     .AddWithValue("@BirthDay", DBNull.Value)
                 End If
                 .AddWithValue("@Wareki", cmbJapanYear.Text)
                 .AddWithValue("@JapanYear", IIf(IsNumeric(txtBYear.Text), Val(txtBYear.Text), 0))
-                .AddWithValue("@BirthNen", IIf(IsNumeric(lblBirthNen()), Val(lblBirthNen()), 0))
+                .AddWithValue("@BirthNen", IIf(IsNumeric(strBirthNen), Val(strBirthNen), 0))
                 .AddWithValue("@BirthTuki", IIf(IsNumeric(txtBMonth.Text), Val(txtBMonth.Text), 0))
                 .AddWithValue("@BirthHi", IIf(IsNumeric(txtBDay.Text), Val(txtBDay.Text), 0))
                 .AddWithValue("@Eto", txtEto.Text)

@@ -372,7 +372,7 @@ Partial Public Class frmOldEdit
                 .AddWithValue("@Zokugara", txtZokugara.Text)
                 .AddWithValue("@BelieverName", txtBelieverName.Text)
                 .AddWithValue("@BelieverNameKana", txtBelieverNameKana.Text)
-                .AddWithValue("@Sex", IIf(chklstSex.CheckedItems.Count = 0, "", chklstSex.CheckedItems(0).ToString))
+                .AddWithValue("@Sex", If(chklstSex.CheckedItems.Count = 0, "", chklstSex.CheckedItems(0).ToString))
                 .AddWithValue("@DeathAge", intDeathAge)
                 .AddWithValue("@SectionCD", CInt(Val(txtSectionCD.Text)))
                 .AddWithValue("@SectionName", txtSectionName.Text)
