@@ -65,15 +65,24 @@ Namespace GrapeCity.Win.Input
             End Get
             Set(ByVal v As Object)
                 If v Is Nothing OrElse IsDBNull(v) Then
-                    m_value = Nothing
+                    SetNumber(Nothing)
                 ElseIf TypeOf v Is String Then
-                    m_value = ParseNumber(CStr(v))
+                    SetNumber(ParseNumber(CStr(v)))
                 Else
-                    m_value = Convert.ToDecimal(v)
+                    SetNumber(Convert.ToDecimal(v))
                 End If
                 ShowValue()
             End Set
         End Property
+
+        ''' <summary>Raised when the number changes, whether typed or set.</summary>
+        Public Event ValueChanged As EventHandler
+
+        Private Sub SetNumber(ByVal v As Decimal?)
+            Dim changed As Boolean = Not Nullable.Equals(m_value, v)
+            m_value = v
+            If changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+        End Sub
 
         Private Shared Function ParseNumber(ByVal s As String) As Decimal?
             Dim d As Decimal
@@ -91,7 +100,7 @@ Namespace GrapeCity.Win.Input
         End Sub
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            If Not m_setting Then m_value = ParseNumber(Text)
+            If Not m_setting Then SetNumber(ParseNumber(Text))
             MyBase.OnTextChanged(e)
         End Sub
 
@@ -112,8 +121,8 @@ Namespace GrapeCity.Win.Input
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
             m_editing = False
             If m_value.HasValue Then
-                If m_value.Value > MaxValue Then m_value = MaxValue
-                If m_value.Value < MinValue Then m_value = MinValue
+                If m_value.Value > MaxValue Then SetNumber(MaxValue)
+                If m_value.Value < MinValue Then SetNumber(MinValue)
             End If
             ShowValue()
             MyBase.OnLeave(e)
