@@ -5,7 +5,8 @@
 ' Value through Format, otherwise through DisplayFormat. Number takes only what a number can hold and
 ' keeps Value between MinValue and MaxValue when the focus leaves; Date reads "2015/06/10",
 ' "20150610" or the era form "平成27年6月10日". The KeyPress handlers of the form run before the
-' control's own filtering. DropDownCalculator / DropDownCalendar only hold their settings.
+' control's own filtering; Number raises ValueChanged whenever Value changes. DropDownCalculator /
+' DropDownCalendar only hold their settings.
 
 Namespace GrapeCity.Win.Input
 
@@ -17,6 +18,8 @@ Namespace GrapeCity.Win.Input
         Private m_editing As Boolean
         Private m_format As New NumberFormat("", "", "", "-", "", "", "")
         Private m_displayFormat As New NumberFormat("", "", "", "-", "", "", "")
+
+        Public Event ValueChanged As EventHandler
 
         Public Property MinValue As Decimal = Decimal.MinValue
         Public Property MaxValue As Decimal = Decimal.MaxValue
@@ -57,15 +60,21 @@ Namespace GrapeCity.Win.Input
             End Get
             Set(ByVal v As Object)
                 If v Is Nothing OrElse IsDBNull(v) Then
-                    m_value = Nothing
+                    SetValue(Nothing)
                 ElseIf TypeOf v Is String Then
-                    m_value = ParseNumber(CStr(v))
+                    SetValue(ParseNumber(CStr(v)))
                 Else
-                    m_value = Convert.ToDecimal(v)
+                    SetValue(Convert.ToDecimal(v))
                 End If
                 ShowValue()
             End Set
         End Property
+
+        Private Sub SetValue(ByVal v As Decimal?)
+            Dim changed As Boolean = Not Nullable.Equals(v, m_value)
+            m_value = v
+            If changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+        End Sub
 
         Private Shared Function ParseNumber(ByVal s As String) As Decimal?
             Dim d As Decimal
@@ -83,7 +92,7 @@ Namespace GrapeCity.Win.Input
         End Sub
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            If Not m_setting Then m_value = ParseNumber(Text)
+            If Not m_setting Then SetValue(ParseNumber(Text))
             MyBase.OnTextChanged(e)
         End Sub
 
@@ -104,8 +113,8 @@ Namespace GrapeCity.Win.Input
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
             m_editing = False
             If m_value.HasValue Then
-                If m_value.Value > MaxValue Then m_value = MaxValue
-                If m_value.Value < MinValue Then m_value = MinValue
+                If m_value.Value > MaxValue Then SetValue(MaxValue)
+                If m_value.Value < MinValue Then SetValue(MinValue)
             End If
             ShowValue()
             MyBase.OnLeave(e)
