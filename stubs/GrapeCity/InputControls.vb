@@ -5,13 +5,15 @@
 ' Value through Format, otherwise through DisplayFormat. Number takes only what a number can hold and
 ' keeps Value between MinValue and MaxValue when the focus leaves; Date reads "2015/06/10",
 ' "20150610" or the era form "平成27年6月10日". The KeyPress handlers of the form run before the
-' control's own filtering; Number raises ValueChanged whenever Value changes. DropDownCalculator /
-' DropDownCalendar only hold their settings.
+' control's own filtering; EndInit (ISupportInitialize, as the Designer calls it) shows the value
+' set. Number raises ValueChanged whenever Value changes. DropDownCalculator / DropDownCalendar only
+' hold their settings.
 
 Namespace GrapeCity.Win.Input
 
     Public Class Number
         Inherits System.Windows.Forms.TextBox
+        Implements System.ComponentModel.ISupportInitialize
 
         Private m_value As Decimal?
         Private m_setting As Boolean
@@ -83,6 +85,13 @@ Namespace GrapeCity.Win.Input
             Return Nothing
         End Function
 
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ShowValue()
+        End Sub
+
         Private Sub ShowValue()
             Dim f As NumberFormat = If(m_editing, m_format, m_displayFormat)
             If f Is Nothing Then Return
@@ -123,6 +132,7 @@ Namespace GrapeCity.Win.Input
 
     Public Class [Date]
         Inherits System.Windows.Forms.TextBox
+        Implements System.ComponentModel.ISupportInitialize
 
         Private m_value As DateTimeEx
         Private m_setting As Boolean
@@ -170,6 +180,13 @@ Namespace GrapeCity.Win.Input
                 Return If(m_displayFormat Is Nothing, "", m_displayFormat.FormatValue(m_value))
             End Get
         End Property
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ShowValue()
+        End Sub
 
         Private Sub ShowValue()
             Dim f As DateFormat = If(m_editing, m_format, m_displayFormat)
