@@ -1,0 +1,78 @@
+' Jobs done by typing into an entry form: the cash book's transfer between accounts (frmAccountChange),
+' on the databases that 001_CALTARIO/db/build.sh builds.
+Imports System.Windows.Forms
+
+Public Class EntryFormJobsTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Program As Reflection.Assembly = GetType(CALTARIO.CommandDataSet).Assembly
+    Private Const Ini As String = "C:\CALTARIO\caltario.ini"
+    Private ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "caltario-entry-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly OldIni As String = If(File.Exists(Ini), File.ReadAllText(Ini), Nothing)
+
+    Public Sub New()
+        Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", """" & top & "/001_CALTARIO/db/build.sh"" """ & Data & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        Directory.CreateDirectory("C:\CALTARIO")
+        File.WriteAllText(Ini, "[Startup]" & vbCrLf & "KeiriAFileName=" & Data & "/SaraKeiriA.mdb" & vbCrLf)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If OldIni Is Nothing Then File.Delete(Ini) Else File.WriteAllText(Ini, OldIni)
+        Directory.Delete(Data, True)
+        Module1("SARASoftName", 0)
+        Module1("KOleDbconnection", Nothing)
+    End Sub
+
+    Private Shared Sub Module1(field As String, value As Object)
+        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
+    End Sub
+
+    Private Function Connection() As Object
+        Return Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Data & "/SaraKeiriA.mdb;")
+    End Function
+
+    Private Function Query(sql As String) As DataTable
+        Dim t As New DataTable
+        Dim da As Object = Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbDataAdapter"), sql, Connection())
+        da.Fill(t)
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TransferBetweenAccountsWritesThePaymentAndTheReceiptOfTheTypedAmount()
+        Dim conn As Object = Connection()
+        conn.Open()
+        For Each insert As String In {"INSERT INTO MasterKouza (ID, Ryakushou) VALUES (2, '普通預金')",
+                         "INSERT INTO MasterKoumoku (ID, SkamokuNo, SkamokuName) VALUES (10, 88, '口座入金')",
+                         "INSERT INTO MasterKoumoku (ID, SkamokuNo, SkamokuName) VALUES (11, 99, '口座出金')"}
+            Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbCommand"), insert, conn).ExecuteNonQuery()
+        Next
+        conn.Close()
+        Module1("KOleDbconnection", Connection())
+        Module1("SARASoftName", 2)
+        ' "登録しますか？" is answered with its first button, Yes.
+        Dim yes As New Timer With {.Interval = 200}
+        AddHandler yes.Tick, Sub()
+                                 For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "保存の確認").ToList()
+                                     f.AcceptButton.PerformClick()
+                                 Next
+                             End Sub
+        Using frm As New CALTARIO.frmAccountChange
+            frm.Show()
+            Dim amount = frm.Controls.Find("numKingaku", True)(0)
+            amount.Focus()
+            amount.Text = "12,345"
+            CType(frm.Controls.Find("cmbKouza2", True)(0), ComboBox).SelectedIndex = 1
+            yes.Start()
+            CType(frm.Controls.Find("btnRegister", True)(0), Button).PerformClick()
+            yes.Dispose()
+        End Using
+        Dim rows = Query("SELECT SkamokuNo, Shuunyuukingaku, Shishutukingaku, Kingaku, Kouza FROM Meisai ORDER BY ID")
+        Assert.Equal({"99 0 12345 12345 現金", "88 12345 0 12345 普通預金"},
+                     rows.Rows.Cast(Of DataRow).Select(Function(r) $"{CLng(r(0))} {CLng(r(1))} {CLng(r(2))} {CLng(r(3))} {r(4)}").ToArray())
+    End Sub
+
+End Class
