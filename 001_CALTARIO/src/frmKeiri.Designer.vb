@@ -101,6 +101,7 @@ Partial Class frmKeiri
         '
         'Label1 / lstKouza
         '
+        Me.Label1.Name = "Label1"
         Me.Label1.Location = New System.Drawing.Point(8, 68)
         Me.Label1.Size = New System.Drawing.Size(48, 20)
         Me.Label1.Text = "口座"
@@ -112,37 +113,47 @@ Partial Class frmKeiri
         'GroupBox1
         '
         Me.GroupBox1.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label3, Me.btnPrevious, Me.dtDisplayDate, Me.btnNext, Me.btnSelectDateDisplay})
+        Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Location = New System.Drawing.Point(228, 52)
         Me.GroupBox1.Size = New System.Drawing.Size(420, 44)
         Me.GroupBox1.Text = "表示日"
+        Me.Label3.Name = "Label3"
         Me.Label3.Location = New System.Drawing.Point(8, 18)
         Me.Label3.Size = New System.Drawing.Size(56, 20)
         Me.Label3.Text = "日付まで"
+        Me.btnPrevious.Name = "btnPrevious"
         Me.btnPrevious.Location = New System.Drawing.Point(64, 15)
         Me.btnPrevious.Size = New System.Drawing.Size(40, 23)
         Me.btnPrevious.Text = "前月"
         Me.dtDisplayDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtDisplayDate.Name = "dtDisplayDate"
         Me.dtDisplayDate.Location = New System.Drawing.Point(108, 16)
         Me.dtDisplayDate.Size = New System.Drawing.Size(130, 20)
+        Me.btnNext.Name = "btnNext"
         Me.btnNext.Location = New System.Drawing.Point(242, 15)
         Me.btnNext.Size = New System.Drawing.Size(40, 23)
         Me.btnNext.Text = "翌月"
+        Me.btnSelectDateDisplay.Name = "btnSelectDateDisplay"
         Me.btnSelectDateDisplay.Location = New System.Drawing.Point(290, 15)
         Me.btnSelectDateDisplay.Size = New System.Drawing.Size(120, 23)
         Me.btnSelectDateDisplay.Text = "選択した日付で表示"
         '
         'Label2 / txtOpeningBalance, Label4 / txtKishuzan, lblStartDate, lblSearchKB, Label5 / lblCount
         '
+        Me.Label2.Name = "Label2"
         Me.Label2.Location = New System.Drawing.Point(8, 104)
         Me.Label2.Size = New System.Drawing.Size(64, 20)
         Me.Label2.Text = "期首残高"
+        Me.txtOpeningBalance.Name = "txtOpeningBalance"
         Me.txtOpeningBalance.Location = New System.Drawing.Point(72, 100)
         Me.txtOpeningBalance.Size = New System.Drawing.Size(100, 20)
         Me.txtOpeningBalance.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtOpeningBalance.Text = "0"
+        Me.Label4.Name = "Label4"
         Me.Label4.Location = New System.Drawing.Point(184, 104)
         Me.Label4.Size = New System.Drawing.Size(64, 20)
         Me.Label4.Text = "繰越残高"
+        Me.txtKishuzan.Name = "txtKishuzan"
         Me.txtKishuzan.Location = New System.Drawing.Point(248, 100)
         Me.txtKishuzan.Size = New System.Drawing.Size(100, 20)
         Me.txtKishuzan.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -155,9 +166,11 @@ Partial Class frmKeiri
         Me.lblSearchKB.Name = "lblSearchKB"
         Me.lblSearchKB.Size = New System.Drawing.Size(24, 20)
         Me.lblSearchKB.Visible = False
+        Me.Label5.Name = "Label5"
         Me.Label5.Location = New System.Drawing.Point(660, 68)
         Me.Label5.Size = New System.Drawing.Size(40, 20)
         Me.Label5.Text = "件数"
+        Me.lblCount.Name = "lblCount"
         Me.lblCount.Location = New System.Drawing.Point(700, 68)
         Me.lblCount.Size = New System.Drawing.Size(60, 20)
         Me.lblCount.Text = "0"

@@ -39,8 +39,9 @@ Namespace FarPoint.Win.Spread
                 Rows.Clear()
                 Columns.Clear()
             Else
-                DataMember = member
+                ' Mono's grid clears DataMember when DataSource is set, so the member comes second.
                 DataSource = source
+                DataMember = member
             End If
         End Sub
 
