@@ -1,0 +1,83 @@
+Imports System.Windows.Forms
+
+' The lookup dialogs, each opened from one of its real callers: the caller's button opens the dialog
+' modally, the dialog lists the rows put into its table, and the chosen row lands in the boxes the
+' caller reads. tests/run builds the databases into C:\CALTARIO, where the default settings find them.
+Public Class LookupDialogTests
+
+    Private Shared Sub Sql(ByVal text As String)
+        Dim db = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "CALTARIO", "CALTARIO.mdb")
+        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("sqlite3", """" & db & """ """ & text & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ' Once the caller has opened a dialog of type T, picks the row whose column holds the value and
+    ' presses 選択 (a dialog that never opens lets the caller's ShowDialog return after a while).
+    Private Shared Sub ChooseWhenShown(Of T As Form)(ByVal column As String, ByVal value As String, Optional ByVal search As String = Nothing)
+        Dim ticks = 0
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                ticks += 1
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If f.Modal AndAlso (TypeOf f Is T OrElse ticks > 100) Then
+                                        tm.Dispose()
+                                        If search IsNot Nothing Then
+                                            f.Controls.Find("txtSearch", True)(0).Text = search
+                                            CType(f.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                                        End If
+                                        Dim shots = Environment.GetEnvironmentVariable("DIALOG_SHOTS")
+                                        If shots IsNot Nothing Then f.Refresh() : Diagnostics.Process.Start("import", "-window root " & shots & "/" & f.Name & ".png").WaitForExit()
+                                        Dim grid = f.Controls.OfType(Of DataGridView)().First()
+                                        For Each r As DataGridViewRow In grid.Rows
+                                            If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
+                                        Next
+                                        CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
+
+    Private Shared Sub Press(ByVal frm As Form, ByVal button As String)
+        CType(frm.Controls.Find(button, True)(0), Button).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub RemarkChosenFromTheMasterGoesToTheMonthlyVisitsPersonInCharge()
+        Sql("INSERT INTO MasterSummary (ID, FormID, BikouNo, Name) VALUES (901, 12, 1, '担当 山本'), (902, 12, 1, '担当 川口'), (903, 12, 2, '備考のみ');")
+        Using frm As New CALTARIO.frmGakkiEdit()
+            frm.Show()
+            ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "担当 川口")
+            Press(frm, "btnTantou")
+            Assert.Equal("担当 川口", frm.Controls.Find("txtTantou", True)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HouseholdFoundByItsReadingBecomesTheMonthlyVisitsHousehold()
+        Sql("INSERT INTO Believer (HouseNo, FamilyName, Name, FamilyNameKana, NameKana) VALUES (911, '檜山', '誠', 'ﾋﾔﾏ', 'ﾏｺﾄ'), (912, '檜山', '京子', 'ﾋﾔﾏ', 'ｷｮｳｺ');")
+        Using frm As New CALTARIO.frmGakkiEdit()
+            frm.Show()
+            ChooseWhenShown(Of CALTARIO.frmSearchHome)("HouseNo", "912", "ﾋﾔﾏ")
+            Press(frm, "btnSelectHuman")
+            Assert.Equal("912", frm.Controls.Find("txtHouseNo", True)(0).Text)
+            Assert.Equal("檜山　京子", frm.Controls.Find("txtSetainushi", True)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BuddhistNameOfTheHouseholdsDeadGoesToTheMonthlyVisitsMemo()
+        Sql("INSERT INTO Old (ID, HouseNo, BuddhistName, BelieverName) VALUES (921, 920, '釋浄心', '森 一'), (922, 920, '釋尼妙華', '森 花'), (923, 999, '釋別家', '他家');")
+        Using frm As New CALTARIO.frmGakkiEdit()
+            frm.Show()
+            frm.Controls.Find("txtHouseNo", True)(0).Text = "920"
+            frm.Controls.Find("txtSetainushi", True)(0).Text = "森　一"
+            ChooseWhenShown(Of CALTARIO.frmSearchKako)("BuddhistName", "釋尼妙華")
+            Press(frm, "btnOld")
+            Assert.Equal("釋尼妙華", frm.Controls.Find("txtMemo1", True)(0).Text)
+        End Using
+    End Sub
+
+End Class
