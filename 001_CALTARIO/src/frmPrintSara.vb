@@ -2821,6 +2821,112 @@ Public Class frmPrintSara
     ''' Load sets the window state from the settings and puts the report name in the title. It then
     ''' runs the parameter routine for this caller and file, and finally opens the report.
     ''' </summary>
+    ''' <summary>
+    ''' This routine builds the 中陰表 parameters from what frmOldEdit.PrintChuuin prepares: the
+    ''' deceased's fields under the names PrintChuuinNenki gives them, the temple's details, the
+    ''' date of death (ChuuinGappi, ChuuinWareki) and of the first year (NenDay, NenWeek), each
+    ''' ticked 中陰 row of clsChuuin under its Day*int suffix (ChuuinDayName7, ChuuinDay7,
+    ''' ChuuinWeek7 … ChuuinWeekHG; a row not ticked sends empty strings) and each anniversary year
+    ''' of clsNenki under its number (1Year … 130Year). intKB 0 is for the layouts that print the
+    ''' first monthly day (月命日翌月枠付, 中陰枠付4); with 1 the HG row is sent empty.
+    ''' </summary>
+    Private Sub PrintChuuin(ByVal intKB As Integer)
+        Dim strChuuin() As String = {"7", "27", "37", "47", "57", "67", "77", "87", "100", "HG"}
+        Dim strNenki() As String = {"1", "3", "7", "13", "17", "21", "23", "25", "27", "31", "33", "37", "40", "43", "47", "49", "50", "55", "60", "61", "66", "70", "75", "80", "90", "100", "130"}
+        Try
+            Dim cr As New CrystalDecisions.Shared.ParameterFields()                 'パラメータフィールドコレクション
+            Dim strKana As String = ""
+            If PrintfromKana = True Then
+                strKana = KaimyouKana.ToString()
+            End If
+            Dim strNames As New List(Of String)(New String() {"Kaimyou", "Zokumyou", "Meinichi", "Seshu", "Zokugara", "Kyounen", "KaimyouKana", "ChuuinGappi", "ChuuinWareki", "NenDay", "NenWeek", "TeraPost", "TeraAddress", "TeraName", "TeraTel", "Sangou", "CultName", "ChuuinTitle", "Mou", "PrintImg"})
+            Dim strValues As New List(Of String)(New String() {Kaimyou.ToString(), Zokumyou.ToString(), Meinichi.ToString(), Seshu.ToString() & InitialValues.IniOld_InitialValues("TanzakuAtena").ToString(), Zokugara.ToString(), Kyounen.ToString(), strKana, ChuuinGappi.ToString(), ChuuinWareki.ToString(), NenDay.ToString(), NenWeek.ToString(), TeraPost.ToString(), TeraAddress.ToString(), InitialValues.IniSara_InitialValues("TeraName").ToString(), JPTeraTel, Sangou.ToString(), InitialValues.IniOld_InitialValues("CultName").ToString(), InitialValues.IniOld_InitialValues("ChuuinTitle").ToString(), InitialValues.IniOld_InitialValues("Mou").ToString(), InitialValues.IniOld_InitialValues("PrintImgboolean").ToString()})
+            '中陰（チェックのない行は空欄）
+            For i As Integer = 0 To 9
+                strNames.AddRange(New String() {"ChuuinDayName" & strChuuin(i), "ChuuinDay" & strChuuin(i), "ChuuinWeek" & strChuuin(i)})
+                strValues.AddRange(New String() {"", "", ""})
+            Next
+            For Each fn As clsFieldNames4 In clsChuuin
+                If fn.FID <> 9 Or intKB = 0 Then
+                    strValues(20 + fn.FID * 3) = fn.ChuuinDayName
+                    strValues(21 + fn.FID * 3) = fn.ChuuinDay
+                    strValues(22 + fn.FID * 3) = fn.ChuuinWeek
+                End If
+            Next
+            '年忌
+            For Each da As clsDeathAnniversary In clsNenki
+                strNames.Add(strNenki(da.ID) & "Year")
+                strValues.Add(da.Year)
+            Next
+            For i As Integer = 0 To strNames.Count - 1
+                Dim ChuuinValue As New CrystalDecisions.Shared.ParameterField()
+                Dim ChuuinDiscreteValue As New CrystalDecisions.Shared.ParameterDiscreteValue()
+                ChuuinValue.ParameterFieldName = strNames(i)
+                ChuuinDiscreteValue.Value = strValues(i)
+                ChuuinValue.CurrentValues.Add(ChuuinDiscreteValue)
+                cr.Add(ChuuinValue)
+            Next
+            CrystalReportViewer1.ParameterFieldInfo = cr
+            CrystalReportViewer1.DisplayGroupTree = False
+        Catch parEx As Exception
+            MessageBox.Show(parEx.Message, "パラメータ異常", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The 別名 layouts (中陰別名付B5, 中陰枠付, A4中陰別名天蓋付…): PrintChuuin's set, plus each 中陰
+    ''' row's alternate name DName7 … DNameHG and its reading DNameKana7 … DNameKanaHG, the reading
+    ''' empty where its DNameKanaboolean setting is off.
+    ''' </summary>
+    Private Sub PrintChuuin4(ByVal intKB As Integer)
+        Dim strChuuin() As String = {"7", "27", "37", "47", "57", "67", "77", "87", "100", "HG"}
+        PrintChuuin(intKB)
+        Try
+            Dim cr As CrystalDecisions.Shared.ParameterFields = CrystalReportViewer1.ParameterFieldInfo
+            For i As Integer = 0 To 9
+                Dim DNameValue As New CrystalDecisions.Shared.ParameterField()
+                Dim DNameKanaValue As New CrystalDecisions.Shared.ParameterField()
+                Dim DNameDiscreteValue As New CrystalDecisions.Shared.ParameterDiscreteValue()
+                Dim DNameKanaDiscreteValue As New CrystalDecisions.Shared.ParameterDiscreteValue()
+                DNameValue.ParameterFieldName = "DName" & strChuuin(i)
+                DNameKanaValue.ParameterFieldName = "DNameKana" & strChuuin(i)
+                DNameDiscreteValue.Value = InitialValues.IniChuuin_InitialValues("DName" & strChuuin(i)).ToString()
+                If Boolean.Parse(InitialValues.IniChuuin_InitialValues("DNameKanaboolean" & strChuuin(i)).ToString()) = True Then
+                    DNameKanaDiscreteValue.Value = InitialValues.IniChuuin_InitialValues("DNameKana" & strChuuin(i)).ToString()
+                Else
+                    DNameKanaDiscreteValue.Value = ""
+                End If
+                DNameValue.CurrentValues.Add(DNameDiscreteValue)
+                DNameKanaValue.CurrentValues.Add(DNameKanaDiscreteValue)
+                cr.Add(DNameValue)
+                cr.Add(DNameKanaValue)
+            Next
+            CrystalReportViewer1.ParameterFieldInfo = cr
+        Catch parEx As Exception
+            MessageBox.Show(parEx.Message, "パラメータ異常", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 葬儀当日に済み2, 中陰枠付5/6, 中陰枠付8 and 中陰横書枠付 take PrintChuuin's set without the
+    ''' first monthly day.
+    ''' </summary>
+    Private Sub PrintChuuin2()
+        PrintChuuin(1)
+    End Sub
+
+    Private Sub PrintChuuin3()
+        PrintChuuin(1)
+    End Sub
+
+    Private Sub PrintChuuin5()
+        PrintChuuin(1)
+    End Sub
+
+    Private Sub PrintChuuin6()
+        PrintChuuin(1)
+    End Sub
+
     Private Sub frmPrintSara_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sWinSta As String
         sWinSta = InitialValues.IniSara_InitialValues("WindowState").ToString
