@@ -5,7 +5,9 @@
 ' Value through Format, otherwise through DisplayFormat. Number takes only what a number can hold and
 ' keeps Value between MinValue and MaxValue when the focus leaves; Date reads "2015/06/10",
 ' "20150610" or the era form "平成27年6月10日". The KeyPress handlers of the form run before the
-' control's own filtering. DropDownCalculator / DropDownCalendar only hold their settings.
+' control's own filtering; EndInit (ISupportInitialize, as the Designer calls it) shows the value
+' set. Number raises ValueChanged whenever Value changes. DropDownCalculator / DropDownCalendar only
+' hold their settings.
 
 Namespace GrapeCity.Win.Input
 
@@ -13,18 +15,13 @@ Namespace GrapeCity.Win.Input
         Inherits System.Windows.Forms.TextBox
         Implements System.ComponentModel.ISupportInitialize
 
-        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
-        End Sub
-
-
         Private m_value As Decimal?
         Private m_setting As Boolean
         Private m_editing As Boolean
         Private m_format As New NumberFormat("", "", "", "-", "", "", "")
         Private m_displayFormat As New NumberFormat("", "", "", "-", "", "", "")
+
+        Public Event ValueChanged As EventHandler
 
         Public Property MinValue As Decimal = Decimal.MinValue
         Public Property MaxValue As Decimal = Decimal.MaxValue
@@ -65,21 +62,18 @@ Namespace GrapeCity.Win.Input
             End Get
             Set(ByVal v As Object)
                 If v Is Nothing OrElse IsDBNull(v) Then
-                    SetNumber(Nothing)
+                    SetValue(Nothing)
                 ElseIf TypeOf v Is String Then
-                    SetNumber(ParseNumber(CStr(v)))
+                    SetValue(ParseNumber(CStr(v)))
                 Else
-                    SetNumber(Convert.ToDecimal(v))
+                    SetValue(Convert.ToDecimal(v))
                 End If
                 ShowValue()
             End Set
         End Property
 
-        ''' <summary>Raised when the number changes, whether typed or set.</summary>
-        Public Event ValueChanged As EventHandler
-
-        Private Sub SetNumber(ByVal v As Decimal?)
-            Dim changed As Boolean = Not Nullable.Equals(m_value, v)
+        Private Sub SetValue(ByVal v As Decimal?)
+            Dim changed As Boolean = Not Nullable.Equals(v, m_value)
             m_value = v
             If changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
@@ -91,6 +85,13 @@ Namespace GrapeCity.Win.Input
             Return Nothing
         End Function
 
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ShowValue()
+        End Sub
+
         Private Sub ShowValue()
             Dim f As NumberFormat = If(m_editing, m_format, m_displayFormat)
             If f Is Nothing Then Return
@@ -100,7 +101,7 @@ Namespace GrapeCity.Win.Input
         End Sub
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            If Not m_setting Then SetNumber(ParseNumber(Text))
+            If Not m_setting Then SetValue(ParseNumber(Text))
             MyBase.OnTextChanged(e)
         End Sub
 
@@ -121,8 +122,8 @@ Namespace GrapeCity.Win.Input
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
             m_editing = False
             If m_value.HasValue Then
-                If m_value.Value > MaxValue Then SetNumber(MaxValue)
-                If m_value.Value < MinValue Then SetNumber(MinValue)
+                If m_value.Value > MaxValue Then SetValue(MaxValue)
+                If m_value.Value < MinValue Then SetValue(MinValue)
             End If
             ShowValue()
             MyBase.OnLeave(e)
@@ -132,13 +133,6 @@ Namespace GrapeCity.Win.Input
     Public Class [Date]
         Inherits System.Windows.Forms.TextBox
         Implements System.ComponentModel.ISupportInitialize
-
-        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
-        End Sub
-
 
         Private m_value As DateTimeEx
         Private m_setting As Boolean
@@ -186,6 +180,13 @@ Namespace GrapeCity.Win.Input
                 Return If(m_displayFormat Is Nothing, "", m_displayFormat.FormatValue(m_value))
             End Get
         End Property
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ShowValue()
+        End Sub
 
         Private Sub ShowValue()
             Dim f As DateFormat = If(m_editing, m_format, m_displayFormat)
