@@ -30,6 +30,66 @@ Partial Public Class frmPrintSelect
     Friend WithEvents ckKeisho As System.Windows.Forms.CheckBox
     Friend WithEvents txtRyoushuTitle As System.Windows.Forms.TextBox
 
+    ''' <summary>
+    ''' Fills the tiles with the layouts of the print the caller asked for in PrintfromFG.
+    ''' </summary>
+    Private Sub frmPrintSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Select Case PrintfromFG
+            Case "Tac"
+                SetTac()
+            Case "Hagaki"
+                SetHagaki()
+            Case "Tanzaku"
+                SetTanzaku()
+            Case "TanzakuIkai"
+                SetChuuinTanzakuIhai()
+            Case "Nenki"
+                SetNenki()
+            Case "NenkiAnnai"
+                SetNenkiAnnai()
+            Case "KongonoNenki"
+                SetKongonoNenki()
+            Case "ChuuinNenki"
+                SetChuuinNenki()
+            Case "HouyouAnnai"
+                SetHouyouAnnai()
+            Case "Ryoushu"
+                SetRyoushu()
+            Case "IchiranOld"
+                SetIchiranOld()
+            Case "IchiranBeliever"
+                SetIchiranBeliever()
+            Case "IchiranGenzai"
+                SetIchiranGenzai()
+            Case "IebetuIchiran"
+                SetIchiranBelcho2()
+            Case "IchiranNenki"
+                SetIchiranNenki()
+            Case "IchiranGakki"
+                SetIchiranGakki()
+            Case "IchiranHoshi"
+                SetIchiranHoshi()
+            Case "IchiranKamoku"
+                SetIchiranKamoku()
+            Case "frmScheduleList"
+                SetIchiran_ScheduleList()
+            Case "mainmenu_Schedule"
+                SetIchiran_Schedule()
+            Case "GakkiSchedule"
+                SetIchiran_GakkiSchedule()
+            Case "Suitoucho"
+                SetSuitoucho()
+            Case "Shuushi"
+                SetShuushi()
+            Case "Zaisanmokuroku"
+                SetZaisanmokuroku()
+            Case "KeiriGeographicDeposit"
+                SetKeiriGeographicDeposit()
+            Case "SubjectsMeisai"
+                SetSubjectsMeisai()
+        End Select
+    End Sub
+
     '領収書印刷
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim tmpFrm As frmPrintSara

@@ -140,7 +140,7 @@ Partial Class frmPrintSelect
         Me.GroupBox1.Controls.Add(Me.Label24)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(740, 624)
+        Me.GroupBox1.Size = New System.Drawing.Size(740, 664)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -177,7 +177,7 @@ Partial Class frmPrintSelect
         Me.GroupBox4.Controls.Add(Me.TextBox1)
         Me.GroupBox4.Location = New System.Drawing.Point(756, 382)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(236, 250)
+        Me.GroupBox4.Size = New System.Drawing.Size(236, 290)
         Me.GroupBox4.TabIndex = 2
         Me.GroupBox4.TabStop = False
         '
@@ -193,7 +193,7 @@ Partial Class frmPrintSelect
         '
         Me.Label1.Location = New System.Drawing.Point(8, 134)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(112, 30)
+        Me.Label1.Size = New System.Drawing.Size(112, 40)
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox2
@@ -208,7 +208,7 @@ Partial Class frmPrintSelect
         '
         Me.Label2.Location = New System.Drawing.Point(128, 134)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(112, 30)
+        Me.Label2.Size = New System.Drawing.Size(112, 40)
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox3
@@ -223,7 +223,7 @@ Partial Class frmPrintSelect
         '
         Me.Label3.Location = New System.Drawing.Point(248, 134)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(112, 30)
+        Me.Label3.Size = New System.Drawing.Size(112, 40)
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox4
@@ -238,7 +238,7 @@ Partial Class frmPrintSelect
         '
         Me.Label4.Location = New System.Drawing.Point(368, 134)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(112, 30)
+        Me.Label4.Size = New System.Drawing.Size(112, 40)
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox5
@@ -253,7 +253,7 @@ Partial Class frmPrintSelect
         '
         Me.Label5.Location = New System.Drawing.Point(488, 134)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(112, 30)
+        Me.Label5.Size = New System.Drawing.Size(112, 40)
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox6
@@ -268,277 +268,277 @@ Partial Class frmPrintSelect
         '
         Me.Label6.Location = New System.Drawing.Point(608, 134)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(112, 30)
+        Me.Label6.Size = New System.Drawing.Size(112, 40)
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox7
         '
         Me.PictureBox7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox7.Location = New System.Drawing.Point(8, 170)
+        Me.PictureBox7.Location = New System.Drawing.Point(8, 180)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(112, 112)
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(8, 284)
+        Me.Label7.Location = New System.Drawing.Point(8, 294)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(112, 30)
+        Me.Label7.Size = New System.Drawing.Size(112, 40)
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox8
         '
         Me.PictureBox8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox8.Location = New System.Drawing.Point(128, 170)
+        Me.PictureBox8.Location = New System.Drawing.Point(128, 180)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(112, 112)
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(128, 284)
+        Me.Label8.Location = New System.Drawing.Point(128, 294)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(112, 30)
+        Me.Label8.Size = New System.Drawing.Size(112, 40)
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox9
         '
         Me.PictureBox9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox9.Location = New System.Drawing.Point(248, 170)
+        Me.PictureBox9.Location = New System.Drawing.Point(248, 180)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(112, 112)
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(248, 284)
+        Me.Label9.Location = New System.Drawing.Point(248, 294)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(112, 30)
+        Me.Label9.Size = New System.Drawing.Size(112, 40)
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox10
         '
         Me.PictureBox10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox10.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox10.Location = New System.Drawing.Point(368, 170)
+        Me.PictureBox10.Location = New System.Drawing.Point(368, 180)
         Me.PictureBox10.Name = "PictureBox10"
         Me.PictureBox10.Size = New System.Drawing.Size(112, 112)
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(368, 284)
+        Me.Label10.Location = New System.Drawing.Point(368, 294)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(112, 30)
+        Me.Label10.Size = New System.Drawing.Size(112, 40)
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox11
         '
         Me.PictureBox11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox11.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox11.Location = New System.Drawing.Point(488, 170)
+        Me.PictureBox11.Location = New System.Drawing.Point(488, 180)
         Me.PictureBox11.Name = "PictureBox11"
         Me.PictureBox11.Size = New System.Drawing.Size(112, 112)
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(488, 284)
+        Me.Label11.Location = New System.Drawing.Point(488, 294)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(112, 30)
+        Me.Label11.Size = New System.Drawing.Size(112, 40)
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox12
         '
         Me.PictureBox12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox12.Location = New System.Drawing.Point(608, 170)
+        Me.PictureBox12.Location = New System.Drawing.Point(608, 180)
         Me.PictureBox12.Name = "PictureBox12"
         Me.PictureBox12.Size = New System.Drawing.Size(112, 112)
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(608, 284)
+        Me.Label12.Location = New System.Drawing.Point(608, 294)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(112, 30)
+        Me.Label12.Size = New System.Drawing.Size(112, 40)
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox13
         '
         Me.PictureBox13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox13.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox13.Location = New System.Drawing.Point(8, 320)
+        Me.PictureBox13.Location = New System.Drawing.Point(8, 340)
         Me.PictureBox13.Name = "PictureBox13"
         Me.PictureBox13.Size = New System.Drawing.Size(112, 112)
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(8, 434)
+        Me.Label13.Location = New System.Drawing.Point(8, 454)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(112, 30)
+        Me.Label13.Size = New System.Drawing.Size(112, 40)
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox14
         '
         Me.PictureBox14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox14.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox14.Location = New System.Drawing.Point(128, 320)
+        Me.PictureBox14.Location = New System.Drawing.Point(128, 340)
         Me.PictureBox14.Name = "PictureBox14"
         Me.PictureBox14.Size = New System.Drawing.Size(112, 112)
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(128, 434)
+        Me.Label14.Location = New System.Drawing.Point(128, 454)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(112, 30)
+        Me.Label14.Size = New System.Drawing.Size(112, 40)
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox15
         '
         Me.PictureBox15.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox15.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox15.Location = New System.Drawing.Point(248, 320)
+        Me.PictureBox15.Location = New System.Drawing.Point(248, 340)
         Me.PictureBox15.Name = "PictureBox15"
         Me.PictureBox15.Size = New System.Drawing.Size(112, 112)
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(248, 434)
+        Me.Label15.Location = New System.Drawing.Point(248, 454)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(112, 30)
+        Me.Label15.Size = New System.Drawing.Size(112, 40)
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox16
         '
         Me.PictureBox16.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox16.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox16.Location = New System.Drawing.Point(368, 320)
+        Me.PictureBox16.Location = New System.Drawing.Point(368, 340)
         Me.PictureBox16.Name = "PictureBox16"
         Me.PictureBox16.Size = New System.Drawing.Size(112, 112)
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(368, 434)
+        Me.Label16.Location = New System.Drawing.Point(368, 454)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(112, 30)
+        Me.Label16.Size = New System.Drawing.Size(112, 40)
         Me.Label16.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox17
         '
         Me.PictureBox17.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox17.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox17.Location = New System.Drawing.Point(488, 320)
+        Me.PictureBox17.Location = New System.Drawing.Point(488, 340)
         Me.PictureBox17.Name = "PictureBox17"
         Me.PictureBox17.Size = New System.Drawing.Size(112, 112)
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(488, 434)
+        Me.Label17.Location = New System.Drawing.Point(488, 454)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(112, 30)
+        Me.Label17.Size = New System.Drawing.Size(112, 40)
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox18
         '
         Me.PictureBox18.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox18.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox18.Location = New System.Drawing.Point(608, 320)
+        Me.PictureBox18.Location = New System.Drawing.Point(608, 340)
         Me.PictureBox18.Name = "PictureBox18"
         Me.PictureBox18.Size = New System.Drawing.Size(112, 112)
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(608, 434)
+        Me.Label18.Location = New System.Drawing.Point(608, 454)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(112, 30)
+        Me.Label18.Size = New System.Drawing.Size(112, 40)
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox19
         '
         Me.PictureBox19.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox19.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox19.Location = New System.Drawing.Point(8, 470)
+        Me.PictureBox19.Location = New System.Drawing.Point(8, 500)
         Me.PictureBox19.Name = "PictureBox19"
         Me.PictureBox19.Size = New System.Drawing.Size(112, 112)
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 584)
+        Me.Label19.Location = New System.Drawing.Point(8, 614)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(112, 30)
+        Me.Label19.Size = New System.Drawing.Size(112, 40)
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox20
         '
         Me.PictureBox20.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox20.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox20.Location = New System.Drawing.Point(128, 470)
+        Me.PictureBox20.Location = New System.Drawing.Point(128, 500)
         Me.PictureBox20.Name = "PictureBox20"
         Me.PictureBox20.Size = New System.Drawing.Size(112, 112)
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(128, 584)
+        Me.Label20.Location = New System.Drawing.Point(128, 614)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(112, 30)
+        Me.Label20.Size = New System.Drawing.Size(112, 40)
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox21
         '
         Me.PictureBox21.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox21.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox21.Location = New System.Drawing.Point(248, 470)
+        Me.PictureBox21.Location = New System.Drawing.Point(248, 500)
         Me.PictureBox21.Name = "PictureBox21"
         Me.PictureBox21.Size = New System.Drawing.Size(112, 112)
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(248, 584)
+        Me.Label21.Location = New System.Drawing.Point(248, 614)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(112, 30)
+        Me.Label21.Size = New System.Drawing.Size(112, 40)
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox22
         '
         Me.PictureBox22.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox22.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox22.Location = New System.Drawing.Point(368, 470)
+        Me.PictureBox22.Location = New System.Drawing.Point(368, 500)
         Me.PictureBox22.Name = "PictureBox22"
         Me.PictureBox22.Size = New System.Drawing.Size(112, 112)
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(368, 584)
+        Me.Label22.Location = New System.Drawing.Point(368, 614)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(112, 30)
+        Me.Label22.Size = New System.Drawing.Size(112, 40)
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox23
         '
         Me.PictureBox23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox23.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox23.Location = New System.Drawing.Point(488, 470)
+        Me.PictureBox23.Location = New System.Drawing.Point(488, 500)
         Me.PictureBox23.Name = "PictureBox23"
         Me.PictureBox23.Size = New System.Drawing.Size(112, 112)
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(488, 584)
+        Me.Label23.Location = New System.Drawing.Point(488, 614)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(112, 30)
+        Me.Label23.Size = New System.Drawing.Size(112, 40)
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'PictureBox24
         '
         Me.PictureBox24.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox24.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox24.Location = New System.Drawing.Point(608, 470)
+        Me.PictureBox24.Location = New System.Drawing.Point(608, 500)
         Me.PictureBox24.Name = "PictureBox24"
         Me.PictureBox24.Size = New System.Drawing.Size(112, 112)
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(608, 584)
+        Me.Label24.Location = New System.Drawing.Point(608, 614)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(112, 30)
+        Me.Label24.Size = New System.Drawing.Size(112, 40)
         Me.Label24.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'txtDate
@@ -693,7 +693,7 @@ Partial Class frmPrintSelect
         '
         'frmPrintSelect
         '
-        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.ClientSize = New System.Drawing.Size(1000, 680)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox4)
