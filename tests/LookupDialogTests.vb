@@ -2,8 +2,14 @@ Imports System.Windows.Forms
 
 ' The lookup dialogs, each opened from one of its real callers: the caller's button opens the dialog
 ' modally, the dialog lists the rows put into its table, and the chosen row lands in the boxes the
-' caller reads. tests/run builds the databases into C:\CALTARIO, where the default settings find them.
+' caller reads. tests/run builds the databases into C:\CALTARIO.
 Public Class LookupDialogTests
+
+    ' The register is the one in C:\CALTARIO, opened afresh from the settings.
+    Public Sub New()
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
+        GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1").GetField("objOleDbconnection").SetValue(Nothing, Nothing)
+    End Sub
 
     Private Shared Sub Sql(ByVal text As String)
         Dim db = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "CALTARIO", "CALTARIO.mdb")
@@ -13,29 +19,31 @@ Public Class LookupDialogTests
     End Sub
 
     ' Once the caller has opened a dialog of type T, picks the row whose column holds the value and
-    ' presses 選択 (a dialog that never opens lets the caller's ShowDialog return after a while).
+    ' presses 選択.
     Private Shared Sub ChooseWhenShown(Of T As Form)(ByVal column As String, ByVal value As String, Optional ByVal search As String = Nothing)
         Dim ticks = 0
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
                                 ticks += 1
-                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                    If f.Modal AndAlso (TypeOf f Is T OrElse ticks > 100) Then
-                                        tm.Dispose()
-                                        If search IsNot Nothing Then
-                                            f.Controls.Find("txtSearch", True)(0).Text = search
-                                            CType(f.Controls.Find("btnSearch", True)(0), Button).PerformClick()
-                                        End If
-                                        Dim shots = Environment.GetEnvironmentVariable("DIALOG_SHOTS")
-                                        If shots IsNot Nothing Then f.Refresh() : Diagnostics.Process.Start("import", "-window root " & shots & "/" & f.Name & ".png").WaitForExit()
-                                        Dim grid = f.Controls.OfType(Of DataGridView)().First()
-                                        For Each r As DataGridViewRow In grid.Rows
-                                            If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
-                                        Next
-                                        CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
-                                        Exit For
+                                Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not f.IsDisposed AndAlso f.Visible AndAlso TypeOf f Is T)
+                                If dlg Is Nothing And ticks < 100 Then Exit Sub
+                                tm.Dispose()
+                                If dlg Is Nothing Then Exit Sub
+                                Try
+                                    If search IsNot Nothing Then
+                                        dlg.Controls.Find("txtSearch", True)(0).Text = search
+                                        CType(dlg.Controls.Find("btnSearch", True)(0), Button).PerformClick()
                                     End If
-                                Next
+                                    Dim shots = Environment.GetEnvironmentVariable("DIALOG_SHOTS")
+                                    If shots IsNot Nothing Then dlg.Refresh() : Diagnostics.Process.Start("import", "-window root " & shots & "/" & dlg.Name & ".png").WaitForExit()
+                                    Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
+                                    For Each r As DataGridViewRow In grid.Rows
+                                        If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
+                                    Next
+                                    CType(dlg.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+                                Finally
+                                    dlg.Close()
+                                End Try
                             End Sub
         tm.Start()
     End Sub
