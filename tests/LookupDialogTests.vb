@@ -8,7 +8,11 @@ Public Class LookupDialogTests
     ' The register is the one in C:\CALTARIO, opened afresh from the settings.
     Public Sub New()
         File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
-        GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1").GetField("objOleDbconnection").SetValue(Nothing, Nothing)
+        Dim state = GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1")
+        state.GetField("objOleDbconnection").SetValue(Nothing, Nothing)
+        ' frmGakkiEdit opened as the main menu opens it for a new entry.
+        For Each v In {"FormName", "FormName2"} : state.GetField(v).SetValue(Nothing, "frmGakkiList") : Next
+        For Each v In {"KB", "UpdateKB"} : state.GetField(v).SetValue(Nothing, False) : Next
     End Sub
 
     Private Shared Sub Sql(ByVal text As String)
