@@ -64,7 +64,7 @@ Public Class frmScheduleWeek
         Dim td As Date                  ' 二次処理＞奇数月暦日付変数
 
         td = CDate(kijundate.ToShortDateString)
-        ' targetYear is taken from CalendarBaseDate, while the week shown is built from tm_ptr.
+        ' The week shown starts from CalendarBaseDate too (td, handed on through tm_ptr below).
         targetYear = CalendarBaseDate.Year
         td = CalendarBaseDate.ToShortDateString
 
@@ -99,6 +99,7 @@ Public Class frmScheduleWeek
         Next
 
         ' カレンダー設定
+        tm_ptr = td
         Set_CalenderWeek(tm_ptr)
 
     End Sub
