@@ -27,7 +27,7 @@ fi
 
 dotnet build "$top/001_CALTARIO/src/CALTARIO.vbproj" -nologo -v:q -clp:ErrorsOnly
 exe="$top/001_CALTARIO/src/bin/Debug/net48/CALTARIO.exe"
-[ -f "$exe" ] || { echo "CALTARIO.exe is not built yet (CALTARIO still builds as a library)" >&2; exit 1; }
+[ -f "$exe" ] || { echo "CALTARIO.exe was not built" >&2; exit 1; }
 cd "$data"
 # One culture always, the one the program was written for: the trial end date it stores is read back in it.
 cmd=("${winhost_env[@]}" LANG=ja_JP.UTF-8 LC_ALL=ja_JP.UTF-8 mono "$exe" "$@")
