@@ -15,8 +15,8 @@ Public Class LookupDialogTests
         For Each v In {"KB", "UpdateKB"} : state.GetField(v).SetValue(Nothing, False) : Next
     End Sub
 
-    Private Shared Sub Sql(ByVal text As String)
-        Dim db = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "CALTARIO", "CALTARIO.mdb")
+    Private Shared Sub Sql(ByVal text As String, Optional ByVal file As String = "CALTARIO.mdb")
+        Dim db = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "CALTARIO", file)
         Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("sqlite3", """" & db & """ """ & text & """") With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
@@ -25,6 +25,21 @@ Public Class LookupDialogTests
     ' Once the caller has opened a dialog of type T, picks the row whose column holds the value and
     ' presses 選択.
     Private Shared Sub ChooseWhenShown(Of T As Form)(ByVal column As String, ByVal value As String, Optional ByVal search As String = Nothing)
+        WhenShown(Of T)(Sub(dlg)
+                            If search IsNot Nothing Then
+                                dlg.Controls.Find("txtSearch", True)(0).Text = search
+                                CType(dlg.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                            End If
+                            Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
+                            For Each r As DataGridViewRow In grid.Rows
+                                If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
+                            Next
+                            Press(dlg, "btnSelect")
+                        End Sub)
+    End Sub
+
+    ' Once the caller has opened a dialog of type T, does with it what the user would, then closes it.
+    Private Shared Sub WhenShown(Of T As Form)(ByVal use As Action(Of Form))
         Dim ticks = 0
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
@@ -34,17 +49,9 @@ Public Class LookupDialogTests
                                 tm.Dispose()
                                 If dlg Is Nothing Then Exit Sub
                                 Try
-                                    If search IsNot Nothing Then
-                                        dlg.Controls.Find("txtSearch", True)(0).Text = search
-                                        CType(dlg.Controls.Find("btnSearch", True)(0), Button).PerformClick()
-                                    End If
                                     Dim shots = Environment.GetEnvironmentVariable("DIALOG_SHOTS")
                                     If shots IsNot Nothing Then dlg.Refresh() : Diagnostics.Process.Start("import", "-window root " & shots & "/" & dlg.Name & ".png").WaitForExit()
-                                    Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
-                                    For Each r As DataGridViewRow In grid.Rows
-                                        If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
-                                    Next
-                                    CType(dlg.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+                                    use(dlg)
                                 Finally
                                     dlg.Close()
                                 End Try
@@ -89,6 +96,25 @@ Public Class LookupDialogTests
             ChooseWhenShown(Of CALTARIO.frmSearchKako)("BuddhistName", "釋尼妙華")
             Press(frm, "btnOld")
             Assert.Equal("釋尼妙華", frm.Controls.Find("txtMemo1", True)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BankBranchChosenGoesToTheHouseholdsBankBoxes()
+        Sql("INSERT INTO Bank VALUES ('0931', '湊信用金庫', 'ﾐﾅﾄｼﾝﾖｳｷﾝｺ', '001', '本店', 'ﾎﾝﾃﾝ'), ('0931', '湊信用金庫', 'ﾐﾅﾄｼﾝﾖｳｷﾝｺ', '002', '浜支店', 'ﾊﾏ');", "bank.mdb")
+        Dim state = GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1")
+        ' frmBelcho3 opened as frmOldEdit's 世帯 button opens it for a new household.
+        For Each v In {"FormName", "FormName2"} : state.GetField(v).SetValue(Nothing, "frmOldEdit") : Next
+        state.GetField("SearchMstNo").SetValue(Nothing, 0)
+        state.GetField("UpdateKB_Believer").SetValue(Nothing, False)
+        Using frm As New CALTARIO.frmBelcho3()
+            frm.Show()
+            ChooseWhenShown(Of CALTARIO.frmSearchBank)("BranchNo", "002", "ﾐﾅﾄ")
+            Dim page = frm.Controls.Find("btnBank", True)(0).Parent
+            Do Until TypeOf page Is TabPage : page = page.Parent : Loop
+            CType(page.Parent, TabControl).SelectedTab = CType(page, TabPage)
+            Press(frm, "btnBank")
+            Assert.Equal({"0931", "湊信用金庫", "002", "浜支店", "ﾊﾏ"}, {"txtBankNo", "txtBankName", "txtBranchNo", "txtBranchName", "txtBranchNameKana"}.Select(Function(b) frm.Controls.Find(b, True)(0).Text))
         End Using
     End Sub
 
