@@ -6,17 +6,9 @@ Partial Public Class frmBelcho3
     Inherits System.Windows.Forms.Form
 
 #Region " FormInitEdit "
-    '初期処理（Edit)
-    Private Sub FormInitEdit()
+    '初期処理（新規・Edit 共通）：入力欄を空にする
+    Private Sub FormInitClear()
 
-        Dim daBelcho As OleDbDataAdapter
-        Dim dsBelcho As DataSet
-        Dim SexSign As String
-        Dim OpenKeiriID As Long
-
-
-        ' Every field is cleared first, so a missing row or an exception partway through leaves no
-        ' values from a previously shown household.
         txtAcreName.Text = ""
         txtAddress1.Text = ""
         txtAddress2.Text = ""
@@ -135,6 +127,20 @@ Partial Public Class frmBelcho3
         For i As Integer = 0 To 1
             chklstSex.SetItemChecked(i, False)
         Next
+    End Sub
+
+    '初期処理（Edit)
+    Private Sub FormInitEdit()
+
+        Dim daBelcho As OleDbDataAdapter
+        Dim dsBelcho As DataSet
+        Dim SexSign As String
+        Dim OpenKeiriID As Long
+
+
+        ' Every field is cleared first, so a missing row or an exception partway through leaves no
+        ' values from a previously shown household.
+        FormInitClear()
 
         'SQL文の生成 
         Select Case FormName2

@@ -5,12 +5,8 @@ Partial Public Class frmOldEdit
 	Inherits System.Windows.Forms.Form
 #Region "フォームイニシャライズ 字名、記録"
 
-    ''' <summary>
-    ''' Clears every entry field, then loads one Old record with its household name, then shows the
-    ''' map flags and applies the bronze printing default. This order matters because the later
-    ''' steps read values the load sets.
-    ''' </summary>
-    Private Sub FormInitEdit()
+    '新規登録：入力欄をすべて空にする（FormInitEdit もこれで空にしてから読み込む）
+    Private Sub FormInit()
 
         txtID.Text = ""
         txtAcreLine.Text = ""
@@ -146,6 +142,18 @@ Partial Public Class frmOldEdit
         lstZokugara.Visible = False
 
         FormInitFamilyRelationDataSet()
+        FormInitPicData()
+
+    End Sub
+
+    ''' <summary>
+    ''' Clears every entry field, then loads one Old record with its household name, then shows the
+    ''' map flags and applies the bronze printing default. This order matters because the later
+    ''' steps read values the load sets.
+    ''' </summary>
+    Private Sub FormInitEdit()
+
+        FormInit()
 
         ' The record key comes from SearchMstNo when the form was opened from frmBelcho2, and from
         ' ID otherwise.
