@@ -11,7 +11,8 @@ mkdir -p "$out"
 for sql in "$here"/*.sql; do
   name=$(basename "$sql" .sql)
   rm -f "$out/$name.mdb"
-  sqlite3 -bail "$out/$name.mdb" < "$sql"
+  # A Jet Yes/No column holds No when nothing, or Null, is written to it.
+  sed -E 's/ YESNO(,?)$/ YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0\1/' "$sql" | sqlite3 -bail "$out/$name.mdb"
 done
 for x in A B C D E F G H I J K L M N O P Q R S; do
   cp "$out/SaraKeiri.mdb" "$out/SaraKeiri$x.mdb"
