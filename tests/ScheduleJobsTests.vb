@@ -4,6 +4,7 @@ Public Class ScheduleJobsTests
     <Fact>
     Public Sub WeeklyScheduleOpensOnTheWeekOfTheBaseDate()
         File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
+        CALTARIO.SetOleDbconnection.ConnectionText("")   ' the register's connection, as the start makes it
         Dim monday As Date = Today.AddDays(-((CInt(Today.DayOfWeek) + 6) Mod 7))
         Using frm As New CALTARIO.frmScheduleWeek()
             frm.Show()
