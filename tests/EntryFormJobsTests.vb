@@ -26,10 +26,6 @@ Public Class EntryFormJobsTests
         Module1("KOleDbconnection", Nothing)
     End Sub
 
-    Private Shared Sub Module1(field As String, value As Object)
-        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
-    End Sub
-
     Private Function Connection() As Object
         Return Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Data & "/SaraKeiriA.mdb;")
     End Function

@@ -28,10 +28,6 @@ Public Class FormRoutinesTests
         Sql("SaraKeiriA", "INSERT INTO MasterKoumoku (ID, DkamokuNo, CkamokuNo, SkamokuNo, DkamokuName, CkamokuName, SkamokuName) VALUES (5, 1, 2, 3, '収入', '寄付金', '布施')")
     End Sub
 
-    Private Shared Sub Module1(field As String, value As Object)
-        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
-    End Sub
-
     ''' <summary>Runs SQL on a database; a SELECT gives its rows as "a|b|…" lines.</summary>
     Private Function Sql(db As String, text As String) As List(Of String)
         Dim rows As New List(Of String)

@@ -25,10 +25,6 @@ Public Class KeiriJobsTests
         Module1("KOleDbconnection", Nothing)
     End Sub
 
-    Private Shared Sub Module1(field As String, value As Object)
-        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
-    End Sub
-
     <Fact>
     Public Sub CashBookListsTheAccountsJournalLinesWithTheirRunningBalance()
         Dim book = Data & "/SaraKeiri.mdb"

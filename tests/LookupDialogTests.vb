@@ -15,9 +15,8 @@ Public Class LookupDialogTests
     ' The values the main menu sets before it opens an editor for a new entry in this context.
     Private Shared Sub OpenedFromTheMenuFor(ByVal context As String)
         CALTARIO.Clear_Variable.ClearScreenTransitionVariable()
-        Dim state = GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1")
-        For Each v In {"FormName", "FormName2"} : state.GetField(v).SetValue(Nothing, context) : Next
-        For Each v In {"KB", "UpdateKB"} : state.GetField(v).SetValue(Nothing, False) : Next
+        For Each v In {"FormName", "FormName2"} : Module1(v, context) : Next
+        For Each v In {"KB", "UpdateKB"} : Module1(v, False) : Next
     End Sub
 
     ' What a click, a double click or a key does to a control, which has no PerformClick of its own.
@@ -112,11 +111,10 @@ Public Class LookupDialogTests
     <Fact>
     Public Sub BankBranchChosenGoesToTheHouseholdsBankBoxes()
         Sql("INSERT INTO Bank VALUES ('0931', '湊信用金庫', 'ﾐﾅﾄｼﾝﾖｳｷﾝｺ', '001', '本店', 'ﾎﾝﾃﾝ'), ('0931', '湊信用金庫', 'ﾐﾅﾄｼﾝﾖｳｷﾝｺ', '002', '浜支店', 'ﾊﾏ');", "bank.mdb")
-        Dim state = GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1")
         ' frmBelcho3 opened as frmOldEdit's 世帯 button opens it for a new household.
-        For Each v In {"FormName", "FormName2"} : state.GetField(v).SetValue(Nothing, "frmOldEdit") : Next
-        state.GetField("SearchMstNo").SetValue(Nothing, 0)
-        state.GetField("UpdateKB_Believer").SetValue(Nothing, False)
+        For Each v In {"FormName", "FormName2"} : Module1(v, "frmOldEdit") : Next
+        Module1("SearchMstNo", 0)
+        Module1("UpdateKB_Believer", False)
         Using frm As New CALTARIO.frmBelcho3()
             frm.Show()
             ChooseWhenShown(Of CALTARIO.frmSearchBank)("BranchNo", "002", "ﾐﾅﾄ")
@@ -150,11 +148,10 @@ Public Class LookupDialogTests
         OpenedFromTheMenuFor("frmKako")
         ' The button shows only in an edition with the dictionary (jiten in the edition file); this
         ' test's own call stands for that edition, and nothing else sets it.
-        Dim edition = GetType(CALTARIO.frmSearchMaster).Assembly.GetType("CALTARIO.Module1").GetField("AppJiten")
-        edition.SetValue(Nothing, True)
+        Module1("AppJiten", True)
         Using frm As New CALTARIO.frmOldEdit()
             frm.Show()
-            edition.SetValue(Nothing, False)
+            Module1("AppJiten", False)
             WhenShown(Of CALTARIO.frmKmake)(Sub(dlg)
                                                 Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
                                                 For Each yomi In {"ｼｬｸ", "ｼﾞｮｳ", "ｼﾝ"}

@@ -33,11 +33,6 @@ Public Class OleDbJobsTests
         Module1("KOleDbconnection", Nothing)
     End Sub
 
-    ''' <summary>Sets a field of CALTARIO's Module1 (the program's shared connections and edition).</summary>
-    Private Shared Sub Module1(field As String, value As Object)
-        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
-    End Sub
-
     ''' <summary>A connection of the program's own OleDb classes (the type its Module1 fields hold).</summary>
     Private Function Connection(file As String) As Object
         Return Activator.CreateInstance(Program.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(Data, file) & ";")

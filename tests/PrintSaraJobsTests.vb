@@ -16,8 +16,8 @@ Public Class PrintSaraJobsTests
         File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf &
             "SaraFileName=" & Data & "/CALTARIO.mdb" & vbCrLf & "IEFileName=" & Data & "/IE.mdb" & vbCrLf &
             "MasterYearAnniversary=" & Data & "/MasterYearAnniversary.mdb" & vbCrLf)
-        Program.GetType("CALTARIO.Module1").GetField("FormName2").SetValue(Nothing, "frmKako")
-        Program.GetType("CALTARIO.Module1").GetField("KB").SetValue(Nothing, False)
+        Module1("FormName2", "frmKako")
+        Module1("KB", False)
         Program.GetType("CALTARIO.SetOleDbconnection").GetMethod("ConnectionText").Invoke(Nothing, {"Sara"})
     End Sub
 

@@ -6,8 +6,6 @@ Imports Microsoft.Win32
 
 Public Class StartJobsTests
 
-    Private Shared ReadOnly Program As Reflection.Assembly = GetType(CALTARIO.frmBelcho2).Assembly
-
     <Fact>
     Public Sub AWrongStartPasswordIsRefusedAndTheSetOneLetsTheStartGoOn()
         Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\Rhizome\Sara\PWD")
@@ -109,10 +107,6 @@ Public Class StartJobsTests
         book.Show()
         Return book
     End Function
-
-    Private Shared Sub Module1(field As String, value As Object)
-        Program.GetType("CALTARIO.Module1").GetField(field).SetValue(Nothing, value)
-    End Sub
 
     Private Shared Function Ctl(form As Form, name As String) As Control
         Return form.Controls.Find(name, True)(0)
