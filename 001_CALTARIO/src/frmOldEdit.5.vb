@@ -5,8 +5,8 @@ Partial Public Class frmOldEdit
 	Inherits System.Windows.Forms.Form
 #Region "フォームイニシャライズ 字名、記録"
 
-    '新規登録：入力欄をすべて空にする（FormInitEdit もこれで空にしてから読み込む）
-    Private Sub FormInit()
+    '初期処理（新規・Edit 共通）：入力欄をすべて空にする
+    Private Sub FormInitClear()
 
         txtID.Text = ""
         txtAcreLine.Text = ""
@@ -142,8 +142,13 @@ Partial Public Class frmOldEdit
         lstZokugara.Visible = False
 
         FormInitFamilyRelationDataSet()
-        FormInitPicData()
 
+    End Sub
+
+    '新規登録：入力欄を空にし、写真の有無を表示する
+    Private Sub FormInit()
+        FormInitClear()
+        FormInitPicData()
     End Sub
 
     ''' <summary>
@@ -153,7 +158,7 @@ Partial Public Class frmOldEdit
     ''' </summary>
     Private Sub FormInitEdit()
 
-        FormInit()
+        FormInitClear()
 
         ' The record key comes from SearchMstNo when the form was opened from frmBelcho2, and from
         ' ID otherwise.
