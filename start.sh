@@ -16,6 +16,7 @@ fi
 # What an installer puts into C:\CALTARIO beside the program: the Excel templates the program names and the
 # calendar tables of the weekly schedule (rok.ini, hol\<year>.ini), kept where the user has changed them.
 cp -rn "$top/001_CALTARIO/xls_user" "$top/001_CALTARIO/calendar/." "$data/"
+mkdir -p "$data/bin" && cp -rn "$top/001_CALTARIO/Images" "$data/bin/"   # the preview pictures (bin\Images), blank placeholders
 
 # The install state an installer leaves: a trial install (LimVer = "1"), under HKEY_CURRENT_USER, the hive
 # Sub Main reads first. The trial's end date is stored by the program itself on its first start.
