@@ -151,6 +151,31 @@ Partial Public Class frmPrintSelect
 
     End Sub
 
+    ''' <summary>
+    ''' A click on a tile or on its caption prints the tile's report (the tile's Text) through
+    ''' frmPrintSara, for the layouts PrintfromFG names. A tile with no report does nothing.
+    ''' </summary>
+    Private Sub PicPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+            PictureBox1.Click, PictureBox2.Click, PictureBox3.Click, PictureBox4.Click, PictureBox5.Click, _
+            PictureBox6.Click, PictureBox7.Click, PictureBox8.Click, PictureBox9.Click, PictureBox10.Click, _
+            PictureBox11.Click, PictureBox12.Click, PictureBox13.Click, PictureBox14.Click, PictureBox15.Click, _
+            PictureBox16.Click, PictureBox17.Click, PictureBox18.Click, PictureBox19.Click, PictureBox20.Click, _
+            PictureBox21.Click, PictureBox22.Click, PictureBox23.Click, PictureBox24.Click, _
+            Label1.Click, Label2.Click, Label3.Click, Label4.Click, Label5.Click, Label6.Click, Label7.Click, _
+            Label8.Click, Label9.Click, Label10.Click, Label11.Click, Label12.Click, Label13.Click, Label14.Click, _
+            Label15.Click, Label16.Click, Label17.Click, Label18.Click, Label19.Click, Label20.Click, Label21.Click, _
+            Label22.Click, Label23.Click, Label24.Click
+        Dim FileName As String = GroupBox1.Controls(CType(sender, Control).Name.Replace("Label", "PictureBox")).Text
+        If FileName = "" Then Exit Sub
+        Try
+            PrintChuuinFileName = FileName
+            Dim frmPrint As New frmPrintSara
+            frmPrint.ShowDialog(Me)
+            frmPrint.Dispose()
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub chkChiku_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkChiku.CheckedChanged
         ' Checking fills the name with fixed text. Unchecking does not restore the earlier name.
         If chkChiku.Checked = True Then

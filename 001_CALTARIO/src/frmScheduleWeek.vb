@@ -517,6 +517,9 @@ Public Class frmScheduleWeek
     '--------------------------------------------------------------------------------
     Private Sub lblCal_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
+        ' ペイン設定対象の日をグローバル変数にセット(ラベルのTagがその日)
+        LabelDate = CType(CType(sender, Label).Tag, Date).ToShortDateString
+
         ' スケール設定行クリック時処理用フラグをTRUEにセット
         EditLineFlg = True
 
@@ -524,6 +527,8 @@ Public Class frmScheduleWeek
         Dim wkfrmScheduleEdit As New frmScheduleEdit()
         wkfrmScheduleEdit.ShowDialog(Me)
         wkfrmScheduleEdit.Dispose()
+        ' 編集後の週を再表示する
+        Set_CalenderWeek(tm_ptr)
 
     End Sub
 
@@ -560,6 +565,8 @@ Public Class frmScheduleWeek
         Dim wkfrmScheduleEdit As New frmScheduleEdit()
         wkfrmScheduleEdit.ShowDialog(Me)
         wkfrmScheduleEdit.Dispose()
+        ' 編集後の週を再表示する
+        Set_CalenderWeek(tm_ptr)
 
     End Sub
 

@@ -1,0 +1,85 @@
+Imports System.Windows.Forms
+
+' 印刷選択 (frmPrintSelect): the tiles of the print its caller names in PrintfromFG; a tile, or its caption,
+' opens frmPrintSara on the tile's report with the parameters of that print.
+Public Class PrintSelectJobsTests
+    Implements IDisposable
+
+    Private Const Ini As String = "C:\CALTARIO\caltario.ini"
+    Private ReadOnly OldIni As String = If(File.Exists(Ini), File.ReadAllText(Ini), Nothing)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If OldIni Is Nothing Then File.Delete(Ini) Else File.WriteAllText(Ini, OldIni)
+        Module1("KOleDbCon", Nothing)
+        Module1("KOleDbconnection", Nothing)
+    End Sub
+
+    ' Runs start; on the print selection it opens, does what the user does and then closes it, and
+    ' returns the lines the viewer showed.
+    Private Shared Function Viewer(ByVal onPrintSelect As Action(Of Form), ByVal start As Action) As String()
+        Dim report As String = ""
+        Dim used As Boolean = False
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                               If TypeOf f Is CALTARIO.frmPrintSara Then
+                                   report = f.Controls.Find("CrystalReportViewer1", True)(0).Text
+                                   f.Close()
+                               ElseIf TypeOf f Is CALTARIO.frmPrintSelect AndAlso Not used Then
+                                   used = True
+                                   f.BeginInvoke(Sub()   ' outside the tick, which does not run again until it returns
+                                                     onPrintSelect(f)
+                                                     f.Close()
+                                                 End Sub)
+                               End If
+                           End Sub
+        t.Start()
+        Using t
+            start()
+        End Using
+        Return report.Split({vbCrLf, vbLf}, StringSplitOptions.None)
+    End Function
+
+    Private Shared Sub Click(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub AddressLabelCaptionPrintsItsSheetWithTheHonorificSet()
+        File.WriteAllText(Ini, "[Startup]" & vbCrLf & "BelAtena=殿" & vbCrLf)
+        ' As the main menu's 印刷 → 宛名 sets them.
+        Module1("PrintfromFG", "Tac")
+        Module1("PrintfromFormName", "frmSearchPrint")
+        Dim lines = Viewer(Sub(frm) Click(frm.Controls.Find("Label3", True)(0)),
+                           Sub()
+                               Using frm As New CALTARIO.frmPrintSelect
+                                   frm.ShowDialog()
+                               End Using
+                           End Sub)
+        Assert.Equal("Report: C:\CALTARIO\bin\Reports\宛名\WGB984.rpt", lines(0))
+        Assert.Contains("TanzakuAtena = 殿", lines)
+    End Sub
+
+    <Fact>
+    Public Sub CashBookPrintTilePrintsTheLedgerOfTheChosenBook()
+        Directory.CreateDirectory("C:\CALTARIO\bin\Reports")
+        File.WriteAllText(Ini, "[Startup]" & vbCrLf)
+        ' As the main menu's cash book entry sets them.
+        Module1("SuitouKaikeiName", "一般会計")
+        Module1("KOleDbCon", "C:\CALTARIO\SaraKeiri.mdb")
+        CALTARIO.SetOleDbconnection.ConnectionText("Keiri")
+        Dim lines = Viewer(Sub(frm) Click(frm.Controls.Find("PictureBox1", True)(0)),
+                           Sub()
+                               Using frm As New CALTARIO.frmKeiri
+                                   frm.Show()
+                                   Dim bar = CType(frm.Controls.Find("ToolBar1", True)(0), ToolBar)
+                                   Dim print = bar.Buttons.Cast(Of ToolBarButton).First(Function(b) b.Text = "印刷")
+                                   GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(print)})
+                                   frm.Close()
+                               End Using
+                           End Sub)
+        Assert.Equal("Report: C:\CALTARIO\bin\Reports\出納帳\現金出納帳.rpt", lines(0))
+        Assert.Contains("KaikeiName = 一般会計", lines)
+    End Sub
+
+End Class
