@@ -35,6 +35,7 @@ Public Class ScheduleJobsTests
     Public Sub EntryAddedFromADateLabelShowsInThatDaysPaneAtOnce()
         File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
         CALTARIO.SetOleDbconnection.ConnectionText("")
+        CALTARIO.Clear_Variable.ClearScreenTransitionVariable()   ' as the main menu does before it opens the screen
         Module1("LabelDate", "")
         Dim pane As Integer = ((CInt(Today.DayOfWeek) + 6) Mod 7 + 3) Mod 7 + 1   ' a day of this week other than today
         Dim day As Date = Today.AddDays(-((CInt(Today.DayOfWeek) + 6) Mod 7) + pane - 1)
