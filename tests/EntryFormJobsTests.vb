@@ -1,5 +1,6 @@
 ' Jobs done by typing into an entry form: the cash book's transfer between accounts (frmAccountChange),
-' on the databases that 001_CALTARIO/db/build.sh builds.
+' on the databases that 001_CALTARIO/db/build.sh builds, and Enter moving on to the next field of a new
+' household (frmBelcho3) and a new death record (frmOldEdit), opened as the main menu opens them.
 Imports System.Windows.Forms
 
 Public Class EntryFormJobsTests
@@ -69,6 +70,43 @@ Public Class EntryFormJobsTests
         Dim rows = Query("SELECT SkamokuNo, Shuunyuukingaku, Shishutukingaku, Kingaku, Kouza FROM Meisai ORDER BY ID")
         Assert.Equal({"99 0 12345 12345 現金", "88 12345 0 12345 普通預金"},
                      rows.Rows.Cast(Of DataRow).Select(Function(r) $"{CLng(r(0))} {CLng(r(1))} {CLng(r(2))} {CLng(r(3))} {r(4)}").ToArray())
+    End Sub
+
+    ''' <summary>Opens the screen as the main menu's entry for a new record in this context opens it.</summary>
+    Private Shared Function OpenedFromTheMenu(Of T As {Form, New})(context As String) As T
+        CALTARIO.SetOleDbconnection.ConnectionText("")
+        CALTARIO.Clear_Variable.ClearScreenTransitionVariable()
+        For Each v In {"FormName", "FormName2"} : Module1(v, context) : Next
+        For Each v In {"KB", "UpdateKB"} : Module1(v, False) : Next
+        Dim frm As New T
+        frm.Show()
+        Return frm
+    End Function
+
+    ''' <summary>Types the characters (vbCr for Enter), each into the field that has the focus then, starting
+    ''' in the given field, and gives back what the named fields then hold.</summary>
+    Private Shared Function Typed(frm As Form, field As String, keys As String, ParamArray fields() As String) As String()
+        frm.Controls.Find(field, True)(0).Focus()
+        For Each c In keys
+            Dim m = Message.Create(frm.ActiveControl.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            frm.ActiveControl.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.ActiveControl, {m})
+        Next
+        Return fields.Select(Function(f) frm.Controls.Find(f, True)(0).Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub EnterInANewHouseholdsFieldMovesOnToTheNextField()
+        Using frm = OpenedFromTheMenu(Of CALTARIO.frmBelcho3)("frmSearchPrint")
+            Assert.Equal({"Yamada", "Q"}, Typed(frm, "txtFamilyName", "Yamada" & vbCr & "Q", "txtFamilyName", "txtName"))
+            Assert.Equal({"7"}, Typed(frm, "txtJyunjyo", "7" & vbCr & "8", "txtJyunjyo"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EnterInANewDeathRecordsFieldMovesOnToTheNextField()
+        Using frm = OpenedFromTheMenu(Of CALTARIO.frmOldEdit)("frmKako")
+            Assert.Equal({"15", "5"}, Typed(frm, "txtBYear", "15" & vbCr & "5", "txtBYear", "txtBMonth"))
+        End Using
     End Sub
 
 End Class

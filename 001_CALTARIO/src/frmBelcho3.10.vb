@@ -257,4 +257,16 @@ Partial Public Class frmBelcho3
     End Sub
 #End Region
 
+#Region "EnterKey"
+    Private Sub EnterKey_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles chkProcessingFg.KeyPress, chklstSex.KeyPress, cmbAccountType.KeyPress, cmbJapanYear.KeyPress, cmbProcessType.KeyPress, dtApplicationDate.KeyPress, dtIssueDate.KeyPress, numAcreFee.KeyPress, numAcreFee2.KeyPress, numAcreFee3.KeyPress, numAcreFee4.KeyPress, numAmountCharge.KeyPress, numKingaku1.KeyPress, numKingaku2.KeyPress, numTeraFee.KeyPress, txtAccountNo.KeyPress, txtAcreLine.KeyPress, txtAcreName.KeyPress, txtAcreNo.KeyPress, txtAddress1.KeyPress, txtAddress2.KeyPress, txtAssortment.KeyPress, txtBDay.KeyPress, txtBMonth.KeyPress, txtBYear.KeyPress, txtBankName.KeyPress, txtBankNameKana.KeyPress, txtBankNo.KeyPress, txtBikou1.KeyPress, txtBikou2.KeyPress, txtBikou3.KeyPress, txtBikou4.KeyPress, txtBikou5.KeyPress, txtBranchNameKana.KeyPress, txtBranchNo.KeyPress, txtCompanyAddress1.KeyPress, txtCompanyAddress2.KeyPress, txtCompanyFax.KeyPress, txtCompanyPostalCode.KeyPress, txtCompanyTelephone.KeyPress, txtFamilyName.KeyPress, txtFamilyNameKana.KeyPress, txtFax.KeyPress, txtJyunjyo.KeyPress, txtMailAddress.KeyPress, txtMapUrl.KeyPress, txtName.KeyPress, txtNameKana.KeyPress, txtPTelephone.KeyPress, txtPostalCode.KeyPress, txtRenmei1.KeyPress, txtRenmei2.KeyPress, txtRenmei3.KeyPress, txtRenmei4.KeyPress, txtRequestDate.KeyPress, txtTelephone.KeyPress, txtTeraShubetu.KeyPress, txtYagou.KeyPress, txtYakushoku1.KeyPress, txtYakushoku2.KeyPress, txtYakushoku3.KeyPress
+        'エンターキーが押されたら
+        If e.KeyChar = ChrW(13) Then
+            '例外を発生させないようにする
+            e.Handled = True
+            'タブ順で次の項目へフォーカスの移動
+            Me.SelectNextControl(CType(sender, Control), True, True, True, True)
+        End If
+    End Sub
+#End Region
+
 End Class

@@ -342,4 +342,16 @@ Partial Public Class frmOldEdit
     End Sub
 #End Region
 
+#Region "EnterKey"
+    Private Sub EnterKey_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtCharnelDate.KeyPress, dtSougiDate.KeyPress, txtBDay.KeyPress, txtBMonth.KeyPress, txtBYear.KeyPress, txtSougiDoshi.KeyPress, txtSougiKiroku.KeyPress, txtSougiPlace.KeyPress, txtSougiTeraName.KeyPress
+        'エンターキーが押されたら
+        If e.KeyChar = ChrW(13) Then
+            '例外を発生させないようにする
+            e.Handled = True
+            'タブ順で次の項目へフォーカスの移動
+            Me.SelectNextControl(CType(sender, Control), True, True, True, True)
+        End If
+    End Sub
+#End Region
+
 End Class
