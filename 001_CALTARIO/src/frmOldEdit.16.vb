@@ -203,6 +203,11 @@ Partial Public Class frmOldEdit
                 intDeathAge = CInt(Val(txtDeathAge.Text))
         End Select
 
+        ' The western birth year: the era's base year plus the era year typed, as txtBDay_TextChanged counts it.
+        Dim strFirstYear As String = ""
+        If IsNumeric(txtBYear.Text) Then strFirstYear = GetFirstYear(txtBYear.Text)
+        lblBYear.Text = IIf(strFirstYear = "", "", Val(strFirstYear) + Val(txtBYear.Text)).ToString
+
         Try
             If blnNew Then
                 txtID.Text = CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Old;", "Old", "").ToString
