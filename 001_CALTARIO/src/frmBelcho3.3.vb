@@ -671,10 +671,9 @@ Partial Public Class frmBelcho3
 				Try
 
 					strSQL = "SELECT * FROM Believer"
-					' Single quotes in the name are doubled so the text stays inside its SQL
-					' literal. Val reads only the leading number of the house number: "12a" gives
-					' 12 and non-numeric text gives 0.
-					If CommandDataSet.UpdateSearchCreate("UPDATE Believer SET Renmei1='" & Replace(txtRenmei1.Text, "'", "''") & "', RenmeiKB1=" & ckRHyouji1.Checked & " WHERE (HouseNo=" & Val(txtHouseNo.Text) & ");", strSQL, "Believer", "") = True Then
+					' The name and its print flag are cleared. Val reads only the leading number of the
+					' house number: "12a" gives 12 and non-numeric text gives 0.
+					If CommandDataSet.UpdateSearchCreate("UPDATE Believer SET Renmei1='', RenmeiKB1=False WHERE (HouseNo=" & Val(txtHouseNo.Text) & ");", strSQL, "Believer", "") = True Then
 						' When the call returns True, the routine leaves here, and the name and
 						' check box keep their values.
 						Exit Sub
@@ -709,9 +708,9 @@ Partial Public Class frmBelcho3
                 Try
 
                     strSQL = "SELECT * FROM Believer"
-                    ' Same rule as the first joint name: quotes are doubled, the house number goes
-                    ' through Val, and a True result leaves the boxes unchanged.
-                    If CommandDataSet.UpdateSearchCreate("UPDATE Believer SET Renmei2='" & Replace(txtRenmei2.Text, "'", "''") & "', RenmeiKB2=" & ckRHyouji2.Checked & " WHERE (HouseNo=" & Val(txtHouseNo.Text) & ");", strSQL, "Believer", "") = True Then
+                    ' Same rule as the first joint name: the name and its flag are cleared, the house
+                    ' number goes through Val, and a True result leaves the boxes unchanged.
+                    If CommandDataSet.UpdateSearchCreate("UPDATE Believer SET Renmei2='', RenmeiKB2=False WHERE (HouseNo=" & Val(txtHouseNo.Text) & ");", strSQL, "Believer", "") = True Then
                         Exit Sub
                     End If
 

@@ -39,10 +39,9 @@ Partial Public Class frmBelcho3
             '更新用SQL文作成
             SearchStr = "SELECT * FROM Believer"
 
-            ' Apostrophes are doubled so a name containing ' stays inside the SQL string literal.
-            UpdateStr = "UPDATE Believer SET Renmei3='" & txtRenmei3.Text.Replace("'", "''") & "', "
-            ' Concatenating a Boolean gives its string form, True or False, inside the SQL text.
-            UpdateStr = UpdateStr & "RenmeiKB3=" & ckRHyouji3.Checked
+            ' The name and its print flag are cleared.
+            UpdateStr = "UPDATE Believer SET Renmei3='', "
+            UpdateStr = UpdateStr & "RenmeiKB3=False"
             ' Trim and Long.Parse normalise the house number, so " 0012" is written as 12. Empty
             ' or non-numeric text throws and is reported by the Catch below.
             UpdateStr = UpdateStr & " WHERE (HouseNo=" & Long.Parse(txtHouseNo.Text.Trim).ToString & ");"
