@@ -1,8 +1,9 @@
 Imports System.Windows.Forms
 
 ' The entry screens through their own routines: a new household (frmBelcho3) and a new death record
-' (frmOldEdit) registered into the database, the original-slip lines set on frmItemSetting and kept in
-' caltario.ini, and an original slip (frmOriginalSlip) registered into the cash book.
+' (frmOldEdit) registered into the database, a household's joint name deleted, the original-slip lines
+' set on frmItemSetting and kept in caltario.ini, and an original slip (frmOriginalSlip) registered into
+' the cash book.
 Public Class FormRoutinesTests
 
     Private Shared ReadOnly Program As Reflection.Assembly = GetType(CALTARIO.frmItemSetting).Assembly
@@ -84,7 +85,26 @@ Public Class FormRoutinesTests
     End Sub
 
     <Fact>
-    Public Sub NewDeathRecordIsRegisteredWithItsDateOfDeath()
+    Public Sub JointNameDeletedFromAHouseholdIsClearedWithItsPrintFlag()
+        Sql("CALTARIO", "INSERT INTO Believer (HouseNo, FamilyName, Name, Renmei1, RenmeiKB1) VALUES (12, '山田', '太郎', '山田一郎', -1)")
+        ' The household opened as frmBelcho2's 世帯主詳細 button opens it.
+        For Each v In {"FormName", "FormName2"} : Module1(v, "frmBelcho2") : Next
+        Module1("KB", True)
+        Module1("ID", 12L)
+        Dim shown As New List(Of String)
+        Using Answer(shown, DialogResult.Yes)
+            Using frm As New CALTARIO.frmBelcho3()
+                frm.Show()
+                Assert.Equal("山田一郎", Find(frm, "txtRenmei1").Text)
+                CType(Find(frm, "btnRenmeiDel1"), Button).PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"連名削除"}, shown.ToArray())
+        Assert.Equal({"|False"}, Sql("CALTARIO", "SELECT Renmei1, RenmeiKB1 FROM Believer WHERE HouseNo=12").ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub NewDeathRecordIsRegisteredWithItsDatesOfDeathAndBirth()
         Module1("FormName2", "frmKako")
         Dim shown As New List(Of String)
         Using Answer(shown, DialogResult.Yes)
@@ -95,14 +115,18 @@ Public Class FormRoutinesTests
                 Find(frm, "txtMonth").Text = "3"
                 Find(frm, "txtDay").Text = "15"
                 Find(frm, "txtDeathAge").Text = "不明"
+                CType(Find(frm, "cmbJapanYear"), ComboBox).SelectedItem = "昭和"
+                Find(frm, "txtBYear").Text = "15"
+                Find(frm, "txtBMonth").Text = "5"
+                Find(frm, "txtBDay").Text = "3"
                 Assert.Equal("2021", Find(frm, "lblYear1").Text)
                 CType(Find(frm, "btnRegist"), Button).PerformClick()
             End Using
         End Using
         Assert.Equal({"保存の確認"}, shown.ToArray())
-        Dim row = Sql("CALTARIO", "SELECT ID, BuddhistName, Seireki, Tuki, Hi, DeathAge, DeathDate FROM Old").Single().Split("|"c)
-        Assert.Equal({"1", "釋浄心", "2020", "3", "15", "-1"}, row.Take(6).ToArray())
-        Assert.Equal(#3/15/2020#, CDate(row(6)).Date)
+        Dim row = Sql("CALTARIO", "SELECT ID, BuddhistName, Seireki, Tuki, Hi, DeathAge, BirthWareki, BirthJapanYear, BirthNen, DeathDate, Birthday FROM Old").Single().Split("|"c)
+        Assert.Equal({"1", "釋浄心", "2020", "3", "15", "-1", "昭和", "15", "1940"}, row.Take(9).ToArray())
+        Assert.Equal({#3/15/2020#, #5/3/1940#}, {CDate(row(9)).Date, CDate(row(10)).Date})
     End Sub
 
     <Fact>
