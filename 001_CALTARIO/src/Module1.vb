@@ -71,7 +71,7 @@ Partial Module Module1
         End Get
     End Property
     '機能限定版の購入申込ページ
-    Public SaraOrderAddress As String = ""
+    Public SaraOrderAddress As String = "http://www.vendor.example"
 
     '■エディション
     Public AppSoftID As String = ""
