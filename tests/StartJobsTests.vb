@@ -1,6 +1,7 @@
-' The start of the program and the screens it opens that no other file defines: the start-up password
-' dialog that CheckRegist opens, the one-household screen that Sub Main opens for a house number, and the
-' cash book's entry and deposit dialogs, through the program's own code.
+' The start of the program and the screens it opens that no other file defines: the ended trial's message,
+' whose はい opens the order page, the start-up password dialog that CheckRegist opens, the one-household
+' screen that Sub Main opens for a house number, and the cash book's entry and deposit dialogs, through the
+' program's own code.
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 
@@ -77,6 +78,27 @@ Public Class StartJobsTests
             CType(Ctl(deposit, "btnRegister"), Button).PerformClick()
         End Using
         Assert.Equal("1|1|0|30000|99|1" & vbLf & "2|2|30000|0|88|1", Query(dir & "/SaraKeiriA.mdb", "SELECT ID, KouzaID, Shuunyuukingaku, Shishutukingaku, SkamokuNo, YSID FROM Meisai ORDER BY ID"))
+    End Sub
+
+    <Fact>
+    Public Sub AnsweringYesToTheEndedTrialOpensTheOrderPage()
+        ' A trial install past its end date, in a home of its own (Mono keeps HKEY_CURRENT_USER in ~/.mono/registry).
+        Dim home = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "trial-" & Guid.NewGuid().ToString("N"))
+        Dim key = Path.Combine(home, ".mono", "registry", "CurrentUser", "software", "rhizome", "sara")
+        Directory.CreateDirectory(key)
+        File.WriteAllText(Path.Combine(key, "values.xml"), "<values><value name=""LimVer"" type=""string"">1</value><value name=""LimDt"" type=""string"">2000/01/01</value></values>")
+        Dim log = Environment.GetEnvironmentVariable("WINHOST_OPEN_LOG")
+        Dim start As New Diagnostics.ProcessStartInfo("mono", """" & GetType(CALTARIO.mainmenu).Assembly.Location & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("HOME") = home
+        ' The program started as the user starts it, and the message box's はい (its Yes button) clicked.
+        Using program = Diagnostics.Process.Start(start),
+              answer = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", "search --sync --onlyvisible --name ^Yes$ mousemove --window %1 10 10 click 1") With {.UseShellExecute = False})
+            Dim ended = program.WaitForExit(60000)
+            If Not ended Then program.Kill()
+            If Not answer.HasExited Then answer.Kill()
+            Assert.True(ended)
+        End Using
+        Assert.Contains("http://www.vendor.example", If(File.Exists(log), File.ReadAllText(log), ""))
     End Sub
 
     ''' <summary>Builds the shipped databases into a new folder and points caltario.ini at them.</summary>
