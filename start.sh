@@ -14,8 +14,8 @@ if [ -f "$top/001_CALTARIO/db/build.sh" ] && [ -z "$(ls -A "$data/SaraBackUpData
 fi
 
 # What an installer puts into C:\CALTARIO beside the program: the Excel templates the program names and the
-# calendar tables of the weekly schedule (rok.ini, hol\<year>.ini), kept where the user has changed them.
-cp -rn "$top/001_CALTARIO/xls_user" "$top/001_CALTARIO/calendar/." "$data/"
+# calendar tables of the weekly schedule (rok.ini, hol\<year>.ini) and the settings (caltario.ini), kept where the user has changed them.
+cp -rn "$top/001_CALTARIO/xls_user" "$top/001_CALTARIO/calendar/." "$top/001_CALTARIO/caltario.ini" "$data/"
 
 # The install state an installer leaves: a trial install (LimVer = "1"), under HKEY_CURRENT_USER, the hive
 # Sub Main reads first. The trial's end date is stored by the program itself on its first start.
