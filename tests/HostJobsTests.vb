@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 
-' Jobs that go through the Windows host: settings in caltario.ini (the kernel32 INI calls), files under
-' C:\CALTARIO named in either case, documents handed to the desktop. tests/run maps C:\ onto a temporary
-' folder and logs what is handed to the desktop (stubs/host).
+' Jobs that go through the Windows host: settings in caltario.ini (the kernel32 INI calls), the shipped
+' one included, files under C:\CALTARIO named in either case, documents handed to the desktop. tests/run
+' maps C:\ onto a temporary folder and logs what is handed to the desktop (stubs/host).
 Public Class HostJobsTests
 
     ' Answers the next message box the code shows with the given button.
@@ -34,6 +34,38 @@ Public Class HostJobsTests
             again.Show()
             Assert.Equal(slip, again.Controls.Find("txtFileName1", True)(0).Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShippedSettingsNameTheColumnsOfTheDeathRegisterAndScheduleExports()
+        ' caltario.ini as start.sh installs it beside the register that tests/run builds in C:\CALTARIO.
+        Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        File.Copy(Path.Combine(top, "001_CALTARIO", "caltario.ini"), "C:\CALTARIO\caltario.ini", True)
+        CALTARIO.SetOleDbconnection.ConnectionText("")
+        For Each id In {"2", "3", "9", "11", "12"}
+            Dim csv = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "export" & id & ".csv")
+            ' The file dialog is given the file and saves; the message that follows is answered.
+            Dim answer As New Timer With {.Interval = 50}
+            AddHandler answer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                            Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text = "新しいファイル.CSV")
+                                            If name Is Nothing Then f.DialogResult = DialogResult.OK : Continue For
+                                            name.Text = csv
+                                            f.AcceptButton.PerformClick()
+                                        Next
+                                    End Sub
+            ' Opened as the main menu opens its CSV書き出し entry.
+            CALTARIO.Clear_Variable.ClearScreenTransitionVariable()
+            For Each v In {"FormName", "FormName2"} : Module1(v, id) : Next
+            Using frm As New CALTARIO.frmCSV()
+                frm.Controls.Find("lblFormID", True)(0).Text = id
+                frm.Show()
+                answer.Start()
+                CType(frm.Controls.Find("btnWriteCSV", True)(0), Button).PerformClick()
+            End Using
+            answer.Dispose()
+            Assert.Contains("戒名", File.ReadAllLines(csv, Text.Encoding.GetEncoding(932))(0))
+        Next
     End Sub
 
     <Fact>
