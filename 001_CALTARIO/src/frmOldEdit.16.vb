@@ -203,6 +203,11 @@ Partial Public Class frmOldEdit
                 intDeathAge = CInt(Val(txtDeathAge.Text))
         End Select
 
+        ' The western birth year: the era's base year plus the era year typed, as txtBDay_TextChanged counts it.
+        Dim strFirstYear As String = ""
+        If IsNumeric(txtBYear.Text) Then strFirstYear = GetFirstYear(txtBYear.Text)
+        lblBYear.Text = IIf(strFirstYear = "", "", Val(strFirstYear) + Val(txtBYear.Text)).ToString
+
         Try
             If blnNew Then
                 txtID.Text = CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Old;", "Old", "").ToString
@@ -339,6 +344,18 @@ Partial Public Class frmOldEdit
             XlsReportCtrl1.Cell("**初月忌中陰曜").Value = WeekdayName(Weekday(dtDay), True)
         Catch ex As System.Exception
         End Try
+    End Sub
+#End Region
+
+#Region "EnterKey"
+    Private Sub EnterKey_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtCharnelDate.KeyPress, dtSougiDate.KeyPress, txtBDay.KeyPress, txtBMonth.KeyPress, txtBYear.KeyPress, txtSougiDoshi.KeyPress, txtSougiKiroku.KeyPress, txtSougiPlace.KeyPress, txtSougiTeraName.KeyPress
+        'エンターキーが押されたら
+        If e.KeyChar = ChrW(13) Then
+            '例外を発生させないようにする
+            e.Handled = True
+            'タブ順で次の項目へフォーカスの移動
+            Me.SelectNextControl(CType(sender, Control), True, True, True, True)
+        End If
     End Sub
 #End Region
 
