@@ -284,7 +284,7 @@ Partial Public Class frmGenzaiEdit
         Me.lstZokugara.Focus()
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click, btnDelete.Click
 
         ' EditLineFlg starts False, so cancelling the confirmation leaves the form open with the
         ' flag unset.
@@ -561,11 +561,38 @@ Partial Public Class frmGenzaiEdit
     End Sub
 
 #End Region
-    Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
+    Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click, btnEnd.Click
         '行を反転させる
         EditLineFlg = True
 
         Me.Close()
+    End Sub
+
+    Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click, btnRegister.Click
+        ' Yes saves and closes, No closes without saving, Cancel stays on the form.
+        Select Case MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case Windows.Forms.DialogResult.Yes
+                Call RegisterGenzai()
+            Case Windows.Forms.DialogResult.Cancel
+                Exit Sub
+        End Select
+        EditLineFlg = True
+        Me.Close()
+    End Sub
+
+    Private Sub btnNextRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click, btnNextRegister.Click
+        Select Case MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case Windows.Forms.DialogResult.Yes
+                Call RegisterGenzai()
+            Case Windows.Forms.DialogResult.Cancel
+                Exit Sub
+        End Select
+        ' The next save adds a new row, as frmGenzaiEdit_Load's new-entry mode does.
+        If FormName2 = "frmBelcho2" Then UpdateKB = False Else KB = False
+        Call InitialValues_ButtonName.VarButtonNameDesignationConversion(0, 0, btnRegister, btnNextRegister, btnEnd)
+        Call InitialValues_ButtonName.VarMenuItemNameDesignationConversion(0, MenuItem2, MenuItem3, MenuItem4)
+        Call FormInit()
+        btnSelectHuman.Focus()
     End Sub
 
     ''' <summary>
