@@ -59,6 +59,9 @@ Public Class mainmenu
 
     Private Sub mainmenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = AppSoftName
+        ' The living members' and the file links' screens work on these shared connections.
+        SetOleDbconnection.ConnectionText("Genzai")
+        SetOleDbconnection.ConnectionText("FileLink")
         If MenuItem7.MenuItems.Count <> 0 Then MenuCashbook_Click(MenuItem7.MenuItems(0), Nothing)
     End Sub
 
