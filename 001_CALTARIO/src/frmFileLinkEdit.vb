@@ -339,9 +339,10 @@ Public Class frmFileLinkEdit
         Dim strData As String
         Dim strPath As String
 
-        ' The link folder sits on the same drive as the DataDir setting: a root of "D:\" gives
-        ' "D:\CALTARIO\filelink\", and any C drive gives "C:\CALTARIO\filelink\".
-        key1 = System.IO.Path.GetPathRoot(InitialValues.IniMDB_InitialValues("DataDir").ToString())
+        ' The link folder sits on the same drive as the DataDir setting, named by its first letter
+        ' (Mono's GetPathRoot knows no drive letters): "D:\…" gives "D:\CALTARIO\filelink\", and
+        ' any C drive gives "C:\CALTARIO\filelink\".
+        key1 = InitialValues.IniMDB_InitialValues("DataDir").ToString()
         If Microsoft.VisualBasic.Left(StrConv(key1, VbStrConv.Uppercase), 1) = "C" Then
             strPath = "C:\CALTARIO\filelink\"
         Else
