@@ -34,6 +34,10 @@ Partial Class frmBelcho2
     Friend WithEvents btnGakkiNew As System.Windows.Forms.Button
     Friend WithEvents btnGakkiEdit As System.Windows.Forms.Button
     Friend WithEvents btnEnd As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents dgFileLink As System.Windows.Forms.DataGridView
+    Friend WithEvents btnFileLinkNew As System.Windows.Forms.Button
+    Friend WithEvents btnFileLinkEdit As System.Windows.Forms.Button
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -59,9 +63,14 @@ Partial Class frmBelcho2
         Me.btnGakkiNew = New System.Windows.Forms.Button
         Me.btnGakkiEdit = New System.Windows.Forms.Button
         Me.btnEnd = New System.Windows.Forms.Button
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.dgFileLink = New System.Windows.Forms.DataGridView
+        Me.btnFileLinkNew = New System.Windows.Forms.Button
+        Me.btnFileLinkEdit = New System.Windows.Forms.Button
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
         Me.SuspendLayout()
         '
         'Label1
@@ -156,7 +165,7 @@ Partial Class frmBelcho2
         '
         Me.GroupBox1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
         Me.GroupBox1.Location = New System.Drawing.Point(16, 108)
-        Me.GroupBox1.Size = New System.Drawing.Size(656, 176)
+        Me.GroupBox1.Size = New System.Drawing.Size(656, 128)
         Me.GroupBox1.Text = "過去帳"
         Me.GroupBox1.Name = "GroupBox1"
         '
@@ -167,7 +176,7 @@ Partial Class frmBelcho2
         Me.dgOld.ReadOnly = True
         Me.dgOld.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgOld.Location = New System.Drawing.Point(8, 24)
-        Me.dgOld.Size = New System.Drawing.Size(512, 144)
+        Me.dgOld.Size = New System.Drawing.Size(512, 96)
         Me.dgOld.Name = "dgOld"
         '
         'btnOldNew
@@ -189,8 +198,8 @@ Partial Class frmBelcho2
         'GroupBox2
         '
         Me.GroupBox2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.GroupBox2.Location = New System.Drawing.Point(16, 292)
-        Me.GroupBox2.Size = New System.Drawing.Size(656, 176)
+        Me.GroupBox2.Location = New System.Drawing.Point(16, 244)
+        Me.GroupBox2.Size = New System.Drawing.Size(656, 128)
         Me.GroupBox2.Text = "現在帳(家族帳)"
         Me.GroupBox2.Name = "GroupBox2"
         '
@@ -201,7 +210,7 @@ Partial Class frmBelcho2
         Me.dgGenzai.ReadOnly = True
         Me.dgGenzai.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgGenzai.Location = New System.Drawing.Point(8, 24)
-        Me.dgGenzai.Size = New System.Drawing.Size(512, 144)
+        Me.dgGenzai.Size = New System.Drawing.Size(512, 96)
         Me.dgGenzai.Name = "dgGenzai"
         '
         'btnGenzaiNew
@@ -223,8 +232,8 @@ Partial Class frmBelcho2
         'GroupBox3
         '
         Me.GroupBox3.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.GroupBox3.Location = New System.Drawing.Point(16, 476)
-        Me.GroupBox3.Size = New System.Drawing.Size(656, 176)
+        Me.GroupBox3.Location = New System.Drawing.Point(16, 380)
+        Me.GroupBox3.Size = New System.Drawing.Size(656, 128)
         Me.GroupBox3.Text = "月参り"
         Me.GroupBox3.Name = "GroupBox3"
         '
@@ -235,7 +244,7 @@ Partial Class frmBelcho2
         Me.dgGakki.ReadOnly = True
         Me.dgGakki.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgGakki.Location = New System.Drawing.Point(8, 24)
-        Me.dgGakki.Size = New System.Drawing.Size(512, 144)
+        Me.dgGakki.Size = New System.Drawing.Size(512, 96)
         Me.dgGakki.Name = "dgGakki"
         '
         'btnGakkiNew
@@ -257,10 +266,44 @@ Partial Class frmBelcho2
         'btnEnd
         '
         Me.btnEnd.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
-        Me.btnEnd.Location = New System.Drawing.Point(552, 660)
+        Me.btnEnd.Location = New System.Drawing.Point(552, 652)
         Me.btnEnd.Size = New System.Drawing.Size(120, 32)
         Me.btnEnd.Text = "閉じる"
         Me.btnEnd.Name = "btnEnd"
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.GroupBox4.Location = New System.Drawing.Point(16, 516)
+        Me.GroupBox4.Size = New System.Drawing.Size(656, 128)
+        Me.GroupBox4.Text = "外部ファイルリンク"
+        Me.GroupBox4.Name = "GroupBox4"
+        '
+        'dgFileLink
+        '
+        Me.dgFileLink.AllowUserToAddRows = False
+        Me.dgFileLink.AllowUserToDeleteRows = False
+        Me.dgFileLink.ReadOnly = True
+        Me.dgFileLink.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgFileLink.Location = New System.Drawing.Point(8, 24)
+        Me.dgFileLink.Size = New System.Drawing.Size(512, 96)
+        Me.dgFileLink.Name = "dgFileLink"
+        '
+        'btnFileLinkNew
+        '
+        Me.btnFileLinkNew.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.btnFileLinkNew.Location = New System.Drawing.Point(528, 24)
+        Me.btnFileLinkNew.Size = New System.Drawing.Size(120, 32)
+        Me.btnFileLinkNew.Text = "新規登録"
+        Me.btnFileLinkNew.Name = "btnFileLinkNew"
+        '
+        'btnFileLinkEdit
+        '
+        Me.btnFileLinkEdit.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.btnFileLinkEdit.Location = New System.Drawing.Point(528, 60)
+        Me.btnFileLinkEdit.Size = New System.Drawing.Size(120, 32)
+        Me.btnFileLinkEdit.Text = "訂正"
+        Me.btnFileLinkEdit.Name = "btnFileLinkEdit"
         Me.GroupBox1.Controls.Add(Me.dgOld)
         Me.GroupBox1.Controls.Add(Me.btnOldNew)
         Me.GroupBox1.Controls.Add(Me.btnOldEdit)
@@ -270,12 +313,16 @@ Partial Class frmBelcho2
         Me.GroupBox3.Controls.Add(Me.dgGakki)
         Me.GroupBox3.Controls.Add(Me.btnGakkiNew)
         Me.GroupBox3.Controls.Add(Me.btnGakkiEdit)
+        Me.GroupBox4.Controls.Add(Me.dgFileLink)
+        Me.GroupBox4.Controls.Add(Me.btnFileLinkNew)
+        Me.GroupBox4.Controls.Add(Me.btnFileLinkEdit)
         '
         'frmBelcho2
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
-        Me.ClientSize = New System.Drawing.Size(688, 708)
+        Me.ClientSize = New System.Drawing.Size(688, 700)
         Me.Controls.Add(Me.btnEnd)
+        Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
@@ -293,6 +340,7 @@ Partial Class frmBelcho2
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox4.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

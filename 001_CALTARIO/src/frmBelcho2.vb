@@ -21,6 +21,7 @@ Public Class frmBelcho2
 
         SetOleDbconnection.ConnectionText("")
         SetOleDbconnection.ConnectionText("Genzai")
+        SetOleDbconnection.ConnectionText("FileLink")
 
         lblHouseNo.Text = ID.ToString
         lblSetainushi.Text = ""
@@ -36,6 +37,7 @@ Public Class frmBelcho2
         dgOld.DataSource = FillTable("SELECT ID, BuddhistName, DeathDate, Zokugara, DeathAge FROM Old WHERE HouseNo = ? ORDER BY DeathDate", objOleDbconnection)
         dgGenzai.DataSource = FillTable("SELECT ID, FamilyName, Name, Zokugara, BirthDay FROM Genzai WHERE HouseNo = ? ORDER BY ID", GOleDbconnection)
         dgGakki.DataSource = FillTable("SELECT ID, Tantou, DayNo, HourNo, MinuteNo, Memo1 FROM GakkiMeisai WHERE HouseNo = ? ORDER BY ID", objOleDbconnection)
+        dgFileLink.DataSource = FillTable("SELECT ID, LinkDate, Title, FileName FROM FileLink WHERE HouseNo = ? ORDER BY ID", FOleDbconnection)
     End Sub
 
     Private Function FillTable(ByVal SelectText As String, ByVal Connection As OleDbConnection) As DataTable
@@ -109,6 +111,20 @@ Public Class frmBelcho2
 
     Private Sub btnGakkiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGakkiEdit.Click, dgGakki.DoubleClick
         If SetEditMode(dgGakki, True) Then ShowEdit(mainmenu.NewScreen("frmGakkiEdit"))
+    End Sub
+
+    Private Sub btnFileLinkNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileLinkNew.Click
+        SetEditMode(dgFileLink, False)
+        Dim frm As Form = mainmenu.NewScreen("frmFileLinkEdit")
+        If frm Is Nothing Then Exit Sub
+        ' frmFileLinkEdit keeps the household set here when FormName is frmBelcho2.
+        frm.Controls.Find("txtHouseNo", True)(0).Text = ID.ToString
+        frm.Controls.Find("txtHousehold", True)(0).Text = lblSetainushi.Text
+        ShowEdit(frm)
+    End Sub
+
+    Private Sub btnFileLinkEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileLinkEdit.Click, dgFileLink.DoubleClick
+        If SetEditMode(dgFileLink, True) Then ShowEdit(mainmenu.NewScreen("frmFileLinkEdit"))
     End Sub
 
     Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
