@@ -56,8 +56,11 @@ Namespace VBReport
             Public WriteOnly Property Value As Object
                 Set(ByVal v As Object)
                     If target Is Nothing Then Exit Property
+                    ' Emptied first: a marker a .xlsx template holds as an inline string (t="inlineStr")
+                    ' would keep its text over a new string, which NPOI stores beside it.
+                    target.SetBlank()
                     If v Is Nothing OrElse TypeOf v Is DBNull Then
-                        target.SetBlank()
+                        Exit Property
                     ElseIf TypeOf v Is Date Then
                         target.SetCellValue(CDate(v))
                     ElseIf TypeOf v Is Boolean Then
