@@ -39,6 +39,7 @@ Public Class mainmenu
         "4|檀信徒名簿(エクセル)|VariableList.frmBelieverList", "4|檀信徒名簿一覧表(エクセル)|VariableList.frmBelieverList2", _
         "4|過去帳短冊(エクセル)|VariableList.frmOldList1", "4|家別現在帳(エクセル)|VariableList.frmHousespecificFamilybook", _
         "4|家別過去帳(エクセル)|VariableList.frmOldByHouse", _
+        "4|Excel自由設計(世帯)|frmPrintSara|frmSearchPrint|VariableList", "4|Excel差込印刷(世帯)|frmPrintSara|frmSearchPrint|ExcelSelect", _
         "5|バックアップ|SaraSave", "5|データの復元|frmFukugen", "5|データベースの最適化|clsDatabase_Utility", _
         "5|起動パスワードの設定|frmSetPwd|0", "5|管理者パスワードの設定|frmSetPwd|1"}
 
@@ -117,6 +118,7 @@ Public Class mainmenu
         ChikanFormName = Part(3)
         PrintfromFG = Part(3)
         PrintfromFormName = IIf(Screen = "frmPrintFile", Part(3), Part(4))
+        InitWriteXml(Screen)
 
         Obj = NewScreen(Screen)
         If Obj Is Nothing Then Return Nothing
@@ -130,6 +132,8 @@ Public Class mainmenu
                 SetLabel(frm, "lblFormID", Part(3))
             Case "frmSaveRef"
                 SetLabel(frm, "lblFormID", "1")
+            Case "frmPrintSara"
+                PrintChuuinFileName = Part(4)
             Case "frmSetPwd"
                 SetLabel(frm, "lblPasswordType", Part(3))
             Case "frmShori"
