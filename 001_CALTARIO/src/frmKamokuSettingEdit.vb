@@ -70,7 +70,7 @@ Public Class frmKamokuSettingEdit
                 Me.txtSKamoku.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("SkamokuName").ToString
                 Me.txtNarabi.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("Narabi").ToString
                 Me.txtYosan.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("Yosan").ToString
-                Me.lblID.Text = Module1.ID.ToString
+                Me.lblID.Text = ID.ToString
                 Me.lblCID.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("CkamokuNo").ToString
                 Me.lblDID.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("DkamokuNo").ToString
                 Me.lblSID.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("SkamokuNo").ToString
