@@ -93,7 +93,7 @@ Partial Public Class frmOriginalSlip
                                 strSkamokuNo = dsKamoku.Tables("MasterKoumoku").DefaultView(0).Item("SkamokuNo").ToString() '消費税科目No
                                 strDkamokuName = dsKamoku.Tables("MasterKoumoku").DefaultView(0).Item("DkamokuName").ToString() '借方科目名
                                 strCkamokuName = dsKamoku.Tables("MasterKoumoku").DefaultView(0).Item("CkamokuName").ToString() '貸方科目名
-                                strSkoumokuName = dsKamoku.Tables("MasterKoumoku").DefaultView(0).Item("SkoumokuName").ToString() '消費税科目名
+                                strSkoumokuName = dsKamoku.Tables("MasterKoumoku").DefaultView(0).Item("SkamokuName").ToString() '消費税科目名
                             End If
                         Catch ex As Exception
                         Finally
