@@ -1668,7 +1668,9 @@ Public Class frmCSV
             .Items.Add("備考3", True)
         End With
 
-        ConStr = "SELECT Meisai.*,ID AS 通番,MeisaiDate AS 仕訳日,KamokuID AS 科目ID,DkamokuNo AS 大科目番号,CkamokuNo AS 中科目番号,SkamokuNo AS 小科目番号,DkamokuName AS 大科目,CkamokuName AS 中科目,SkoumokuName AS 小科目,Shuunyuukingaku AS 収入金額,Shishutukingaku AS 支出金額,HouseNo AS 相手先番号,Trim(Setainushi) AS 相手先名,Hyouzijun AS 表示順,KouzaID AS 取扱番号,Trim(Kouza) AS 取扱,HanyouNo AS 汎用番号,SeiriNo AS 整理番号,Trim(Renmei1) AS 連名1,Trim(Renmei2) AS 連名2,Trim(Renmei3) AS 連名3,Trim(Renmei4) AS 連名4,Trim(Renmei5) AS 連名5,Trim(Renmei6) AS 連名6,Trim(Memo1) AS 備考1,Trim(Memo2) AS 備考2,Trim(Memo3) AS 備考3 FROM Meisai"
+        ' The household's kana name and district are read from Believer in the register (the Sara file).
+        Dim Household As String = "FROM Believer IN '" & InitialValues.IniMDB_InitialValues("SaraFileName").ToString() & "' WHERE Believer.HouseNo & '' = Meisai.HouseNo)"
+        ConStr = "SELECT Meisai.*,ID AS 通番,MeisaiDate AS 仕訳日,KamokuID AS 科目ID,DkamokuNo AS 大科目番号,CkamokuNo AS 中科目番号,SkamokuNo AS 小科目番号,DkamokuName AS 大科目,CkamokuName AS 中科目,SkoumokuName AS 小科目,Shuunyuukingaku AS 収入金額,Shishutukingaku AS 支出金額,HouseNo AS 相手先番号,Trim(Setainushi) AS 相手先名,(SELECT Trim(FamilyNameKana & ' ' & NameKana) " & Household & " AS " & InitialValues.IniBeliever_InitialValues("CultType").ToString() & "名カナ,(SELECT Trim(SectionName) " & Household & " AS 地区名,Hyouzijun AS 表示順,KouzaID AS 取扱番号,Trim(Kouza) AS 取扱,HanyouNo AS 汎用番号,SeiriNo AS 整理番号,Trim(Renmei1) AS 連名1,Trim(Renmei2) AS 連名2,Trim(Renmei3) AS 連名3,Trim(Renmei4) AS 連名4,Trim(Renmei5) AS 連名5,Trim(Renmei6) AS 連名6,Trim(Memo1) AS 備考1,Trim(Memo2) AS 備考2,Trim(Memo3) AS 備考3 FROM Meisai"
 
         '出力条件
         If ReferenceText <> vbNullString Then ConStr = ConStr & " WHERE " & ReferenceText

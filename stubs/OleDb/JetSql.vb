@@ -54,7 +54,7 @@ Namespace Global.System.Data.OleDb
 
         ' ---------------------------------------------------------------- SQL text
 
-        ''' <summary>Jet SQL to SQLite SQL. <paramref name="attach"/> gets the file of INSERT INTO t IN 'file'.</summary>
+        ''' <summary>Jet SQL to SQLite SQL. <paramref name="attach"/> gets the file of INSERT INTO t IN 'file' or FROM t IN 'file'.</summary>
         Public Shared Function Translate(ByVal sql As String, ByRef attach As String) As String
             Dim t As List(Of Tok) = Tokenize(sql)
             Dim n As Integer = 0
@@ -92,6 +92,14 @@ Namespace Global.System.Data.OleDb
                     t(2) = New Tok("w"c, AttachName & "." & t(2).Text, t(2).Name)
                 End If
             End If
+            ' … FROM T IN 'file' … (a table of another database file): the file is attached for the statement
+            For k As Integer = t.Count - 2 To 2 Step -1
+                If t(k).Is("IN") AndAlso t(k + 1).Kind = "s"c AndAlso t(k - 1).Kind = "w"c AndAlso t(k - 2).Is("FROM") Then
+                    attach = t(k + 1).Text.Substring(1, t(k + 1).Text.Length - 2).Replace("''", "'")
+                    t.RemoveRange(k, 2)
+                    t(k - 1) = New Tok("w"c, AttachName & "." & t(k - 1).Text, t(k - 1).Name)
+                End If
+            Next
             ' Jet's + adds numbers and joins strings; & joins anything, Null as "".
             Fold(t, "+", "jetplus", True)
             Fold(t, "&", "jetcat", False)

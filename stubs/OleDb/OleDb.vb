@@ -390,7 +390,7 @@ Namespace Global.System.Data.OleDb
             Return New OleDbParameter()
         End Function
 
-        ''' <summary>Runs the text as SQLite SQL, attaching the file of an INSERT INTO … IN 'file' first.</summary>
+        ''' <summary>Runs the text as SQLite SQL, attaching the file of an INSERT INTO … IN 'file' or FROM … IN 'file' first.</summary>
         Private Function Run(Of T)(ByVal work As Func(Of SqliteCommand, T)) As T
             If Connection Is Nothing OrElse Connection.State <> ConnectionState.Open Then
                 Throw New InvalidOperationException("ExecuteNonQuery requires an open and available Connection.")
