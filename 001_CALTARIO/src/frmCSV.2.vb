@@ -42,7 +42,7 @@ Partial Public Class frmCSV
     End Sub
 
     Private Sub GakkiWriteCSV()
-        WriteCheckedCSV(InitialValues.IniMDB_InitialValues("IEFileName").ToString(), "月参り基礎情報CSV")
+        WriteCheckedCSV(InitialValues.IniMDB_InitialValues("SaraFileName").ToString(), "月参り基礎情報CSV")
     End Sub
 
     Private Sub HoshiWriteCSV()
