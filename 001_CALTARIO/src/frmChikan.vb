@@ -232,7 +232,7 @@ Partial Class frmChikan
 
         Try
             ' 0 uses the Genzai file for the Genzai table and the Sara file otherwise; 5 uses the
-            ' Zaisan file.
+            ' Zaisan file; the other values (a cash book chosen) use the cash book's file.
             Select Case SARASoftName
                 Case 0
                     If MdbName = "Genzai" Then
@@ -243,6 +243,8 @@ Partial Class frmChikan
                     End If
                 Case 5
                     OleDbConn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniMDB_InitialValues("ZaisanFileName").ToString & ";")
+                Case Else
+                    OleDbConn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & KOleDbCon & ";")
             End Select
 
             OleDbDataAdapter1 = New OleDb.OleDbDataAdapter(mdbText, OleDbConn)
