@@ -75,8 +75,8 @@ Public Class frmSort
                         For ii As Integer = 60 To 85
                             If Module1.UseNenki(ii - 60) = True Then
                                 dt1.Add(New clsFieldNames(Module1.NenkiMark(ii - 60), NenkiFieldName(ii - 60)))
-                                dt2.Add(New clsFieldNames(Module1.NenkiMark(ii - 60), NenkiFieldName(ii - 60)))
-                                dt3.Add(New clsFieldNames(Module1.NenkiMark(ii - 60), NenkiFieldName(ii - 60)))
+                                dt2.Add(New clsFieldNames2(Module1.NenkiMark(ii - 60), NenkiFieldName(ii - 60)))
+                                dt3.Add(New clsFieldNames3(Module1.NenkiMark(ii - 60), NenkiFieldName(ii - 60)))
                             End If
                         Next
                     End If
@@ -165,8 +165,8 @@ Public Class frmSort
                         For ii As Integer = 49 To 73
                             If Module1.UseNenki(ii - 49) = True Then
                                 dt1.Add(New clsFieldNames(Module1.NenkiMark(ii - 49), NenkiFieldName(ii - 49)))
-                                dt2.Add(New clsFieldNames(Module1.NenkiMark(ii - 49), NenkiFieldName(ii - 49)))
-                                dt3.Add(New clsFieldNames(Module1.NenkiMark(ii - 49), NenkiFieldName(ii - 49)))
+                                dt2.Add(New clsFieldNames2(Module1.NenkiMark(ii - 49), NenkiFieldName(ii - 49)))
+                                dt3.Add(New clsFieldNames3(Module1.NenkiMark(ii - 49), NenkiFieldName(ii - 49)))
                             End If
                         Next
                     End If

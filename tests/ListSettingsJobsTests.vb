@@ -1,0 +1,32 @@
+Imports System.Windows.Forms
+
+' The main menu's 一覧の設定 screens, opened as its entries open them, on the databases tests/run builds
+' into C:\CALTARIO: the sort keys of a list (並び替え).
+Public Class ListSettingsJobsTests
+
+    Public Sub New()
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
+        CALTARIO.SetOleDbconnection.ConnectionText("")
+    End Sub
+
+    ' The main menu shown, then the 一覧の設定 entry of that text opened as its click opens it, but modeless.
+    Private Shared Function FromTheMenu(ByVal menu As CALTARIO.mainmenu, ByVal text As String) As Form
+        menu.Show()
+        Dim entry = menu.Menu.MenuItems(1).MenuItems.Cast(Of MenuItem).Single(Function(m) m.Text = text).Tag
+        Return CType(menu.GetType().GetMethod("OpenScreen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {entry, False}), Form)
+    End Function
+
+    <Fact>
+    Public Sub AMemorialYearChosenAsTheSecondKeyOrdersTheDeathRegisterByIt()
+        Using menu As New CALTARIO.mainmenu
+            Dim sort = FromTheMenu(menu, "並び替え(過去帳)")
+            Dim second = CType(sort.Controls.Find("lstSort2", True)(0), ComboBox)
+            ' The memorial years come last in the list; a key typed in it looks each entry's label up.
+            Dim year = second.GetItemText(second.Items(second.Items.Count - 1))
+            second.SelectedIndex = second.FindStringExact(year)
+            CType(sort.Controls.Find("btnSort", True)(0), Button).PerformClick()
+        End Using
+        Assert.Matches("^OLD\.ID, OLD\.Nenki\d+, OLD\.ID$", CALTARIO.InitialValues.IniSort_InitialValues("SortSaveOld").ToString())
+    End Sub
+
+End Class
