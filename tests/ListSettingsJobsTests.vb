@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ' The main menu's 一覧の設定 screens, opened as its entries open them, on the databases tests/run builds
-' into C:\CALTARIO: the sort keys of a list (並び替え).
+' into C:\CALTARIO: the sort keys of a list (並び替え) and the columns of a CSV export (CSV書き出し).
 Public Class ListSettingsJobsTests
 
     Public Sub New()
@@ -27,6 +27,23 @@ Public Class ListSettingsJobsTests
             CType(sort.Controls.Find("btnSort", True)(0), Button).PerformClick()
         End Using
         Assert.Matches("^OLD\.ID, OLD\.Nenki\d+, OLD\.ID$", CALTARIO.InitialValues.IniSort_InitialValues("SortSaveOld").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub AColumnMovedUpOrDownStaysTickedForTheExport()
+        Using menu As New CALTARIO.mainmenu
+            Dim csv = FromTheMenu(menu, "CSV書き出し(過去帳)")
+            Dim columns = CType(csv.Controls.Find("CheckedListBox1", True)(0), CheckedListBox)
+            Dim moved = columns.Items(2).ToString()
+            columns.SetSelected(2, True)
+            CType(csv.Controls.Find("Button3", True)(0), Button).PerformClick()
+            Assert.Equal(moved, columns.Items(1).ToString())
+            Assert.True(columns.GetItemChecked(1))
+            CType(csv.Controls.Find("Button4", True)(0), Button).PerformClick()
+            Assert.Equal(moved, columns.Items(2).ToString())
+            Assert.True(columns.GetItemChecked(2))
+            csv.Close()
+        End Using
     End Sub
 
 End Class

@@ -2455,9 +2455,9 @@ Public Class frmCSV
         strSelectItem = CheckedListBox1.SelectedItem.ToString
 
         CheckedListBox1.Items.Insert(intSelectItemIndex, strSelectItem)
-        CheckedListBox1.SetItemChecked(intSelectItemIndex, True)
 
         CheckedListBox1.Items.RemoveAt(intSelectItemIndex + 2)
+        CheckedListBox1.SetItemChecked(intSelectItemIndex, True)
         CheckedListBox1.SetSelected(intSelectItemIndex, True)
     End Sub
 
@@ -2471,15 +2471,15 @@ Public Class frmCSV
 
         ' Moving down inserts the copy two places below, after the next item, then removes the
         ' original. Example with 5 items at index 3: the copy goes in at 5, the end of the
-        ' list, index 3 is removed, and the copy, now at 4, is selected. The last item, or no
+        ' list, index 3 is removed, and the copy, now at 4, is ticked and selected. The last item, or no
         ' selection, exits early.
         intSelectItemIndex = CheckedListBox1.SelectedIndex + 2
         strSelectItem = CheckedListBox1.SelectedItem.ToString
 
         CheckedListBox1.Items.Insert(intSelectItemIndex, strSelectItem)
-        CheckedListBox1.SetItemChecked(intSelectItemIndex, True)
 
         CheckedListBox1.Items.RemoveAt(intSelectItemIndex - 2)
+        CheckedListBox1.SetItemChecked(intSelectItemIndex - 1, True)
         CheckedListBox1.SetSelected(intSelectItemIndex - 1, True)
     End Sub
 
