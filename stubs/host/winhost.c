@@ -56,7 +56,7 @@ static int at_top(const char *name)
     return strstr(top, key) != NULL;
 }
 
-static const char *drive_rest(const char *p)
+static const char *drive_rest(const char *p, int *shared)
 {
     if (!p) return NULL;
     if (((*p | 32) >= 'a' && (*p | 32) <= 'z') && p[1] == ':' && (p[2] == '\\' || p[2] == '/' || !p[2]))
@@ -64,15 +64,23 @@ static const char *drive_rest(const char *p)
     for (const char *q = p; (q = strchr(q, '/')); q++)
         if (((q[1] | 32) >= 'a' && (q[1] | 32) <= 'z') && q[2] == ':' && (q[3] == '\\' || q[3] == '/')) return q + 4;
     /* A backslash first names the root of the current drive; Mono (MONO_IOMAP) hands that on as "/x", and its
-     * process code drops the drive of "C:\x" the same way: a rooted name that this machine's root lacks. */
-    if (p[0] == '/' && p[1] && p[1] != '/' && getenv("WINHOST_ROOT") && !at_top(p + 1)) return p + 1;
+     * process code drops the drive of "C:\x" the same way: a rooted name that this machine's root lacks, or
+     * (*shared: its first folder is in this machine's root too, as /tmp or a stray /CALTARIO) that this machine
+     * lacks and the drive has, which map checks. */
+    if (p[0] == '/' && p[1] && p[1] != '/' && getenv("WINHOST_ROOT")) {
+        struct stat st;
+        REAL(lstat);
+        if (!at_top(p + 1)) return p + 1;
+        if (real(p, &st) != 0) { *shared = 1; return p + 1; }
+    }
     return NULL;
 }
 
 /* Maps p into out and returns out, or returns p itself when it names no drive. */
 static const char *map(const char *p, char *out)
 {
-    const char *r = drive_rest(p), *root = getenv("WINHOST_ROOT");
+    int shared = 0;
+    const char *r = drive_rest(p, &shared), *root = getenv("WINHOST_ROOT");
     if (!r || !root || !*root) return p;
     size_t n = strlen(root), top = n;
     if (n >= PATH_MAX) return p;
@@ -104,7 +112,9 @@ static const char *map(const char *p, char *out)
         }
         n += k; r += k;
     }
-    return out;
+    struct stat st;
+    REAL(lstat);
+    return shared && real(out, &st) != 0 ? p : out;
 }
 
 #define P1(ret, name, params, args) \
