@@ -48,6 +48,8 @@ Public Class frmMasterUser
             objCommand.Connection = objConnection
             objConnection.Open()
             objCommand.ExecuteNonQuery()
+            ' The prints read the temple's name as TeraName in caltario.ini (frmPrintSara, the week's **寺院名).
+            WritePrivateProfileString("Startup", "TeraName", frmSearchMaster.GetCallerText(Me, "txtTempleName"), SaraPath & "\caltario.ini")
             Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "寺院情報", MessageBoxButtons.OK, MessageBoxIcon.Error)
