@@ -47,6 +47,8 @@ Partial Public Class frmGenzaiEdit
             chklstSex.SetItemChecked(intLoop, False)
         Next intLoop
         lstZokugara.Visible = False
+        ' A new member opened from the household screen (frmBelcho2) is that household's, as 選択 fills it.
+        If FormName2 = "frmBelcho2" And UpdateKB = False Then frmSearchHome.CopyHouseholdOf(Me, "frmGenzaiEdit", ID)
 
         FormInitPicData()
     End Sub

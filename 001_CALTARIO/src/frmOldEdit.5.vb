@@ -148,6 +148,8 @@ Partial Public Class frmOldEdit
     '新規登録：入力欄を空にし、写真の有無を表示する
     Private Sub FormInit()
         FormInitClear()
+        ' A new record opened from the household screen (frmBelcho2) is that household's, as 選択 fills it.
+        If FormName2 = "frmBelcho2" Then frmSearchHome.CopyHouseholdOf(Me, "frmOldEdit", ID)
         FormInitPicData()
     End Sub
 

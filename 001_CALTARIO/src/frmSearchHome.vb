@@ -41,10 +41,28 @@ Public Class frmSearchHome
 
         If dgvHome.CurrentRow Is Nothing Then Exit Sub
 
-        Dim objRow As DataRowView = dgvHome.CurrentRow.DataBoundItem
+        CopyHousehold(Owner, FormName, dgvHome.CurrentRow.DataBoundItem)
+        Me.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' The household of this house number copied into the caller as 選択 copies the chosen one: the
+    ''' household screen (frmBelcho2) hands its household so to a new record opened from it.
+    ''' </summary>
+    Friend Shared Sub CopyHouseholdOf(ByVal Owner As Form, ByVal Caller As String, ByVal HouseNo As Long)
+        Dim objDataTable As New DataTable("Believer")
+        Dim objDataAdapter As New OleDbDataAdapter("SELECT * FROM Believer WHERE HouseNo = ?", frmSearchMaster.SaraConnection())
+        objDataAdapter.SelectCommand.Parameters.AddWithValue("HouseNo", HouseNo)
+        objDataAdapter.Fill(objDataTable)
+        If objDataTable.DefaultView.Count <> 0 Then CopyHousehold(Owner, Caller, objDataTable.DefaultView(0))
+    End Sub
+
+    ''' <summary>Copies a household row into the boxes of the calling form, as the caller that Caller names reads them.</summary>
+    Private Shared Sub CopyHousehold(ByVal Owner As Form, ByVal Caller As String, ByVal objRow As DataRowView)
         Dim strSetainushi As String = objRow("FamilyName").ToString & "　" & objRow("Name").ToString
 
-        Select Case FormName
+        Select Case Caller
             Case "frmOldEdit"
                 frmSearchMaster.SetCallerText(Owner, "txtFamilyName", strSetainushi)
                 frmSearchMaster.SetCallerText(Owner, "txtHholderName", objRow("Name").ToString)
@@ -85,8 +103,6 @@ Public Class frmSearchHome
                 frmSearchMaster.SetCallerText(Owner, "txtHouseNo", objRow("HouseNo").ToString)
                 frmSearchMaster.SetCallerText(Owner, "txtSetainushi", strSetainushi)
         End Select
-
-        Me.Close()
 
     End Sub
 
