@@ -34,6 +34,7 @@ Partial Class frmBelcho2
     Friend WithEvents btnGakkiNew As System.Windows.Forms.Button
     Friend WithEvents btnGakkiEdit As System.Windows.Forms.Button
     Friend WithEvents btnEnd As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents dgFileLink As System.Windows.Forms.DataGridView
     Friend WithEvents btnFileLinkNew As System.Windows.Forms.Button
@@ -63,6 +64,7 @@ Partial Class frmBelcho2
         Me.btnGakkiNew = New System.Windows.Forms.Button
         Me.btnGakkiEdit = New System.Windows.Forms.Button
         Me.btnEnd = New System.Windows.Forms.Button
+        Me.btnPrint = New System.Windows.Forms.Button
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.dgFileLink = New System.Windows.Forms.DataGridView
         Me.btnFileLinkNew = New System.Windows.Forms.Button
@@ -271,6 +273,14 @@ Partial Class frmBelcho2
         Me.btnEnd.Text = "閉じる"
         Me.btnEnd.Name = "btnEnd"
         '
+        'btnPrint
+        '
+        Me.btnPrint.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.btnPrint.Location = New System.Drawing.Point(424, 652)
+        Me.btnPrint.Size = New System.Drawing.Size(120, 32)
+        Me.btnPrint.Text = "印刷"
+        Me.btnPrint.Name = "btnPrint"
+        '
         'GroupBox4
         '
         Me.GroupBox4.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
@@ -322,6 +332,7 @@ Partial Class frmBelcho2
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(688, 700)
         Me.Controls.Add(Me.btnEnd)
+        Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox2)

@@ -127,6 +127,13 @@ Public Class frmBelcho2
         If SetEditMode(dgFileLink, True) Then ShowEdit(mainmenu.NewScreen("frmFileLinkEdit"))
     End Sub
 
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        ' The household's lists (家別過去帳, 檀家カルテ), as the main menu's 一覧(家別) opens them; ID stays this household.
+        PrintfromFG = "IebetuIchiran"
+        PrintfromFormName = "frmBelcho2"
+        ShowEdit(mainmenu.NewScreen("frmPrintSelect"))
+    End Sub
+
     Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
         Me.Close()
     End Sub
