@@ -11,9 +11,21 @@ Partial Public Class frmOldEdit
 
     ''' <summary>
     ''' The shared search values are assigned before ShowDialog so they are already set when
-    ''' frmSearchMaster opens. Buttons 2–7 differ only in SearchMstNo/BikouNo and in which box gets
+    ''' frmSearchMaster opens. Buttons 1–7 differ only in SearchMstNo/BikouNo and in which box gets
     ''' focus afterwards.
     ''' </summary>
+    Private Sub btnBikou1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou1.Click
+        SearchMstName = "Summary"
+        SearchMstNo = 1
+        FormName = "frmOldEdit"
+        BikouFormID = 2
+        BikouNo = 1
+
+        Dim frmSearchMaster As New frmSearchMaster
+        frmSearchMaster.ShowDialog(Me)
+        frmSearchMaster.Dispose()
+    End Sub
+
     Private Sub btnBikou2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBikou2.Click
         SearchMstName = "Summary"
         SearchMstNo = 2
