@@ -205,6 +205,13 @@ Partial Public Class frmMeisaiInput2
         End If
     End Sub
 
+    ' The slips follow 収支 as FormInitEdit sets them: the 出金伝票 for 支出, the 領収書 and 入金伝票 for 収入.
+    Private Sub lstShuushi_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstShuushi.TextChanged
+        btnPrintReceipt.Enabled = (lstShuushi.Text <> "支出") '領収書
+        btnPrintReceivingSlip.Enabled = (lstShuushi.Text <> "支出") '入金伝票
+        btnPrintDisbursementSlip.Enabled = (lstShuushi.Text = "支出") '出金伝票
+    End Sub
+
     Private Sub txtDkamokuName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDkamokuName.KeyPress
         If e.KeyChar = Chr(13) Then
             '押されたキーを処理済にする
