@@ -78,6 +78,45 @@ Partial Public Class frmOriginalSlip
         ErrorChecked = False
     End Function
 
+    ' The counterpart buttons, as frmMeisaiInput2's: the chosen household, company or 役僧 goes into
+    ' lblHouseNo and txtSetainushi, and lblButtonKB keeps its kind (1, 2 or 3) for SetainushiKB.
+    Private Sub btnSelectHuman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectHuman.Click
+        '世帯主選択処理
+        Dim objfrm As New frmSearchHome
+        FormName = "frmOriginalSlip"
+        objfrm.ShowDialog(Me)
+        objfrm.Dispose()
+        '取得したHouseNoによりButtonKBを決める
+        If lblHouseNo.Text <> "" Then
+            lblButtonKB.Text = "1"
+        End If
+        numKingaku1.Focus()
+    End Sub
+
+    Private Sub btnCompany_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompany.Click
+        SearchMstName = "Company"
+        Dim objFrm As New frmSearchMaster
+        FormName = "frmOriginalSlip"
+        objFrm.ShowDialog(Me)
+        objFrm.Dispose()
+        If lblHouseNo.Text <> "" Then
+            lblButtonKB.Text = "2"
+        End If
+        numKingaku1.Focus()
+    End Sub
+
+    Private Sub btnYakusou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYakusou.Click
+        SearchMstName = "Yakusou"
+        Dim objFrm As New frmSearchMaster
+        FormName = "frmOriginalSlip"
+        objFrm.ShowDialog(Me)
+        objFrm.Dispose()
+        If lblHouseNo.Text <> "" Then
+            lblButtonKB.Text = "3"
+        End If
+        numKingaku1.Focus()
+    End Sub
+
     '次のID（最大値＋1、空なら1）を会計データから求める
     Private Function InitMaxNo(ByVal strSQL As String) As Long
         Return CommandDataSet.FormInitRMaxID(strSQL, "Meisai", "")

@@ -93,7 +93,7 @@ Public Class frmSearchHome
                 frmSearchMaster.SetCallerText(Owner, "txtFamilyName", objRow("FamilyName").ToString)
                 frmSearchMaster.SetCallerText(Owner, "txtFamilyNameKana", objRow("FamilyNameKana").ToString)
                 frmSearchMaster.SetCallerText(Owner, "lblSetainushiName", objRow("Name").ToString)
-            Case "frmMeisaiInput2"
+            Case "frmMeisaiInput2", "frmOriginalSlip"
                 frmSearchMaster.SetCallerText(Owner, "lblHouseNo", objRow("HouseNo").ToString)
                 frmSearchMaster.SetCallerText(Owner, "txtSetainushi", strSetainushi)
             Case "frmFileLinkEdit"

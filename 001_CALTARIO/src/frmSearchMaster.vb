@@ -109,7 +109,7 @@ Public Class frmSearchMaster
                 Return New String() {"txtMemo1"}
             Case "frmMeisaiInput2.Summary"
                 Return Split("txtMemo1,txtMemo2", ",")
-            Case "frmMeisaiInput2.Company", "frmMeisaiInput2.Yakusou"
+            Case "frmMeisaiInput2.Company", "frmMeisaiInput2.Yakusou", "frmOriginalSlip.Company", "frmOriginalSlip.Yakusou"
                 '相手先として会社・役僧を選ぶ
                 IdBox = "lblHouseNo"
                 Return New String() {"txtSetainushi"}
