@@ -55,9 +55,13 @@ CREATE TABLE MasterKoumoku (
   TasseiRitu DOUBLE,
   ShiyouFg YESNO
 );
+-- The account items: the transfer rows 88 and 99, and one 大科目/中科目 of each side (ShuushiKB 1 収入, 2 支出)
+-- that 勘定科目の新規登録 lists under 呼出, for the first items of an install to be made under.
 INSERT INTO MasterKoumoku (ID, ShuushiKB, DkamokuNo, CkamokuNo, SkamokuNo, DkamokuName, CkamokuName, SkamokuName, SkoumokuName, Narabi, Hyoujijun, Yosan, Kessan, Zan, TasseiRitu, ShiyouFg) VALUES
   (1, 3, 8, 8, 88, '口座', '口座', '預入', '預入', 1, 1, 0, 0, 0, 0, -1),
-  (2, 3, 9, 9, 99, '口座', '口座', '引出', '引出', 2, 2, 0, 0, 0, 0, -1);
+  (2, 3, 9, 9, 99, '口座', '口座', '引出', '引出', 2, 2, 0, 0, 0, 0, -1),
+  (3, 1, 1, 1, 1, '収入', '寺院収入', 'お布施', 'お布施', 3, 3, 0, 0, 0, 0, -1),
+  (4, 2, 2, 1, 1, '支出', '寺院支出', '雑費', '雑費', 4, 4, 0, 0, 0, 0, -1);
 CREATE TABLE MasterKouza (
   ID INTEGER,
   Ryakushou TEXT(50) COLLATE NOCASE
