@@ -1,0 +1,226 @@
+Imports System.Windows.Forms
+
+' Jobs of the household screen (frmBelcho2), the death register's editor and the cash book's slips, each
+' opened as the program opens it (the main menu's entry, or frmBelcho2 as Sub Main opens it for a house
+' number), on the databases tests/run builds into C:\CALTARIO with the settings an install ships.
+' Every question is answered はい.
+Public Class HouseholdAndSlipJobsTests
+
+    Private Failure As Exception
+
+    Public Sub New()
+        Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        File.Copy(Path.Combine(top, "001_CALTARIO", "caltario.ini"), "C:\CALTARIO\caltario.ini", True)
+        CALTARIO.SetOleDbconnection.ConnectionText("")
+        For Each v In {"GOleDbconnection", "FOleDbconnection"} : Module1(v, Nothing) : Next
+    End Sub
+
+    Private Shared Function Sql(ByVal file As String, ByVal text As String) As String
+        Dim info As New Diagnostics.ProcessStartInfo("sqlite3", """" & Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "CALTARIO", file) & """ """ & text & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Diagnostics.Process.Start(info)
+            Dim rows = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return rows.Trim()
+        End Using
+    End Function
+
+    Private Shared Function Find(ByVal frm As Form, ByVal name As String) As Control
+        Return frm.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Sub Press(ByVal frm As Form, ByVal button As String)
+        CType(Find(frm, button), Button).PerformClick()
+    End Sub
+
+    ' The main menu shown (its Load makes the connections), then the entry of that text opened as its
+    ' click opens it, but modeless so that the test can go on.
+    Private Shared Function FromTheMenu(ByVal menu As CALTARIO.mainmenu, ByVal text As String) As Form
+        menu.Show()
+        Dim entry = menu.Menu.MenuItems.Cast(Of MenuItem).SelectMany(Function(m) m.MenuItems.Cast(Of MenuItem)).First(Function(m) m.Text = text).Tag
+        Return CType(menu.GetType().GetMethod("OpenScreen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {entry, False}), Form)
+    End Function
+
+    ' Answers はい to every message box until disposed.
+    Private Shared Function Yes() As Timer
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm").ToList()
+                                   f.DialogResult = DialogResult.Yes
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ' Once a dialog of type T is shown, does with it what the user would; closes it if that did not.
+    Private Sub WhenShown(Of T As Form)(ByVal use As Action(Of Form))
+        Dim before = Application.OpenForms.OfType(Of T).ToList()
+        Dim ticks = 0
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                ticks += 1
+                                Dim dlg = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso Not before.Contains(f))
+                                If dlg Is Nothing And ticks < 100 Then Exit Sub
+                                tm.Dispose()
+                                If dlg Is Nothing Then Exit Sub
+                                Try
+                                    use(dlg)
+                                Catch ex As Exception
+                                    Failure = ex
+                                Finally
+                                    If dlg.Visible Then dlg.Close()
+                                End Try
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ' Once a list dialog of type T is shown, picks the row whose column holds the value and presses 選択.
+    Private Sub ChooseWhenShown(Of T As Form)(ByVal column As String, ByVal value As String)
+        WhenShown(Of T)(Sub(dlg)
+                            Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
+                            For Each r As DataGridViewRow In grid.Rows
+                                If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
+                            Next
+                            Press(dlg, "btnSelect")
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASlipTemplateOnTheDriveIsHandedToTheOpenerWhateverThisMachinesRootHolds()
+        ' A folder of the drive named as one this machine's root has too (a stray /CALTARIO there did the same to C:\CALTARIO\xls_user):
+        ' Mono's process code drops the drive of what Process.Start is given, and only the host can put it back.
+        Dim folder = "C:\tmp\slip" & Guid.NewGuid().ToString("N")
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(folder & "\入金伝票.xls", "")
+        Using menu As New CALTARIO.mainmenu, frm = FromTheMenu(menu, "伝票デザイン設定")
+            Find(frm, "txtFileName1").Text = folder & "\入金伝票.xls"
+            Press(frm, "btnEdit1")
+        End Using
+        Dim log = Environment.GetEnvironmentVariable("WINHOST_OPEN_LOG")
+        Dim opened = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), folder.Substring(3).Replace("\", "/"), "入金伝票.xls")
+        For i = 1 To 100
+            If File.Exists(log) AndAlso File.ReadAllText(log).Contains(opened) Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.Contains(opened, File.ReadAllText(log))
+    End Sub
+
+    <Fact>
+    Public Sub TheTempleSavedInTempleInformationIsNamedOnTheChuuinTable()
+        Dim report As String = ""
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "過去帳の新規登録")
+            WhenShown(Of CALTARIO.frmMasterUser)(Sub(dlg)
+                                                     Find(dlg, "txtTempleName").Text = "西方寺"
+                                                     Press(dlg, "btnRegist")
+                                                 End Sub)
+            CType(frm.GetType().GetField("_MenuItem22", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), MenuItem).PerformClick()
+            Find(frm, "txtBuddhistName").Text = "釋浄心"
+            Find(frm, "txtSeireki").Text = "2020"
+            Find(frm, "txtMonth").Text = "3"
+            Find(frm, "txtDay").Text = "15"
+            Find(frm, "txtDeathAge").Text = "82"
+            Find(frm, "txtJapanYear").Text = "令和2年"
+            WhenShown(Of CALTARIO.frmPrintSara)(Sub(dlg) report = Find(dlg, "CrystalReportViewer1").Text)
+            Press(frm, "btnPrintChuuin1")
+        End Using
+        Assert.Null(Failure)
+        Assert.Contains("TeraName = 西方寺", report.Split({vbCrLf, vbLf}, StringSplitOptions.None))
+    End Sub
+
+    <Fact>
+    Public Sub NewRecordsFromTheHouseholdScreenAreSavedToThatHousehold()
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (991, '柊', '誠');")
+        Module1("ID", 991L)
+        Using household As New CALTARIO.frmBelcho2, answer = Yes()
+            household.Show()
+            WhenShown(Of CALTARIO.frmOldEdit)(Sub(dlg)
+                                                  Find(dlg, "txtBuddhistName").Text = "釋真如"
+                                                  Press(dlg, "btnRegist")
+                                              End Sub)
+            Press(household, "btnOldNew")
+            WhenShown(Of CALTARIO.frmGenzaiEdit)(Sub(dlg)
+                                                     Find(dlg, "txtName").Text = "結衣"
+                                                     Press(dlg, "btnRegister")
+                                                 End Sub)
+            Press(household, "btnGenzaiNew")
+            Assert.Null(Failure)
+            Assert.Equal({"釋真如", "結衣"}, {"dgOld", "dgGenzai"}.Select(Function(g) CType(Find(household, g), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(If(g = "dgOld", "BuddhistName", "Name")).Value.ToString()).Single()))
+        End Using
+        Assert.Equal("991|柊　誠", Sql("CALTARIO.mdb", "SELECT HouseNo, FamilyName FROM Old WHERE BuddhistName = '釋真如'"))
+        Assert.Equal("991|柊　誠", Sql("Genzai2004.mdb", "SELECT HouseNo, Setainushi FROM Genzai WHERE Name = '結衣'"))
+    End Sub
+
+    <Fact>
+    Public Sub TheHouseholdScreenPrintsItsHouseholdsLists()
+        ' The preview pictures the print screen shows: blank ones, as an install ships them.
+        Directory.CreateDirectory("C:\CALTARIO\bin\Images\一覧表")
+        For Each name In {"家別過去帳", "檀家カルテ", "檀家カルテ2", "家別過去帳A4", "家別現在帳A4", "檀家カルテ4", "家別過去帳A4-2"}
+            Using bmp As New Drawing.Bitmap(1, 1), s As New MemoryStream()
+                bmp.Save(s, Drawing.Imaging.ImageFormat.Gif)
+                File.WriteAllBytes("C:\CALTARIO\bin\Images\一覧表\" & name & ".gif", s.ToArray())
+            End Using
+        Next
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (992, '樫', '実');")
+        Module1("ID", 992L)
+        Dim shown As String = ""
+        Using household As New CALTARIO.frmBelcho2
+            household.Show()
+            WhenShown(Of CALTARIO.frmPrintSelect)(Sub(dlg) shown = Find(dlg, "GroupBox1").Text & " " & Path.GetFileName(Find(dlg, "PictureBox1").Text))
+            Press(household, "btnPrint")
+            Assert.Equal("樫　実", Find(household, "lblSetainushi").Text)
+        End Using
+        Assert.Null(Failure)
+        Assert.Equal("家別過去帳一覧表 家kako.rpt", shown.Replace("\", "/").Replace("/一覧表/", ""))
+    End Sub
+
+    <Fact>
+    Public Sub TheFirstMemoIsChosenFromItsRemarks()
+        Sql("CALTARIO.mdb", "INSERT INTO MasterSummary (ID, FormID, BikouNo, Name) VALUES (991, 2, 1, '納骨堂に安置');")
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "過去帳の新規登録")
+            ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "納骨堂に安置")
+            Press(frm, "btnBikou1")
+            Assert.Null(Failure)
+            Assert.Equal("納骨堂に安置", Find(frm, "txtMemo").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSlipButtonsFollowIncomeOrExpense()
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "記帳しないデータの入力")
+            Dim slips = {"btnPrintReceipt", "btnPrintReceivingSlip", "btnPrintDisbursementSlip"}
+            CType(Find(frm, "lstShuushi"), ComboBox).SelectedItem = "支出"
+            Assert.Equal({False, False, True}, slips.Select(Function(b) Find(frm, b).Enabled))
+            CType(Find(frm, "lstShuushi"), ComboBox).SelectedItem = "収入"
+            Assert.Equal({True, True, False}, slips.Select(Function(b) Find(frm, b).Enabled))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheOriginalSlipsCounterpartIsChosenAsAHouseholdOrACompany()
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (993, '楓', '和夫');")
+        Sql("SaraKeiri.mdb", "INSERT INTO MasterCompany (ID, Name) VALUES (993, '花屋');")
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "オリジナル伝票")
+            ChooseWhenShown(Of CALTARIO.frmSearchHome)("HouseNo", "993")
+            Press(frm, "btnSelectHuman")
+            Assert.Equal({"993", "楓　和夫", "1"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
+            ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "花屋")
+            Press(frm, "btnCompany")
+            Assert.Equal({"993", "花屋", "2"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
+        End Using
+        Assert.Null(Failure)
+    End Sub
+
+    <Fact>
+    Public Sub AFreshInstallListsAnExpenseItemToMakeTheFirstAccountUnder()
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "勘定科目の新規登録")
+            CType(Find(frm, "lstShuushiKB"), ComboBox).SelectedItem = "支出"
+            ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "支出")
+            Press(frm, "btnDList")
+            ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "寺院支出")
+            Press(frm, "btnCList")
+            Assert.Null(Failure)
+            Assert.Equal({"支出", "寺院支出"}, {"txtDKamoku", "txtCKamoku"}.Select(Function(b) Find(frm, b).Text))
+        End Using
+    End Sub
+
+End Class
