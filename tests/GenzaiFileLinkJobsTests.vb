@@ -7,11 +7,12 @@ Public Class GenzaiFileLinkJobsTests
 
     Private Failure As Exception
 
-    ' The settings name only the register; the shared connections are as at the start, not yet made.
+    ' The settings name only the register; the shared connections and the module (SARASoftName) are as at the start.
     Public Sub New()
         File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
         CALTARIO.SetOleDbconnection.ConnectionText("")
         For Each v In {"GOleDbconnection", "FOleDbconnection"} : Module1(v, Nothing) : Next
+        Module1("SARASoftName", 0)
     End Sub
 
     Private Shared Function Sql(ByVal file As String, ByVal text As String) As String

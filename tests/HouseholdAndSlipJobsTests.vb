@@ -13,6 +13,7 @@ Public Class HouseholdAndSlipJobsTests
         File.Copy(Path.Combine(top, "001_CALTARIO", "caltario.ini"), "C:\CALTARIO\caltario.ini", True)
         CALTARIO.SetOleDbconnection.ConnectionText("")
         For Each v In {"GOleDbconnection", "FOleDbconnection"} : Module1(v, Nothing) : Next
+        Module1("SARASoftName", 0)
     End Sub
 
     Private Shared Function Sql(ByVal file As String, ByVal text As String) As String
@@ -129,8 +130,8 @@ Public Class HouseholdAndSlipJobsTests
 
     <Fact>
     Public Sub NewRecordsFromTheHouseholdScreenAreSavedToThatHousehold()
-        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (991, '柊', '誠');")
-        Module1("ID", 991L)
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (1901, '柊', '誠');")
+        Module1("ID", 1901L)
         Using household As New CALTARIO.frmBelcho2, answer = Yes()
             household.Show()
             WhenShown(Of CALTARIO.frmOldEdit)(Sub(dlg)
@@ -146,8 +147,8 @@ Public Class HouseholdAndSlipJobsTests
             Assert.Null(Failure)
             Assert.Equal({"釋真如", "結衣"}, {"dgOld", "dgGenzai"}.Select(Function(g) CType(Find(household, g), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(If(g = "dgOld", "BuddhistName", "Name")).Value.ToString()).Single()))
         End Using
-        Assert.Equal("991|柊　誠", Sql("CALTARIO.mdb", "SELECT HouseNo, FamilyName FROM Old WHERE BuddhistName = '釋真如'"))
-        Assert.Equal("991|柊　誠", Sql("Genzai2004.mdb", "SELECT HouseNo, Setainushi FROM Genzai WHERE Name = '結衣'"))
+        Assert.Equal("1901|柊　誠", Sql("CALTARIO.mdb", "SELECT HouseNo, FamilyName FROM Old WHERE BuddhistName = '釋真如'"))
+        Assert.Equal("1901|柊　誠", Sql("Genzai2004.mdb", "SELECT HouseNo, Setainushi FROM Genzai WHERE Name = '結衣'"))
     End Sub
 
     <Fact>
@@ -160,8 +161,8 @@ Public Class HouseholdAndSlipJobsTests
                 File.WriteAllBytes("C:\CALTARIO\bin\Images\一覧表\" & name & ".gif", s.ToArray())
             End Using
         Next
-        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (992, '樫', '実');")
-        Module1("ID", 992L)
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (1902, '樫', '実');")
+        Module1("ID", 1902L)
         Dim shown As String = ""
         Using household As New CALTARIO.frmBelcho2
             household.Show()
@@ -175,7 +176,7 @@ Public Class HouseholdAndSlipJobsTests
 
     <Fact>
     Public Sub TheFirstMemoIsChosenFromItsRemarks()
-        Sql("CALTARIO.mdb", "INSERT INTO MasterSummary (ID, FormID, BikouNo, Name) VALUES (991, 2, 1, '納骨堂に安置');")
+        Sql("CALTARIO.mdb", "INSERT INTO MasterSummary (ID, FormID, BikouNo, Name) VALUES (1901, 2, 1, '納骨堂に安置');")
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "過去帳の新規登録")
             ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "納骨堂に安置")
             Press(frm, "btnBikou1")
@@ -197,15 +198,15 @@ Public Class HouseholdAndSlipJobsTests
 
     <Fact>
     Public Sub TheOriginalSlipsCounterpartIsChosenAsAHouseholdOrACompany()
-        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (993, '楓', '和夫');")
-        Sql("SaraKeiri.mdb", "INSERT INTO MasterCompany (ID, Name) VALUES (993, '花屋');")
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (1903, '楓', '和夫');")
+        Sql("SaraKeiri.mdb", "INSERT INTO MasterCompany (ID, Name) VALUES (1903, '花屋');")
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "オリジナル伝票")
-            ChooseWhenShown(Of CALTARIO.frmSearchHome)("HouseNo", "993")
+            ChooseWhenShown(Of CALTARIO.frmSearchHome)("HouseNo", "1903")
             Press(frm, "btnSelectHuman")
-            Assert.Equal({"993", "楓　和夫", "1"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
+            Assert.Equal({"1903", "楓　和夫", "1"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
             ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "花屋")
             Press(frm, "btnCompany")
-            Assert.Equal({"993", "花屋", "2"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
+            Assert.Equal({"1903", "花屋", "2"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
         End Using
         Assert.Null(Failure)
     End Sub

@@ -51,7 +51,6 @@ Public Class StartJobsTests
     <Fact>
     Public Sub ANewCashBookLineIsSavedForTheBooksAccount()
         Dim dir = Databases()
-        Run("sqlite3", """" & dir & "/SaraKeiriA.mdb"" ""INSERT INTO MasterKoumoku (ID, ShuushiKB, DkamokuNo, CkamokuNo, SkamokuNo, DkamokuName, CkamokuName, SkamokuName) VALUES (3, 1, 1, 1, 1, '収入', '寺院収入', 'お布施');""")
         CashBookA(dir)
         Module1("KB", False)
         Using book = CashBook(), line As New CALTARIO.frmMeisaiInput
