@@ -198,12 +198,12 @@ Public Class HouseholdAndSlipJobsTests
 
     <Fact>
     Public Sub TheOriginalSlipsCounterpartIsChosenAsAHouseholdOrACompany()
-        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (1903, '楓', '和夫');")
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name, SectionName) VALUES (1903, '楓', '和夫', '東町');")
         Sql("SaraKeiri.mdb", "INSERT INTO MasterCompany (ID, Name) VALUES (1903, '花屋');")
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "オリジナル伝票")
             ChooseWhenShown(Of CALTARIO.frmSearchHome)("HouseNo", "1903")
             Press(frm, "btnSelectHuman")
-            Assert.Equal({"1903", "楓　和夫", "1"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
+            Assert.Equal({"1903", "楓　和夫", "東町", "1"}, {"lblHouseNo", "txtSetainushi", "txtSectionName", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))
             ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "花屋")
             Press(frm, "btnCompany")
             Assert.Equal({"1903", "花屋", "2"}, {"lblHouseNo", "txtSetainushi", "lblButtonKB"}.Select(Function(b) Find(frm, b).Text))

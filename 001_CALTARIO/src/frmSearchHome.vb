@@ -96,6 +96,8 @@ Public Class frmSearchHome
             Case "frmMeisaiInput2", "frmOriginalSlip"
                 frmSearchMaster.SetCallerText(Owner, "lblHouseNo", objRow("HouseNo").ToString)
                 frmSearchMaster.SetCallerText(Owner, "txtSetainushi", strSetainushi)
+                ' The original slip's 地区名, a box only this fills (frmMeisaiInput2 has none).
+                frmSearchMaster.SetCallerText(Owner, "txtSectionName", objRow("SectionName").ToString)
             Case "frmFileLinkEdit"
                 frmSearchMaster.SetCallerText(Owner, "txtHouseNo", objRow("HouseNo").ToString)
                 frmSearchMaster.SetCallerText(Owner, "txtHousehold", strSetainushi)
