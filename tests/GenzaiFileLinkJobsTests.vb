@@ -7,8 +7,7 @@ Public Class GenzaiFileLinkJobsTests
 
     Private Failure As Exception
 
-    ' The settings name only the register; the shared connections and the module (SARASoftName 0) are as
-    ' at the start, the connections not yet made.
+    ' The settings name only the register; the shared connections and the module (SARASoftName) are as at the start.
     Public Sub New()
         File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
         CALTARIO.SetOleDbconnection.ConnectionText("")
