@@ -19,8 +19,8 @@ Public Class CashbookJobsTests
         File.WriteAllText(Ini, "[Startup]" & vbCrLf & $"SaraFileName={Data}/CALTARIO.mdb" & vbCrLf & $"KeiriFileName={Data}/SaraKeiri.mdb" & vbCrLf & $"IEFileName={Data}/IE.mdb" & vbCrLf)
         ' The register's connection, as the start makes it.
         CALTARIO.SetOleDbconnection.ConnectionText("")
-        Sql("SaraKeiri", "INSERT INTO MasterKouza (ID, Ryakushou) VALUES (2, '普通預金'); " &
-            "INSERT INTO MasterKoumoku (ID, ShuushiKB, DkamokuNo, CkamokuNo, SkamokuNo, DkamokuName, CkamokuName, SkamokuName, ShiyouFg) VALUES (3, 1, 1, 1, 1, '収入', '寄付', 'お布施', -1);")
+        ' An account to deposit into; the items are the shipped ones (3 お布施 for 収入).
+        Sql("SaraKeiri", "INSERT INTO MasterKouza (ID, Ryakushou) VALUES (2, '普通預金');")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -153,7 +153,7 @@ Public Class CashbookJobsTests
             Tool(frm, "訂正")
         End Using
         Assert.Null(Failure)
-        Assert.Equal("1|預入 / 2|引出 / 3|御布施", Sql("SaraKeiri", "SELECT ID, SkamokuName FROM MasterKoumoku ORDER BY ID"))
+        Assert.Equal("1|預入 / 2|引出 / 3|御布施 / 4|雑費", Sql("SaraKeiri", "SELECT ID, SkamokuName FROM MasterKoumoku ORDER BY ID"))
     End Sub
 
     <Fact>
