@@ -9,9 +9,8 @@ Public Class CashbookJobsTests
     Private Const Ini As String = "C:\CALTARIO\caltario.ini"
     Private ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "caltario-cashbook-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly OldIni As String = If(File.Exists(Ini), File.ReadAllText(Ini), Nothing)
-    Private Failure As Exception
-
     Public Sub New()
+        Failure = Nothing
         Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
         Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", """" & top & "/001_CALTARIO/db/build.sh"" """ & Data & """") With {.UseShellExecute = False})
             p.WaitForExit()
@@ -40,68 +39,11 @@ Public Class CashbookJobsTests
         End Using
     End Function
 
-    Private Shared Function Find(ByVal frm As Form, ByVal name As String) As Control
-        Return frm.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Sub Press(ByVal frm As Form, ByVal button As String)
-        CType(Find(frm, button), Button).PerformClick()
-    End Sub
-
     ' A click on the cash book's toolbar button of that caption.
     Private Shared Sub Tool(ByVal frm As Form, ByVal caption As String)
         Dim bar = CType(Find(frm, "ToolBar1"), ToolBar)
         Dim button = bar.Buttons.Cast(Of ToolBarButton).Single(Function(b) b.Text = caption)
         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(button)})
-    End Sub
-
-    ' The main menu shown (its Load chooses the first cash book), then the entry of that text opened as
-    ' its click opens it, but modeless so that the test can go on.
-    Private Shared Function FromTheMenu(ByVal menu As CALTARIO.mainmenu, ByVal text As String) As Form
-        menu.Show()
-        Dim entry = menu.Menu.MenuItems.Cast(Of MenuItem).SelectMany(Function(m) m.MenuItems.Cast(Of MenuItem)).First(Function(m) m.Text = text).Tag
-        Return CType(menu.GetType().GetMethod("OpenScreen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {entry, False}), Form)
-    End Function
-
-    ' Answers はい to every message box, and gives a file dialog the file, until disposed.
-    Private Shared Function Yes(Optional ByVal saveAs As String = Nothing) As Timer
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                   Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text = "新しいファイル.CSV")
-                                   If name IsNot Nothing Then
-                                       name.Text = saveAs
-                                       f.AcceptButton.PerformClick()
-                                   ElseIf f.GetType().Name = "MessageBoxForm" Then
-                                       f.DialogResult = DialogResult.Yes
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
-    ' Once the next dialog (not a message box) is shown, does with it what the user would; closes it if
-    ' that did not.
-    Private Sub WhenShown(ByVal use As Action(Of Form))
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        Dim ticks = 0
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                ticks += 1
-                                Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso Not before.Contains(f) AndAlso f.GetType().Name <> "MessageBoxForm")
-                                If dlg Is Nothing And ticks < 100 Then Exit Sub
-                                tm.Dispose()
-                                If dlg Is Nothing Then Exit Sub
-                                Try
-                                    use(dlg)
-                                Catch ex As Exception
-                                    Failure = ex
-                                Finally
-                                    If dlg.Visible Then dlg.Close()
-                                End Try
-                            End Sub
-        tm.Start()
     End Sub
 
     ' The written file's first row, each value named by its heading ("heading=value"); one row only.

@@ -63,10 +63,6 @@ Public Class FormRoutinesTests
         Return t
     End Function
 
-    Private Shared Function Find(frm As Form, name As String) As Control
-        Return frm.Controls.Find(name, True)(0)
-    End Function
-
     <Fact>
     Public Sub NewHouseholdIsRegisteredUnderTheNextHouseNumber()
         Dim shown As New List(Of String)

@@ -6,84 +6,13 @@ Imports System.Windows.Forms
 ' Every question is answered はい.
 Public Class HouseholdAndSlipJobsTests
 
-    Private Failure As Exception
-
     Public Sub New()
+        Failure = Nothing
         Dim top = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
         File.Copy(Path.Combine(top, "001_CALTARIO", "caltario.ini"), "C:\CALTARIO\caltario.ini", True)
         CALTARIO.SetOleDbconnection.ConnectionText("")
         For Each v In {"GOleDbconnection", "FOleDbconnection"} : Module1(v, Nothing) : Next
         Module1("SARASoftName", 0)
-    End Sub
-
-    Private Shared Function Sql(ByVal file As String, ByVal text As String) As String
-        Dim info As New Diagnostics.ProcessStartInfo("sqlite3", """" & Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "CALTARIO", file) & """ """ & text & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p = Diagnostics.Process.Start(info)
-            Dim rows = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return rows.Trim()
-        End Using
-    End Function
-
-    Private Shared Function Find(ByVal frm As Form, ByVal name As String) As Control
-        Return frm.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Sub Press(ByVal frm As Form, ByVal button As String)
-        CType(Find(frm, button), Button).PerformClick()
-    End Sub
-
-    ' The main menu shown (its Load makes the connections), then the entry of that text opened as its
-    ' click opens it, but modeless so that the test can go on.
-    Private Shared Function FromTheMenu(ByVal menu As CALTARIO.mainmenu, ByVal text As String) As Form
-        menu.Show()
-        Dim entry = menu.Menu.MenuItems.Cast(Of MenuItem).SelectMany(Function(m) m.MenuItems.Cast(Of MenuItem)).First(Function(m) m.Text = text).Tag
-        Return CType(menu.GetType().GetMethod("OpenScreen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {entry, False}), Form)
-    End Function
-
-    ' Answers はい to every message box until disposed.
-    Private Shared Function Yes() As Timer
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-                                   f.DialogResult = DialogResult.Yes
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
-    ' Once a dialog of type T is shown, does with it what the user would; closes it if that did not.
-    Private Sub WhenShown(Of T As Form)(ByVal use As Action(Of Form))
-        Dim before = Application.OpenForms.OfType(Of T).ToList()
-        Dim ticks = 0
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                ticks += 1
-                                Dim dlg = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso Not before.Contains(f))
-                                If dlg Is Nothing And ticks < 100 Then Exit Sub
-                                tm.Dispose()
-                                If dlg Is Nothing Then Exit Sub
-                                Try
-                                    use(dlg)
-                                Catch ex As Exception
-                                    Failure = ex
-                                Finally
-                                    If dlg.Visible Then dlg.Close()
-                                End Try
-                            End Sub
-        tm.Start()
-    End Sub
-
-    ' Once a list dialog of type T is shown, picks the row whose column holds the value and presses 選択.
-    Private Sub ChooseWhenShown(Of T As Form)(ByVal column As String, ByVal value As String)
-        WhenShown(Of T)(Sub(dlg)
-                            Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
-                            For Each r As DataGridViewRow In grid.Rows
-                                If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
-                            Next
-                            Press(dlg, "btnSelect")
-                        End Sub)
     End Sub
 
     <Fact>

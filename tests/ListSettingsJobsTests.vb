@@ -9,13 +9,6 @@ Public Class ListSettingsJobsTests
         CALTARIO.SetOleDbconnection.ConnectionText("")
     End Sub
 
-    ' The main menu shown, then the 一覧の設定 entry of that text opened as its click opens it, but modeless.
-    Private Shared Function FromTheMenu(ByVal menu As CALTARIO.mainmenu, ByVal text As String) As Form
-        menu.Show()
-        Dim entry = menu.Menu.MenuItems(1).MenuItems.Cast(Of MenuItem).Single(Function(m) m.Text = text).Tag
-        Return CType(menu.GetType().GetMethod("OpenScreen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {entry, False}), Form)
-    End Function
-
     <Fact>
     Public Sub AMemorialYearChosenAsTheSecondKeyOrdersTheDeathRegisterByIt()
         Using menu As New CALTARIO.mainmenu

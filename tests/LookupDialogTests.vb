@@ -31,47 +31,6 @@ Public Class LookupDialogTests
         End Using
     End Sub
 
-    ' Once the caller has opened a dialog of type T, picks the row whose column holds the value and
-    ' presses 選択.
-    Private Shared Sub ChooseWhenShown(Of T As Form)(ByVal column As String, ByVal value As String, Optional ByVal search As String = Nothing)
-        WhenShown(Of T)(Sub(dlg)
-                            If search IsNot Nothing Then
-                                dlg.Controls.Find("txtSearch", True)(0).Text = search
-                                CType(dlg.Controls.Find("btnSearch", True)(0), Button).PerformClick()
-                            End If
-                            Dim grid = dlg.Controls.OfType(Of DataGridView)().First()
-                            For Each r As DataGridViewRow In grid.Rows
-                                If r.Cells(column).Value.ToString() = value Then grid.CurrentCell = r.Cells(column)
-                            Next
-                            Press(dlg, "btnSelect")
-                        End Sub)
-    End Sub
-
-    ' Once the caller has opened a dialog of type T, does with it what the user would, then closes it.
-    Private Shared Sub WhenShown(Of T As Form)(ByVal use As Action(Of Form))
-        Dim ticks = 0
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                ticks += 1
-                                Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not f.IsDisposed AndAlso f.Visible AndAlso TypeOf f Is T)
-                                If dlg Is Nothing And ticks < 100 Then Exit Sub
-                                tm.Dispose()
-                                If dlg Is Nothing Then Exit Sub
-                                Try
-                                    Dim shots = Environment.GetEnvironmentVariable("DIALOG_SHOTS")
-                                    If shots IsNot Nothing Then dlg.Refresh() : Diagnostics.Process.Start("import", "-window root " & shots & "/" & dlg.Name & ".png").WaitForExit()
-                                    use(dlg)
-                                Finally
-                                    dlg.Close()
-                                End Try
-                            End Sub
-        tm.Start()
-    End Sub
-
-    Private Shared Sub Press(ByVal frm As Form, ByVal button As String)
-        CType(frm.Controls.Find(button, True)(0), Button).PerformClick()
-    End Sub
-
     <Fact>
     Public Sub RemarkChosenFromTheMasterGoesToTheMonthlyVisitsPersonInCharge()
         Sql("INSERT INTO MasterSummary (ID, FormID, BikouNo, Name) VALUES (901, 12, 1, '担当 山本'), (902, 12, 1, '担当 川口'), (903, 12, 2, '備考のみ');")
