@@ -45,12 +45,17 @@ Public Class PrintSelectJobsTests
     End Sub
 
     <Fact>
-    Public Sub AddressLabelCaptionPrintsItsSheetWithTheHonorificSet()
+    Public Sub AddressLabelCaptionPrintsItsSheetWithTheHonorificAndTheCommonSettings()
         File.WriteAllText(Ini, "[Startup]" & vbCrLf & "BelAtena=殿" & vbCrLf)
         ' As the main menu's 印刷 → 宛名 sets them.
         Module1("PrintfromFG", "Tac")
         Module1("PrintfromFormName", "frmSearchPrint")
-        Dim lines = Viewer(Sub(frm) Click(frm.Controls.Find("Label3", True)(0)),
+        Dim receiptShown As Boolean = True
+        Dim lines = Viewer(Sub(frm)
+                               receiptShown = frm.Controls.Find("GroupBox2", True)(0).Visible
+                               CType(frm.Controls.Find("chkTacHouseNo", True)(0), CheckBox).Checked = True
+                               Click(frm.Controls.Find("Label3", True)(0))
+                           End Sub,
                            Sub()
                                Using frm As New CALTARIO.frmPrintSelect
                                    frm.ShowDialog()
@@ -58,6 +63,9 @@ Public Class PrintSelectJobsTests
                            End Sub)
         Assert.Equal("Report: C:\CALTARIO\bin\Reports\宛名\WGB984.rpt", lines(0))
         Assert.Contains("TanzakuAtena = 殿", lines)
+        Assert.Contains("TacHouseNo = True", lines)
+        Assert.Contains("TacChiku = False", lines)
+        Assert.False(receiptShown)
     End Sub
 
     <Fact>

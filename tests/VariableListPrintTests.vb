@@ -247,15 +247,15 @@ Public Class VariableListPrintTests
     End Sub
 
     <Fact>
-    Public Sub IncomeStatementListsTheUsedAccountsAndTheirTotals()
+    Public Sub IncomeStatementNamesTheCashBookAndListsTheUsedAccountsAndTheirTotals()
         Sql("SaraKeiri", "INSERT INTO MasterKoumoku (ID, ShuushiKB, ShiyouFg, Hyoujijun, Narabi, SkamokuName, Yosan, Kessan) VALUES " &
             "(3, 1, -1, 2, 1, '護持会費', 1000, 900), (4, 1, -1, 1, 1, '布施', 500, 700), (5, 1, 0, 3, 1, '休止', 50, 50), (6, 2, -1, 1, 1, '修繕費', 400, 300)")
         For Each ext In {".xls", ".xlsx"}
             Dim book = PrintFromMenu("収支計算書(エクセル)", Template("収支" & ext, "Sheet1",
-                "A1", "**帳票タイトル", "B1", "**印刷日", "A3", "**収入小科目名1", "B3", "**収入決算額1", "A4", "**収入小科目名2",
+                "A1", "**帳票タイトル", "B1", "**印刷日", "C1", "**会計名", "A3", "**収入小科目名1", "B3", "**収入決算額1", "A4", "**収入小科目名2",
                 "A6", "**支出小科目名1", "B6", "**支出決算額1", "B8", "**収入決算額合計", "C8", "**支出決算額合計", "D8", "**収入計マイナス支出計"),
                 "txtFormTitle", "収支計算書", "txtPrintDate", "令和6年4月1日")
-            Assert.Equal({"収支計算書", "令和6年4月1日", "布施", "700", "護持会費", "修繕費", "300"}, {"A1", "B1", "A3", "B3", "A4", "A6", "B6"}.Select(Function(a) Text(book, "1", a)))
+            Assert.Equal({"収支計算書", "令和6年4月1日", "会計1", "布施", "700", "護持会費", "修繕費", "300"}, {"A1", "B1", "C1", "A3", "B3", "A4", "A6", "B6"}.Select(Function(a) Text(book, "1", a)))
             Assert.Equal({"1600", "300", "1300"}, {"B8", "C8", "D8"}.Select(Function(a) Text(book, "1", a)))
         Next
     End Sub

@@ -133,6 +133,7 @@ Partial Public Class frmPrintSelect
         PrintChuuinFileName = ReportsFilePath + "\領収書\領収興禅.rpt"
 
         PrintfromTekiyou = TextBox1.Text
+        SetPrintSettings()
 
         tmpFrm = New frmPrintSara
         With tmpFrm
@@ -169,11 +170,27 @@ Partial Public Class frmPrintSelect
         If FileName = "" Then Exit Sub
         Try
             PrintChuuinFileName = FileName
+            SetPrintSettings()
             Dim frmPrint As New frmPrintSara
             frmPrint.ShowDialog(Me)
             frmPrint.Dispose()
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Hands the common settings (GroupBox4) to the shared fields frmPrintSara reads, a check state as
+    ''' the text "True" or "False".
+    ''' </summary>
+    Private Sub SetPrintSettings()
+        PrintTacHouseNo = chkTacHouseNo.Checked.ToString()
+        PrintTacChiku = chkTacChiku.Checked.ToString()
+        PrintfromDate = txtPrintDate.Text
+        PrintfromRyoushuDate = txtRyoushuDate.Text
+        PrintfromToubaKingaku = txtToubaKingaku.Text
+        PrintfromKeisho = ckKeisho.Checked.ToString()
+        PrintfromRyoushuTitle = txtRyoushuTitle.Text
+        PrintfromTekiyou = TextBox1.Text
     End Sub
 
     Private Sub chkChiku_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkChiku.CheckedChanged

@@ -164,6 +164,7 @@ Partial Class frmPrintSelect
         Me.GroupBox2.Size = New System.Drawing.Size(236, 366)
         Me.GroupBox2.TabIndex = 1
         Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Visible = False
         '
         'GroupBox4
         '

@@ -137,6 +137,9 @@ Public Class mainmenu
                 SetLabel(frm, "lblFormID", "1")
             Case "frmPrintSara"
                 PrintChuuinFileName = Part(4)
+            Case "VariableList.frmIncomeStatement"
+                ' The workbook's 会計名: the chosen cash book's name, as 収支計算書 prints it.
+                VariableList.ModuleData.AccountingName = SuitouKaikeiName
             Case "frmSetPwd"
                 SetLabel(frm, "lblPasswordType", Part(3))
             Case "frmShori"
