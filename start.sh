@@ -17,6 +17,7 @@ fi
 # calendar tables of the weekly schedule (rok.ini, hol\<year>.ini) and the settings (caltario.ini), kept where the user has changed them.
 cp -rn "$top/001_CALTARIO/xls_user" "$top/001_CALTARIO/calendar/." "$top/001_CALTARIO/caltario.ini" "$data/"
 mkdir -p "$data/bin" && cp -rn "$top/001_CALTARIO/Images" "$data/bin/"   # the preview pictures (bin\Images), blank placeholders
+mkdir -p "$data/filelink" "$data/pic"   # and the program's folders for linked files and photos, which the backup adds
 
 # The install state an installer leaves: a trial install (LimVer = "1"), under HKEY_CURRENT_USER, the hive
 # Sub Main reads first. The trial's end date is stored by the program itself on its first start.

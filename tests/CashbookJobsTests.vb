@@ -61,7 +61,7 @@ Public Class CashbookJobsTests
     End Sub
 
     <Fact>
-    Public Sub DepositLineCorrectedOpensTheDepositEditorWithItsAmount()
+    Public Sub DepositLineCorrectedOpensTheDepositEditorWithItsAmountAndAccount()
         Dim opened = ""
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "現金・口座別明細")
             WhenShown(Sub(dlg)
@@ -72,12 +72,12 @@ Public Class CashbookJobsTests
                       End Sub)
             Tool(frm, "預金")
             SelectLine(frm, 1)
-            WhenShown(Sub(dlg) opened = dlg.Name & " " & CDec(Find(dlg, "numKingaku").Text))
+            WhenShown(Sub(dlg) opened = String.Join(" ", dlg.Name, CDec(Find(dlg, "numKingaku").Text), Find(dlg, "cmbKouza").Text, Find(dlg, "lblKB").Text))
             Tool(frm, "訂正")
         End Using
         Assert.Null(Failure)
         Assert.Equal("99 1 / 88 2", Sql("SaraKeiri", "SELECT SkamokuNo, KouzaID FROM Meisai ORDER BY ID").Replace("|", " "))
-        Assert.Equal("frmGinkouEdit 10000", opened)
+        Assert.Equal("frmGinkouEdit 10000 普通預金 預金", opened)
     End Sub
 
     <Fact>

@@ -43,6 +43,18 @@ Public Class frmGinkouEdit
                 numKingaku.Text = dt.Rows(0)("Kingaku").ToString
                 txtMemo1.Text = dt.Rows(0)("Memo1").ToString
                 cmbKouza.Enabled = False
+                ' The pair's line on a bank account (YKouzaKB/SKouzaKB, not the cash book's own) names the
+                ' account chosen and whether the movement was made as 預金 (the bank's line is the income) or 引出.
+                dt = New DataTable
+                da.SelectCommand.CommandText = "SELECT * FROM Meisai WHERE YSID = ?"
+                da.SelectCommand.Parameters(0).Value = CLng(lblYSID.Text)
+                da.Fill(dt)
+                For Each row As DataRow In dt.Rows
+                    If CBool(row("YKouzaKB")) Or CBool(row("SKouzaKB")) Then
+                        cmbKouza.SelectedValue = row("KouzaID")
+                        lblKB.Text = IIf(CBool(row("YKouzaKB")), "預金", "引出")
+                    End If
+                Next
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "DataSet", MessageBoxButtons.OK, MessageBoxIcon.Error)
