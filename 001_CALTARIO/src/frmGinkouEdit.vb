@@ -45,9 +45,9 @@ Public Class frmGinkouEdit
                 cmbKouza.Enabled = False
                 ' The pair's line on a bank account (YKouzaKB/SKouzaKB, not the cash book's own) names the
                 ' account chosen and whether the movement was made as 預金 (the bank's line is the income) or 引出.
-                dt = New DataTable
                 da.SelectCommand.CommandText = "SELECT * FROM Meisai WHERE YSID = ?"
-                da.SelectCommand.Parameters(0).Value = CLng(lblYSID.Text)
+                da.SelectCommand.Parameters(0).Value = dt.Rows(0)("YSID")
+                dt = New DataTable
                 da.Fill(dt)
                 For Each row As DataRow In dt.Rows
                     If CBool(row("YKouzaKB")) Or CBool(row("SKouzaKB")) Then

@@ -128,11 +128,10 @@ Partial Public Class frmPrintSelect
         WritePrivateProfileString("Startup", "RChiku", chkChiku.Checked.ToString(), GetAppPath + "\caltario.ini")
 
 
-        ' The report path and TextBox1's text are set before frmPrintSara is constructed and
+        ' The report path and the common settings, TextBox1's text among them, are set before frmPrintSara is constructed and
         ' shown.
         PrintChuuinFileName = ReportsFilePath + "\領収書\領収興禅.rpt"
 
-        PrintfromTekiyou = TextBox1.Text
         SetPrintSettings()
 
         tmpFrm = New frmPrintSara
@@ -179,8 +178,8 @@ Partial Public Class frmPrintSelect
     End Sub
 
     ''' <summary>
-    ''' Hands the common settings (GroupBox4) to the shared fields frmPrintSara reads, a check state as
-    ''' the text "True" or "False".
+    ''' Hands the common settings (GroupBox4, TextBox1's text among them) to the shared fields frmPrintSara
+    ''' reads, a check state as the text "True" or "False".
     ''' </summary>
     Private Sub SetPrintSettings()
         PrintTacHouseNo = chkTacHouseNo.Checked.ToString()
