@@ -30,11 +30,13 @@ Public Class AccountingManager
 
         xmlWriter.WriteStartElement("FirstName")
         xmlWriter.WriteStartAttribute("pronunciation", "")
+        xmlWriter.WriteEndAttribute()
         xmlWriter.WriteString(CType(dView(0).Item("Name").ToString, String))
         xmlWriter.WriteEndElement()
 
         xmlWriter.WriteStartElement("LastName")
         xmlWriter.WriteStartAttribute("pronunciation", "")
+        xmlWriter.WriteEndAttribute()
         xmlWriter.WriteString(CType(dView(0).Item("FamilyName").ToString, String))
         xmlWriter.WriteEndElement()
 
