@@ -43,14 +43,17 @@ Friend Class ChineseNumeralConversion
                     Case "0" : varOther = ""
                     Case "1"
                         ' A 1 in any other position becomes 壱 only when the number has more than
-                        ' four digits and the whole string starts with 1万, 1千, 1億 or 1兆. Otherwise
-                        ' it is dropped. Examples: 10 → 拾, 1000 → 千, 11000 → 壱万壱千.
+                        ' four digits and either the whole string starts with 1万, 1千, 1億 or 1兆,
+                        ' or the 1 stands right before 万 or 億. Otherwise it is dropped.
+                        ' Examples: 10 → 拾, 1000 → 千, 11000 → 壱万壱千.
                         If varOriginalintlot > 4 Then
                             varRecord = Microsoft.VisualBasic.Left(varChoice, 2)
                             If varRecord = "1万" _
                             Or varRecord = "1千" _
                             Or varRecord = "1億" _
-                            Or varRecord = "1兆" Then : varOther = "壱"
+                            Or varRecord = "1兆" _
+                            Or Microsoft.VisualBasic.Left(varConvert, 1) = "万" _
+                            Or Microsoft.VisualBasic.Left(varConvert, 1) = "億" Then : varOther = "壱"
                             Else : varOther = ""
                             End If
                         Else
@@ -95,6 +98,9 @@ Friend Class ChineseNumeralConversion
             ' An all-zero 万 group still leaves its 万 mark. Example: 100000000 → "1億0万0" → "壱億万" →
             ' "壱億".
             varConvert = Replace(varRecord, "億万", "億")
+        End If
+        If InStr(varConvert, "兆億") <> 0 Then
+            varConvert = Replace(varConvert, "兆億", "兆")
         End If
         Return varConvert                               'これが上代無し変換関数の一番の働き
 
@@ -244,6 +250,9 @@ Friend Class ChineseNumeralConversionOldCharacterForm
         If InStr(varReturn, "億萬") <> 0 Then
             ' Same clean-up as the modern form. Example: 100000000 → "壹億萬" → "壹億".
             varConvert = Replace(varReturn, "億萬", "億")
+        End If
+        If InStr(varConvert, "兆億") <> 0 Then
+            varConvert = Replace(varConvert, "兆億", "兆")
         End If
         VarKanjiConversionFigures = varConvert
 
