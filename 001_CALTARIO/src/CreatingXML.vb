@@ -172,6 +172,7 @@ Public Class CreatingXML
             myxmlWriter.Flush()
             myxmlWriter.Close()
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "ユーザー設定Xml作成", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 
         Finally
 
@@ -487,6 +488,9 @@ Public Class CreatingXML
             WriteXMLCode.InitWriteXmlHeaderLine(myxmlWriter, "KaikeiName18", "xs:string")
             WriteXMLCode.InitWriteXmlHeaderLine(myxmlWriter, "KaikeiName19", "xs:string")
             WriteXMLCode.InitWriteXmlHeaderLine(myxmlWriter, "KaikeiName20", "xs:string")
+            WriteXMLCode.InitWriteXmlHeaderLine(myxmlWriter, "HPTitle", "xs:string")
+            WriteXMLCode.InitWriteXmlHeaderLine(myxmlWriter, "HPAddress", "xs:string")
+            WriteXMLCode.InitWriteXmlHeaderLine(myxmlWriter, "WindowState", "xs:int")
 
             WriteXMLCode.InitWriteXmlHeaderFooter(myxmlWriter)
 
@@ -623,7 +627,7 @@ Public Class CreatingXML
             WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoKubun2", InitialValues.IniSettingFile_InitialValues("String", "KakoKubun2", "区分2"))
             WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoKubun3", InitialValues.IniSettingFile_InitialValues("String", "KakoKubun3", "区分3"))
             WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoSuu1", InitialValues.IniSettingFile_InitialValues("String", "KakoSuu1", "数値1"))
-            WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoSuu2", InitialValues.IniSettingFile_InitialValues("String", "KakoSuu1", "数値2"))
+            WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoSuu2", InitialValues.IniSettingFile_InitialValues("String", "KakoSuu2", "数値2"))
             WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoSuu3", InitialValues.IniSettingFile_InitialValues("String", "KakoSuu3", "数値3"))
             WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoMoji1", InitialValues.IniSettingFile_InitialValues("String", "KakoMoji1", "文字4"))
             WriteXMLCode.InitWriteXmlLine(myxmlWriter, "KakoMoji2", InitialValues.IniSettingFile_InitialValues("String", "KakoMoji2", "文字5"))
