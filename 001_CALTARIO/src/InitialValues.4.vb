@@ -81,10 +81,10 @@ Partial Public Class InitialValues
                 ' The default True is passed where text is expected, so it becomes "True". That
                 ' makes the Parse below succeed when the key is absent.
                 intOldR = modSystem.GetPrivateProfileString("Startup", "PrintImgboolean", True, sboldbuffer, sboldbuffer.Capacity(), strOldIniFileName)
-                ' Boolean.Parse only accepts True or False, in any case and with surrounding
-                ' spaces. A value such as 1, yes, or an empty entry in the file throws
-                ' FormatException instead of falling back to the default.
-                boolOldtemp = Boolean.Parse(sboldbuffer.ToString)
+                ' Boolean.TryParse only accepts True or False, in any case and with surrounding
+                ' spaces. A value such as 1, yes, or an empty entry in the file falls back to
+                ' the default.
+                If Not Boolean.TryParse(sboldbuffer.ToString, boolOldtemp) Then boolOldtemp = True
                 Return boolOldtemp
 
             'ラベルTanzakuAtena　プロパティ：Text　取得　フォームname[FrmTouroku]

@@ -118,10 +118,9 @@ Partial Public Class InitialValues
                 IniSettingFile_InitialValues = KeyStr
             Case "Boolean"
                 Ret = GetPrivateProfileString("Startup", ItemName, InitialValue, aBuffer, aBuffer.Capacity, IniSettingFilex)
-                ' Boolean.Parse accepts only True or False, in any case and with surrounding
-                ' spaces. Any other text, or an empty InitialValue when the key is missing, throws
-                ' FormatException.
-                KeyStr2 = Boolean.Parse(aBuffer.ToString)
+                ' Boolean.TryParse accepts only True or False, in any case and with surrounding
+                ' spaces. Any other text, such as 1 or an empty entry, falls back to InitialValue.
+                If Not Boolean.TryParse(aBuffer.ToString, KeyStr2) Then KeyStr2 = Boolean.Parse(InitialValue)
                 IniSettingFile_InitialValues = KeyStr2
             Case "Integer"
                 ' CInt throws when InitialValue is not numeric, even if the key exists in the
