@@ -41,7 +41,7 @@ Partial Public Class InitialValues
 			' is present but not numeric comes back as 0, not as the default.
 			Case "Day7int"
 				' The built-in offsets go up in steps of 7: 6, 13, 20, 27, 34, 41, 48, 55.
-				' Day100int is the exception with 100.
+				' Day100int is the exception with 99.
 				Dim wLen As Integer = 6
 				sI4 = GetPrivateProfileInt("Startup", "Day7int", (wLen), IniPath)
 				wI4 = sI4
@@ -82,7 +82,7 @@ Partial Public Class InitialValues
 				wI4 = sI4
 				rtn = wI4
 			Case "Day100int"
-				Dim wLen As Integer = 100
+				Dim wLen As Integer = 99
 				sI4 = GetPrivateProfileInt("Startup", "Day100int", (wLen), IniPath)
 				wI4 = sI4
 				rtn = wI4
