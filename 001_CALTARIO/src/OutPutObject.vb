@@ -431,32 +431,6 @@ Friend Class OutPutObject
                 '要素を閉じる</ExtensionItem>
                 writer.WriteEndElement()
 
-                '( Name / X-Note1 ) :	宛名印刷備考１
-                writer.WriteStartElement("ExtensionItem")
-
-                writer.WriteStartAttribute("extensionType", "")
-                writer.WriteString("Extended")
-                writer.WriteEndAttribute()
-
-                writer.WriteStartAttribute("name", "")
-                writer.WriteString("X-Note1")
-                writer.WriteEndAttribute()
-
-                writer.WriteStartAttribute("xml:lang", "")
-                writer.WriteString("ja-JP")
-                writer.WriteEndAttribute()
-
-                tanaDate = ds.Tables("TanaMeisai").DefaultView(i)("TanaDate").ToString
-
-                If Not IsDate(tanaDate) Then
-                    writer.WriteString("")
-                Else
-                    writer.WriteString(Date.Parse(tanaDate).Month & "月" & Date.Parse(tanaDate).Day & "日")
-                End If
-
-                '要素を閉じる</ExtensionItem>
-                writer.WriteEndElement()
-
                 '( Name / X-Note2 ) :	宛名印刷備考２
                 writer.WriteStartElement("ExtensionItem")
 
