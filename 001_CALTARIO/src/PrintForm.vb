@@ -28,6 +28,8 @@ Friend Class PrintForm
         ' Each device context must be released before its Graphics is used again.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     <DllImport("gdi32.dll", EntryPoint:="BitBlt")> _
