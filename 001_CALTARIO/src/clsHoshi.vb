@@ -83,7 +83,8 @@ Public Class clsHoshi
                 Catch ex As Exception
 
                 End Try
-                Dim wYear As String = Mid(wadate, 3, InStr(wadate, "年") - 3)
+                Dim wYear As String = ""
+                If InStr(wadate, "年") >= 3 Then wYear = Mid(wadate, 3, InStr(wadate, "年") - 3)
                 If wYear = "元" Then
                     wYear = "1"
                 End If
