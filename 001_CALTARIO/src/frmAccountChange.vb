@@ -194,6 +194,8 @@ Public Class frmAccountChange
                 End If
             Next i
         Catch myException As Exception
+            System.Windows.Forms.MessageBox.Show(myException.Message, "口座チェック", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         Finally
             If Not KOleDbconnection Is Nothing Then
                 KOleDbconnection.Close()
@@ -243,7 +245,7 @@ Public Class frmAccountChange
                    "KamokuID" & _
                        ") " & _
                        "VALUES (" & KeyID & ", " & _
-                       IIf(txtMeisaiDate.Text = "", DBNull.Value, "#" & CDate(txtMeisaiDate.Text) & "#").ToString & ", " & _
+                       If(txtMeisaiDate.Text = "", "Null", "#" & CDate(txtMeisaiDate.Text) & "#").ToString & ", " & _
                        IIf(Dbcd(1) = "", 0, Dbcd(1)).ToString & ", " & _
                        IIf(Ckcd(1) = "", 0, Ckcd(1)).ToString & ", " & _
                        IIf(Sbcd(1) = "", 0, Sbcd(1)).ToString & ", " & _
@@ -315,7 +317,7 @@ Public Class frmAccountChange
                    "KamokuID" & _
                        ") " & _
                        "VALUES (" & KeyID & ", " & _
-                       IIf(txtMeisaiDate.Text = "", DBNull.Value, "#" & CDate(txtMeisaiDate.Text) & "#").ToString & ", " & _
+                       If(txtMeisaiDate.Text = "", "Null", "#" & CDate(txtMeisaiDate.Text) & "#").ToString & ", " & _
                        IIf(Dbcd(0) = "", 0, Dbcd(0)).ToString & ", " & _
                        IIf(Ckcd(0) = "", 0, Ckcd(0)).ToString & ", " & _
                        IIf(Sbcd(0) = "", 0, Sbcd(0)).ToString & ", " & _
