@@ -234,11 +234,11 @@ Partial Public Class frmBelcho3
 
         strAppPath = txtAcreBikou1.Text
 
-        strFullPath = Path.GetFullPath(strAppPath)
-
         ' Opens the file with its associated application; a path that doesn't exist does nothing,
         ' with no message.
         If File.Exists(strAppPath) = True Then
+
+            strFullPath = Path.GetFullPath(strAppPath)
 
             System.Diagnostics.Process.Start(strAppPath)
 
@@ -255,9 +255,9 @@ Partial Public Class frmBelcho3
 
         strAppPath = txtAcreBikou2.Text
 
-        strFullPath = Path.GetFullPath(strAppPath)
-
         If File.Exists(strAppPath) = True Then
+
+            strFullPath = Path.GetFullPath(strAppPath)
 
             System.Diagnostics.Process.Start(strAppPath)
 
@@ -274,9 +274,9 @@ Partial Public Class frmBelcho3
 
         strAppPath = txtAcreBikou3.Text
 
-        strFullPath = Path.GetFullPath(strAppPath)
-
         If File.Exists(strAppPath) = True Then
+
+            strFullPath = Path.GetFullPath(strAppPath)
 
             System.Diagnostics.Process.Start(strAppPath)
 
