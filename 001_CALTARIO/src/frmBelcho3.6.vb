@@ -30,10 +30,11 @@ Partial Public Class frmBelcho3
                     Try
 
                         ' A True result ends the handler here, before the other two registrations
-                        ' and the copy-back. The close still goes ahead because e.Cancel is left
-                        ' unset, and the flag, disposal and FormLoadFg steps below are skipped.
+                        ' and the copy-back, and keeps the form open. The flag, disposal and
+                        ' FormLoadFg steps below are skipped.
                         If RegisterBelcho3() = True Then
 
+                            e.Cancel = True
                             Exit Sub
 
                         End If
@@ -42,8 +43,8 @@ Partial Public Class frmBelcho3
                         RegisterGenzaiChange()
 
                         ' FormName2 decides which owner type is cast. If Owner is not that type,
-                        ' CType throws and the Catch closes the form without copying. Any other
-                        ' name copies nothing.
+                        ' CType throws and the Catch keeps the form open without copying. Any
+                        ' other name copies nothing.
                         Select Case FormName2
                             Case "frmOldEdit"
                                 Dim OldEditForm As frmOldEdit = CType(Owner, frmOldEdit)
@@ -89,9 +90,11 @@ Partial Public Class frmBelcho3
 
                     Catch ex As Exception
 
-                        ' Any exception during saving or copy-back ends the handler without
-                        ' cancelling the close. The flag, disposal and FormLoadFg steps below are
+                        ' Any exception during saving or copy-back is shown and the close is
+                        ' cancelled. The flag, disposal and FormLoadFg steps below are
                         ' skipped.
+                        MessageBox.Show(ex.Message, "保存の確認", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                         Exit Sub
 
                     End Try
