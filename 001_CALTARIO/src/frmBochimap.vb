@@ -67,6 +67,9 @@ Public Class frmBochimap
 
         Catch exc As Exception
             MessageBox.Show(exc.Message)
+            ' The stored paths were not read, so saving from this form is turned off.
+            btnRegist.Enabled = False
+            EditLineFlg = True
 
         Finally
             If Not objOleDbconnection Is Nothing Then
@@ -243,6 +246,7 @@ Public Class frmBochimap
                         "WHERE (HouseNo=" & Val(lblHouseNo.Text) & ");"
 
             If CommandDataSet.UpdateSearchCreate(updatestr, selectstr, "Believer", "") = True Then
+                ErrFlg = True
                 Exit Try
             End If
 
@@ -250,7 +254,7 @@ Public Class frmBochimap
             MessageBox.Show(exc.Message, "更新処理", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ErrFlg = True
         End Try
-        ' True means an exception was caught and shown; False is the normal result.
+        ' True means the update failed and its message was shown; False is the normal result.
         Return ErrFlg
     End Function
 
@@ -263,14 +267,14 @@ Public Class frmBochimap
         lblAcreBikou2.Text = InitialValues.IniBeliever_InitialValues("AcreBikou2").ToString
         lblAcreBikou3.Text = InitialValues.IniBeliever_InitialValues("AcreBikou3").ToString
 
+        ' EditLineFlg is Shared, so an earlier instance of this form leaves it True. Resetting it
+        ' here makes the Closing prompt ask again for this instance.
+        EditLineFlg = False
+
         ' FormInit runs after the captions are set and reads lblHouseNo, which must already hold
         ' the house number.
         FormInit()
         txtFileName1.Focus()
-
-        ' EditLineFlg is Shared, so an earlier instance of this form leaves it True. Resetting it
-        ' here makes the Closing prompt ask again for this instance.
-        EditLineFlg = False
 
     End Sub
 
@@ -324,12 +328,14 @@ Public Class frmBochimap
             Select Case MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case System.Windows.Forms.DialogResult.Yes
                     If Register_Believer() = True Then
+                        e.Cancel = True
                         Exit Sub
                     End If
 
                 Case System.Windows.Forms.DialogResult.No
 
                 Case System.Windows.Forms.DialogResult.Cancel
+                    e.Cancel = True
                     Exit Sub
             End Select
         End If
