@@ -123,6 +123,23 @@ Public Class frmCSV
           InitialValues.IniBeliever_InitialValues("Bikou1").ToString() = "" Or
           InitialValues.IniBeliever_InitialValues("Bikou2").ToString() = "" Or
           InitialValues.IniBeliever_InitialValues("Bikou3").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou4").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou5").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou6").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou7").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou8").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou9").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("Bikou10").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BelSuu1").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BelBochikanri").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BKingaku1").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BKingaku2").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BKingaku3").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BKingaku4").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("BKingaku5").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("AcreBikou1").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("AcreBikou2").ToString() = "" Or
+          InitialValues.IniBeliever_InitialValues("AcreBikou3").ToString() = "" Or
           InitialValues.IniBeliever_InitialValues("BelBochi").ToString() = "" Then
 
 
@@ -1798,7 +1815,7 @@ Public Class frmCSV
     Private Sub BelieverWriteGoogleCSV()
         Dim strCultType As String
         Dim sfdSaveFileDialog As SaveFileDialog
-        Dim streamCSV As StreamWriter
+        Dim streamCSV As StreamWriter = Nothing
         Dim gArray As ArrayList
         Dim hArray As ArrayList
         Dim wkAddress1 As String
@@ -2077,7 +2094,7 @@ Public Class frmCSV
                                         ' that the line breaks inside stay within one CSV
                                         ' field. Nothing is written when all three memos are
                                         ' blank.
-                                        streamCSV.Write("""" & wkProduct & """")
+                                        streamCSV.Write(EncloseDoubleQuotes(wkProduct))
                                     End If
                                 Case 27
                                     '属性
@@ -2383,10 +2400,12 @@ Public Class frmCSV
                                         streamCSV.Write("" & Trim(dsBeliever.Tables("Believer").DefaultView(i2)("AcreNo").ToString()) & "")
                                     End If
                             End Select
-                            ' A comma is written after every column, whether anything was
-                            ' written into it or not. This keeps each value in its header
-                            ' column even when earlier columns are empty.
-                            streamCSV.Write(",")
+                            ' A comma is written after every column but the last, whether
+                            ' anything was written into it or not. This keeps each value in its
+                            ' header column even when earlier columns are empty.
+                            If i <> hArray.Count - 1 Then
+                                streamCSV.Write(",")
+                            End If
 
                         Next
                         streamCSV.Write(vbNewLine)
@@ -2418,6 +2437,7 @@ Public Class frmCSV
         Catch ex As Exception
             ' Any failure here ends the export with the normal cursor restored, such as a
             ' missing setting, a query that Jet rejects, or a file that cannot be created.
+            If streamCSV IsNot Nothing Then streamCSV.Close()
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, "GoogleCSV形式で書き出しエラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
