@@ -250,7 +250,7 @@ Partial Class frmChikan
             OleDbDataAdapter1 = New OleDb.OleDbDataAdapter(mdbText, OleDbConn)
             ' OleDb parameters are positional, so the name is ignored and this value fills the
             ' single ?. The % wildcards on both sides match the text anywhere in the column.
-            OleDbDataAdapter1.SelectCommand.Parameters.AddWithValue("@Chikan1", "%" & Me.txtChikan1.Text & "%")
+            OleDbDataAdapter1.SelectCommand.Parameters.AddWithValue("@Chikan1", "%" & IIf(Me.FieldPatarn = "Number" OrElse Me.FieldPatarn = "Boolean", StrConv(Me.txtChikan1.Text, vbNarrow), Me.txtChikan1.Text) & "%")
             ' Fill opens and closes the connection itself.
             OleDbDataAdapter1.Fill(DiSet, MdbName)
 
@@ -309,12 +309,18 @@ Partial Class frmChikan
                         DiSet.Dispose()
                     End Try
 
-                    ' A True result stops the loop there and returns before the cursor is reset
-                    ' and the form is closed.
-                    If CommandDataSet.UpdateSearchCreate(UpText, SqlText, MdbName, MdbName) = True Then Exit Sub
+                    ' A True result stops the loop there, resets the cursor and returns without
+                    ' closing the form.
+                    If CommandDataSet.UpdateSearchCreate(UpText, SqlText, MdbName, MdbName) = True Then
+                        Cursor = Cursors.Default
+                        Exit Sub
+                    End If
                 Next j
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "置換処理", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Cursor = Cursors.Default
+            Exit Sub
         Finally
             '後始末
             If Not OleDbConn Is Nothing Then
