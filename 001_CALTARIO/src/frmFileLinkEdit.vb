@@ -8,6 +8,7 @@ Public Class frmFileLinkEdit
     ''' </summary>
     Private Shared EditLineFlg As Boolean = False
     Private Shared SelectText As String
+    Private RegisterFailed As Boolean
 
     Private Sub txtLinkDate_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLinkDate.KeyPress
         ' Enter moves focus to the next input; Handled keeps the key out of the single-line box.
@@ -160,6 +161,7 @@ Public Class frmFileLinkEdit
         Dim bKB As Boolean
         Dim odaMenseki As OleDb.OleDbDataAdapter
         Dim DbMenseki As System.Data.DataSet
+        RegisterFailed = False
 
         ' Edit versus new follows UpdateKB when FormName2 is "frmBelcho2" and KB otherwise, the
         ' same choice the Load handler makes. False inserts, True updates.
@@ -243,13 +245,14 @@ Public Class frmFileLinkEdit
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "新規登録", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                RegisterFailed = True
             Finally
                 'nullでなければクローズする。
                 If Not FOleDbconnection Is Nothing Then
                     FOleDbconnection.Close()
                 End If
             End Try
-            If txtFileName.Text <> "" Then
+            If txtFileName.Text <> "" And Not RegisterFailed Then
                 Call FileLinkCopy(Trim(txtFileName.Text), lblID.Text, lblDestinationFolder.Text)
 
             End If
@@ -314,6 +317,7 @@ Public Class frmFileLinkEdit
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "更新処理", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                RegisterFailed = True
             Finally
                 'nullでなければクローズする。
                 If Not FOleDbconnection Is Nothing Then
@@ -349,7 +353,7 @@ Public Class frmFileLinkEdit
             strPath = Microsoft.VisualBasic.Left(key1, 1) & ":" & "\CALTARIO\filelink\"
         End If
 
-        ' Any folder or copy error is swallowed, so a failed copy shows no message.
+        ' Any folder or copy error is shown in a message.
         Try
             If System.IO.Directory.Exists(strPath) = False Then
                 MkDir(strPath)
@@ -369,6 +373,7 @@ Public Class frmFileLinkEdit
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ファイルコピー", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Function
 
@@ -465,10 +470,13 @@ Public Class frmFileLinkEdit
                                            "保存の確認", _
                                            MessageBoxButtons.YesNoCancel, _
                                            MessageBoxIcon.Question)
-            ' No closes without saving; only Cancel keeps the form open.
+            ' No closes without saving; Cancel or a failed save keeps the form open.
             Select Case Ret
                 Case DialogResult.Yes
                     RegisterFileLink()
+                    If RegisterFailed Then
+                        Exit Sub
+                    End If
                 Case DialogResult.Cancel
                     Exit Sub
             End Select
@@ -489,6 +497,7 @@ Public Class frmFileLinkEdit
                 Case DialogResult.Yes
                     'データベースへの反映       
                     RegisterFileLink()
+                    If RegisterFailed Then Exit Sub
                 Case DialogResult.Cancel
                     Exit Sub
             End Select
@@ -527,6 +536,7 @@ Public Class frmFileLinkEdit
             Select Case Ret
                 Case DialogResult.Yes
                     RegisterFileLink()
+                    If RegisterFailed Then e.Cancel = True : Exit Sub
                 Case DialogResult.Cancel
                     e.Cancel = True
                     Exit Sub
