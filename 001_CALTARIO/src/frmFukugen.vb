@@ -95,7 +95,7 @@ Partial Public Class frmFukugen
         End If
         Dim ret As Long
         Dim fn As String
-        Dim ofd As OpenFileDialog
+        Dim ofd As OpenFileDialog = Nothing
         Dim output As String
         Try
 
@@ -135,11 +135,11 @@ Partial Public Class frmFukugen
             End If
             ' Extraction writes into this folder and overwrites the current data there.
             path = InitialValues.IniMDB_InitialValues("DataDir").ToString & "\"
-            cmd = "x -c -m c:\caltario\backup.lzh " & path
+            cmd = "x -c -m c:\caltario\backup.lzh """ & path & """"
 
             ' Unlha returns 0 on success; any other value is reported as a failed restore and the
             ' application keeps running.
-            ret = Unlha(0, cmd, output, 5000)
+            ret = Unlha(0, cmd, Nothing, 0)
             Me.Cursor = Cursors.Default
             If ret = 0 Then
                 If Not File.Exists("C:\CALTARIO\SaraRegKey\SaraRegKey.exe") Then
@@ -160,6 +160,10 @@ Partial Public Class frmFukugen
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MessageBox.Show("復元に失敗しました。保存先を変更してください。")
+        Finally
+            If ofd IsNot Nothing Then
+                ofd.Dispose()
+            End If
         End Try
 
     End Sub
