@@ -449,7 +449,7 @@ Public Class frmGakkiEdit
 
     '-----------------------------------------------------------------------------------
     '月参り基礎情報登録処理
-    '戻り値 :なし
+    '戻り値 :True=登録失敗
     '-----------------------------------------------------------------------------------
     Private Function RegisterGakki() As Boolean
         ' Kubun codes: 0 = rdKubun1, 1 = rdKubun2, 2 = rdKubun3. FormInitEdit reads them back with
@@ -538,10 +538,12 @@ Public Class frmGakkiEdit
                              "'" & Replace(Trim(txtBikou1.Text), "'", "''") & "', " & _
                              "'" & Replace(Trim(txtBikou2.Text), "'", "''") & "');"
                 If CommandDataSet.RegisterSearchCreate(InsertText, SelectText, "GakkiMeisai", "") Then
+                    RegisterGakki = True
                     Exit Try
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "新規登録", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                RegisterGakki = True
             End Try
 
         Else
@@ -581,10 +583,12 @@ Public Class frmGakkiEdit
                              "Bikou1='" & Replace(Trim(txtBikou1.Text), "'", "''") & "', " & _
                              "Bikou2='" & Replace(Trim(txtBikou2.Text), "'", "''") & "' WHERE (ID=" & lblID.Text & ");"
                 If CommandDataSet.UpdateSearchCreate(UpdateText, SelectText, "GakkiMeisai", "") Then
+                    RegisterGakki = True
                     Exit Try
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "更新処理", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                RegisterGakki = True
             End Try
         End If
     End Function
@@ -790,7 +794,7 @@ Public Class frmGakkiEdit
             Dim Check As MsgBoxResult   '確認のチェック
             Check = MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If Check = Windows.Forms.DialogResult.Yes Then         '「はい」の処理
-                If RegisterGakki() = True Then Exit Sub
+                If RegisterGakki() = True Then e.Cancel = True : Exit Sub
             ElseIf Check = Windows.Forms.DialogResult.No Then      '「いいえ」の処理
                 '閉じるだけ
             Else                                                    '「キャンセル」の処理
