@@ -219,7 +219,7 @@ Public Class frmIkkatuMoji
         ' Narrowing lets a full-width "０" count as zero. Only "0" gives False; any other text that
         ' passed the numeric check, such as "2", gives True.
         If FieldPatarn = "Boolean" Then
-            Value1 = IIf(StrConv(txtMoji.Text, Microsoft.VisualBasic.VbStrConv.Narrow, 0) = "0", "False", "True")
+            Value1 = IIf(StrConv(Trim(txtMoji.Text), Microsoft.VisualBasic.VbStrConv.Narrow, 0) = "0", "False", "True")
 
         End If
 
@@ -301,13 +301,15 @@ Public Class frmIkkatuMoji
             End Select
 
         Catch ex As Exception
-            ' A failed conversion returns without a message and leaves the dialog open.
+            ' A failed conversion shows its message and leaves the dialog open.
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, "エラーチェック", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
 
         ' A True result leaves the dialog open. Only False falls through to close it.
         If CommandDataSet.UpdateSearchCreate(UpSql, SQL1, MdbName, MdbName) = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         Else
 
