@@ -91,7 +91,11 @@ Partial Public Class frmItemSetting
         ' Index 0 resets the bank account. The combo box must hold at least one entry.
         cmbKouza(Integer.Parse(btnName) - 1).SelectedIndex = 0
 
-        txtItem(Integer.Parse(btnName)).Focus()
+        If btnName = "7" Then
+            btnRegister.Focus()
+        Else
+            txtItem(Integer.Parse(btnName)).Focus()
+        End If
     End Sub
 
 #Region "エクセルファイル選択処理"
@@ -173,9 +177,11 @@ Partial Public Class frmItemSetting
 
             If mRet = MsgBoxResult.Yes Then
                 If RegisterInitialValues() = True Then
+                    e.Cancel = True
                     Exit Sub
                 End If
             ElseIf mRet = MsgBoxResult.Cancel Then
+                e.Cancel = True
                 Exit Sub
             End If
         End If
