@@ -35,7 +35,7 @@ Partial Public Class frmItemSetting
     ''' Fills the seven setting rows (indexes 0 to 6) from the stored initial values of the
     ''' installed edition, then shows the original slip file path. Row i reads keys ending in i + 1,
     ''' so row 0 uses suffix 1 and row 6 uses suffix 7. Any exception stops loading where it occurs
-    ''' without a message, and rows already set keep their values.
+    ''' and is shown in a message, and rows already set keep their values.
     ''' </summary>
     Private Sub FormInitDataSet()
         i = 0
@@ -349,6 +349,7 @@ Partial Public Class frmItemSetting
             txtFileName.Text = InitialValues.IniKeiri_InitialValues("OriginalSlipFile").ToString
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "DataSet", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
