@@ -594,10 +594,12 @@ Partial Public Class frmKeiri
 
                 ' A True result ends the copy here without reloading the list.
                 If CommandDataSet.RegisterSearchCreate(strUpdate, strOrder, "Meisai", "") = True Then
+                    Cursor = Cursors.Default
                     Exit Sub
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "更新", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Cursor = Cursors.Default
                 Exit Sub
             End Try
 
