@@ -14,6 +14,11 @@ Partial Public Class frmMeisaiInput2
 
     Private objImageList As New System.Windows.Forms.ImageList()
 
+    ''' <summary>
+    ''' True when the last RegisterIEMeisai call did not write the row.
+    ''' </summary>
+    Private blnRegisterFailed As Boolean = False
+
 #Region " Windows フォーム デザイナで生成されたコード "
 
     Public Sub New()
@@ -411,6 +416,7 @@ Partial Public Class frmMeisaiInput2
         Dim ds As New System.Data.DataSet()
         objDataAdapter = New System.Data.OleDb.OleDbDataAdapter( _
                 "SELECT * FROM Meisai;", KOleDbconnection)
+        blnRegisterFailed = False
         Try
             ' KB selects the path. False inserts a new row; True updates the row whose ID is in
             ' txtID. KB must be True whenever txtID holds an ID that is already saved, or the next
@@ -506,7 +512,7 @@ Partial Public Class frmMeisaiInput2
                 objDataRow.Item("Memo1") = txtMemo1.Text
                 objDataRow.Item("Memo2") = txtMemo2.Text
                 objDataRow.Item("SeiriNo") = IIf(numSeiriNo.Value Is Nothing, 0, numSeiriNo.Value)
-                objDataRow.Item("SetainushiKB") = 1
+                objDataRow.Item("SetainushiKB") = IIf(lblButtonKB.Text = "", 1, lblButtonKB.Text)
                 ' A blank or zero 表示順 on a new entry takes the entry's ID, and the control is set
                 ' to that value too. Example: a new entry with ID 57 and no 表示順 is saved with
                 ' Hyouzijun 57.
@@ -596,17 +602,17 @@ Partial Public Class frmMeisaiInput2
                         objDataRow.Item("YKouzaKB") = False
                         objDataRow.Item("SKouzaKB") = False
                 End Select
-                objDataRow.Item("SetainushiKB") = 1
+                objDataRow.Item("SetainushiKB") = IIf(lblButtonKB.Text = "", 1, lblButtonKB.Text)
                 objDataRow.Item("SeiriNo") = IIf(numSeiriNo.Value Is Nothing, 0, numSeiriNo.Value)
                 objDataRow.Item("ID") = txtID.Text
 
             End If
             ' Update runs the INSERT or UPDATE for the one changed row. Errors are shown here and
-            ' the method returns normally, so callers continue the same way whether or not the row
-            ' was written.
+            ' recorded in blnRegisterFailed, which callers check before going on.
             objDataAdapter.Update(ds, "Meisai")
         Catch exExcept As Exception
             'エラー発生時に処理を中止し、エラーメッセージを表示する
+            blnRegisterFailed = True
             MessageBox.Show(exExcept.Message, "更新", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             'データベースとの接続が開かれていれば閉じる
@@ -628,9 +634,12 @@ Partial Public Class frmMeisaiInput2
             If ErrorChecked() = False Then
                 If MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     RegisterIEMeisai()
+                    If blnRegisterFailed Then Exit Sub
                 Else
-                    RegisterIEMeisai()
+                    Exit Sub
                 End If
+            Else
+                Exit Sub
             End If
         Else
             Exit Sub
@@ -652,8 +661,9 @@ Partial Public Class frmMeisaiInput2
             If ErrorChecked() = False Then
                 If MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     RegisterIEMeisai()
+                    If blnRegisterFailed Then Exit Sub
                 Else
-                    RegisterIEMeisai()
+                    ' 保存せずに閉じる
                 End If
             End If
         Else
@@ -763,6 +773,7 @@ Partial Public Class frmMeisaiInput2
                     Me.XlsxReportCtrl1.Name = "収入"
                     SetData_xlsx()
             End Select
+            Me.XlsxReportCtrl1.Page.End()
 
             Me.XlsxReportCtrl1.Option.ViewZoom = CType(-2, VBReport6.xlViewZoom)
             Me.XlsxReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
@@ -1010,6 +1021,7 @@ Partial Public Class frmMeisaiInput2
         If EditLineFlg <> True Then
             If ErrorChecked() = False Then
                 RegisterIEMeisai()
+                If blnRegisterFailed Then Exit Sub
             Else
                 Exit Sub
             End If
@@ -1026,6 +1038,7 @@ Partial Public Class frmMeisaiInput2
         If EditLineFlg <> True Then
             If ErrorChecked() = False Then
                 RegisterIEMeisai()
+                If blnRegisterFailed Then Exit Sub
             Else
                 Exit Sub
             End If
@@ -1043,6 +1056,7 @@ Partial Public Class frmMeisaiInput2
         If EditLineFlg <> True Then
             If ErrorChecked() = False Then
                 RegisterIEMeisai()
+                If blnRegisterFailed Then Exit Sub
             Else
                 Exit Sub
             End If
@@ -1148,16 +1162,19 @@ Partial Public Class frmMeisaiInput2
 
     Private Sub frmMeisaiInput2_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' The save question appears only when no button has set EditLineFlg first. A validation
-        ' error skips the question.
+        ' error skips the question and keeps the form open.
         If EditLineFlg <> True Then
             If ErrorChecked() = False Then
                 Select Case MessageBox.Show("登録しますか？", "保存の確認", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                     Case DialogResult.Yes
                         RegisterIEMeisai()
+                        If blnRegisterFailed Then e.Cancel = True : Exit Sub
                     Case DialogResult.Cancel
+                        e.Cancel = True
                         Exit Sub
                 End Select
             Else
+                e.Cancel = True
                 Exit Sub
             End If
         End If
