@@ -15,8 +15,9 @@ Partial Public Class frmOldEdit
     Private Sub PrintNenki()
 
         ' The date of death is checked before RegisterOldEdit, so nothing is saved when any of its
-        ' three parts is blank. Only blankness is checked.
-        If txtJapanYear.Text = "" Or txtMonth.Text = "" Or txtDay.Text = "" Then
+        ' three parts is blank, or when the month or day is not numeric.
+        If txtJapanYear.Text = "" Or txtMonth.Text = "" Or txtDay.Text = "" Or
+           Not IsNumeric(txtMonth.Text) Or Not IsNumeric(txtDay.Text) Then
             MessageBox.Show("年忌表印刷には命日の入力が必要です。", "未入力です。",
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
