@@ -159,6 +159,7 @@ Partial Public Class frmOldEdit
                 Next
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "スケジュールへ転記", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End Try
 
@@ -482,7 +483,7 @@ Partial Public Class frmOldEdit
                     End Try
                     ' This takes the text between the two-character era name and 年, so 令和5年 gives
                     ' 5. The first year, written 元, becomes 1.
-                    strEraYear = Mid(strNenkan, 3, InStr(strNenkan, "年") - 3)
+                    If InStr(strNenkan, "年") > 2 Then strEraYear = Mid(strNenkan, 3, InStr(strNenkan, "年") - 3)
                     If strEraYear = "元" Then
                         strEraYear = "1"
                     End If
@@ -529,9 +530,9 @@ Partial Public Class frmOldEdit
                 btnTaiya.Focus()
             Case "年忌表"
                 btnAllsche2.Focus()
-            Case "墓地その他"
+            Case "墓地そ"
                 txtAcreName.Focus()
-            Case "葬儀情報"
+            Case "葬儀情"
                 dtSougiDate.Focus()
         End Select
     End Sub
