@@ -183,6 +183,7 @@ Partial Public Class frmOldEdit
             End If
 
         Catch ex As Exception
+            Throw
         Finally
             ' Runs on every path, whether a row was found, none was found, or an exception was
             ' caught. This is what releases the output file.

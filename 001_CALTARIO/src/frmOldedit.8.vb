@@ -618,7 +618,12 @@ Partial Public Class frmOldEdit
         EditLineFlg = True
 
         ' InitWriteXml and the Print* values are set before frmPrintSelect opens.
-        Call InitWriteXml()
+        Try
+            Call InitWriteXml()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "信徒録XML作成", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
 
         PrintfromFormName = "frmOldEdit"
         PrintfromFG = "Ryoushu"
