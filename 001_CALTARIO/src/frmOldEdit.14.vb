@@ -145,6 +145,7 @@ Partial Public Class frmOldEdit
                         End If
                     End If
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "保存の確認", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End Try
 
@@ -233,9 +234,11 @@ Partial Public Class frmOldEdit
 
                         If DeathTreatmentFg = True Then   '忌日の日付が変更あったか、なかったか。
                             If InitDeleteGenzaiData() = True Then
+                                e.Cancel = True
                                 Exit Sub
                             End If
                             If Delete_Household_Birthday_Information() = True Then
+                                e.Cancel = True
                                 Exit Sub
                             End If
                             If Module1.FormName2 <> "frmBelcho2" Then
