@@ -9,8 +9,8 @@ Partial Public Class frmOldEdit
     ''' earlier. Example: a death on the 10th gives 初七日 on the 16th and its eve on the 15th.
     ''' </summary>
     Private Function OutputBothChuuin_xlsx(ByVal dtDeathDate As Date)
-        ' Any exception stops the remaining cells from being written, but cells already filled
-        ' keep their values.
+        ' Any exception stops the remaining cells from being written and is passed on to the
+        ' caller, whose Catch shows it instead of the preview.
         Try
 
             XlsxReportCtrl1.Cell("**初七日逮夜月").Value = Kanji(DateAdd(DateInterval.Day, 5, dtDeathDate).Month.ToString)
@@ -79,6 +79,7 @@ Partial Public Class frmOldEdit
 
 
         Catch ex As System.Exception
+            Throw
         Finally
         End Try
 

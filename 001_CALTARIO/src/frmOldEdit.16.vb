@@ -343,6 +343,7 @@ Partial Public Class frmOldEdit
             XlsReportCtrl1.Cell("**初月忌中陰日").Value = Kanji(dtDay.Day.ToString)
             XlsReportCtrl1.Cell("**初月忌中陰曜").Value = WeekdayName(Weekday(dtDay), True)
         Catch ex As System.Exception
+            Throw
         End Try
     End Sub
 #End Region
