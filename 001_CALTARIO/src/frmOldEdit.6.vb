@@ -320,7 +320,7 @@ Partial Public Class frmOldEdit
         Try
             strMaxID = FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Old;", "Old", "").ToString
         Catch ex As Exception
-
+            Throw
         End Try
         Return strMaxID
     End Function
