@@ -74,8 +74,8 @@ Partial Public Class frmOldEdit
                 ' A lookup failure is swallowed here, so the dates already written stay on screen
                 ' and the calculation continues.
                 If Not conYear Is Nothing Then conYear.Close()
-                adpYear.Dispose()
-                dstYear.Dispose()
+                If Not adpYear Is Nothing Then adpYear.Dispose()
+                If Not dstYear Is Nothing Then dstYear.Dispose()
             End Try
 
             stYoson = "SELECT Name FROM MasterYear"
@@ -185,8 +185,8 @@ Partial Public Class frmOldEdit
             Catch ex As Exception
             Finally
                 If Not conYear Is Nothing Then conYear.Close()
-                adpYear.Dispose()
-                dstYear.Dispose()
+                If Not adpYear Is Nothing Then adpYear.Dispose()
+                If Not dstYear Is Nothing Then dstYear.Dispose()
             End Try
 
             stYoson = "SELECT Name FROM MasterYear"
