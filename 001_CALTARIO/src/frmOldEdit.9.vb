@@ -51,11 +51,16 @@ Partial Public Class frmOldEdit
         ChuuinWareki = txtJapanYear.Text.ToString
         Meinichi = txtJapanYear.Text.ToString + " " + ChuuinGappi
         Try
-            ' Builds the death date from the Western year. On an invalid date the error is ignored
-            ' and MeinichiDate is not assigned here.
+            ' Builds the death date from the Western year. On an invalid date with the Western year
+            ' filled in, printing stops; otherwise the error is ignored and MeinichiDate is not
+            ' assigned here.
             MeinichiDate = CDate(Me.txtSeireki.Text & "/" & Me.txtMonth.Text & "/" & Me.txtDay.Text) '命日月換算日付
         Catch ex As Exception
-
+            If txtSeireki.Text <> "" Then
+                MessageBox.Show("命日の日付が正しくありません。", "入力エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
         End Try
 
         ' Widens the kana first so that half-width katakana also ends up as hiragana.
@@ -115,6 +120,9 @@ Partial Public Class frmOldEdit
                 ' value.
                 NenWeek = WeekdayName(Weekday(DateAdd(DateInterval.Year, 1, MeinichiDate)))
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "DataSet", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
             Finally
                 If Not conYear Is Nothing Then conYear.Close()
                 adtYear.Dispose()
