@@ -274,7 +274,7 @@ Partial Public Class frmOldEdit
         'ini関連
         If Boolean.Parse(IniChuuin_InitialValues("Day7boolean").ToString()) = True Then CB1.Checked = True Else CB1.Checked = False
 
-        If Boolean.Parse(IniChuuin_InitialValues("Day7boolean").ToString()) = True Then CB2.Checked = True Else CB2.Checked = False
+        If Boolean.Parse(IniChuuin_InitialValues("Day27boolean").ToString()) = True Then CB2.Checked = True Else CB2.Checked = False
 
         If Boolean.Parse(IniChuuin_InitialValues("Day37boolean").ToString()) = True Then CB3.Checked = True Else CB3.Checked = False
 
