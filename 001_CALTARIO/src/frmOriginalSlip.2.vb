@@ -55,22 +55,25 @@ Partial Public Class frmOriginalSlip
                 Dim MeisaiDate As DateTime = DateTime.Parse(Me.txtMeisaiDate.Text())
                 Dim targetYear As String = ""
                 Dim sararec As Long
-                ' The year lookup runs with SARASoftName at 0. The inner Catch swallows lookup
-                ' errors, so the saved value is put back whether or not the query fails.
+                ' The year lookup runs with SARASoftName at 0. The inner Catch records lookup
+                ' errors without rethrowing, so the saved value is put back whether or not the query fails.
                 sararec = SARASoftName
                 SARASoftName = 0
 
                 '和暦対応
                 Try
                     ' The Name is looked up by the Gregorian year as Code. If nothing is found or
-                    ' the query throws, the era conversion is skipped and year is not set here.
+                    ' the query throws, year is not set and the function reports failure.
                     targetYear = CommandDataSet.FormInitSelectData("SELECT Name FROM MasterYear WHERE Code=" & MeisaiDate.Year & ";", "MasterYear", "Name").ToString()
                     If targetYear <> "" Then
                         '和暦元年に対応
                         year = clsConversionJapaneseCalendar.Get_The_Correct_Year(MeisaiDate, targetYear, False)
+                    Else
+                        ret = True
                     End If
 
                 Catch ex As Exception
+                    ret = True
                 End Try
 
                 SARASoftName = sararec
