@@ -78,12 +78,15 @@ Partial Public Class frmOriginalSlip
                     Dim work_Year As String = CommandDataSet.FormInitSelectData( _
                                                   "SELECT Name FROM MasterYear WHERE Code=" & Meisaidate.Year & ";", "MasterYear", "Name").ToString()
 
-                    ' Year stays empty when MasterYear has no row for this year or the lookup
-                    ' throws, and the year cell is then written blank.
+                    ' When MasterYear has no row for this year or the lookup throws, Year stays
+                    ' empty and the function reports failure.
                     If work_Year <> "" Then
                         Year = clsConversionJapaneseCalendar.Get_The_Correct_Year(CDate(Meisaidate), work_Year, False)
+                    Else
+                        SetData_xlsx = True
                     End If
                 Catch ex As Exception
+                    SetData_xlsx = True
                 End Try
                 SARASoftName = Save
 
@@ -373,9 +376,11 @@ Partial Public Class frmOriginalSlip
             If ret = DialogResult.Yes Then
 
                 If ErrorChecked() = True Then
+                    e.Cancel = True
                     Exit Sub
                 Else
                     If RegisterMeisai() = True Then
+                        e.Cancel = True
                         Exit Sub
                     Else
                         If chkPrint.Checked = True Then
