@@ -463,6 +463,7 @@ Partial Public Class frmBelcho3
             XlsxReportCtrl1.Page.Begin("使用許可証1", "1")
             SetData_xlsx()                                                       '使用許可証一枚目のシートデータ処理
 
+            XlsxReportCtrl1.Page.End()
             XlsxReportCtrl1.Option.ViewZoom = VBReport6.xlViewZoom.xlViewFitToView 'ファイルが開かれた時に自動でズームする設定を行う
             XlsxReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
             XlsxReportCtrl1.Out.PreView()

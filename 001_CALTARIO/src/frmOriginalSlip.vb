@@ -271,6 +271,7 @@ Partial Public Class frmOriginalSlip
 
                         'IEMDB登録処理
                         If RegisterIEMDB(strMeisaiID) Then 'True:登録失敗
+                            ret = True
                             Return ret
                         End If
 
@@ -278,6 +279,8 @@ Partial Public Class frmOriginalSlip
                     End If
                 End If
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "新規登録", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                ret = True
             End Try
         Next
 
@@ -343,6 +346,7 @@ Partial Public Class frmOriginalSlip
             '登録クエリー：IEMDB
             If CommandDataSet.RegisterSearchCreate(strINSERTSQL2, strSQL2, "Meisai", _
                                                    "") Then
+                ret = True
                 Return ret
             End If
 
@@ -442,6 +446,8 @@ Partial Public Class frmOriginalSlip
                 ret = True
                 Exit Try
             End If
+
+            XlsxReportCtrl1.Page.End()
 
             '印刷プレビュー
             XlsxReportCtrl1.Option.ViewZoom = CType(-2, VBReport6.xlViewZoom)
