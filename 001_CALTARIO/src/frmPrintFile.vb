@@ -43,6 +43,7 @@ Public Class frmPrintFile
             ofp.Dispose()
             stream = ofp.OpenFile()
             If Not stream Is Nothing Then
+                Try
                 ' Setting "1" means maximized; any other value means normal.
                 tmpString = IniSara_InitialValues("WindowState").ToString
                 If tmpString = "1" Then
@@ -55,7 +56,9 @@ Public Class frmPrintFile
                 ' can be opened.
                 Me.CrystalReportViewer1.ReportSource = ofp.FileName
 
+                Finally
                 stream.Close()
+                End Try
             End If
         Else
             Me.Close()
