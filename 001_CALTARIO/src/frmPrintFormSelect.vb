@@ -303,6 +303,13 @@ Public Class frmPrintFormSelect
             RegisterInitialValues()
         End If
         updatefg = False
+        For i As Integer = 0 To 24
+            If picPrint(i) IsNot Nothing AndAlso picPrint(i).Image IsNot Nothing Then
+                Dim img As Image = picPrint(i).Image
+                picPrint(i).Image = Nothing
+                img.Dispose()
+            End If
+        Next
     End Sub
 
     Private Sub PicPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -311,6 +318,7 @@ Public Class frmPrintFormSelect
             PrintChuuinTest(CType(sender, PictureBox).Text)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "テスト印刷", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
