@@ -2033,12 +2033,12 @@ Public Class frmPrintSara
         Dim fotoba3ReName As String
         fotoba3ReName = InitialValues.IniSara_InitialValues("otobaReName")
         fotoba3 = System.IO.Path.GetFullPath(fotoba3ReName)
-        ' The message appears only when both the otobaReName file and the otobaFileName file are
-        ' missing; either one existing lets the method continue. File.Exists returns False, rather
+        ' The message appears when either the otobaReName file or the otobaFileName file is
+        ' missing; both must exist for the method to continue. File.Exists returns False, rather
         ' than throwing, for an empty or malformed path.
-        If System.IO.File.Exists(fotoba3ReName) = False And System.IO.File.Exists(InitialValues.IniSara_InitialValues("otobaFileName")) = False Then
+        If System.IO.File.Exists(fotoba3ReName) = False Or System.IO.File.Exists(InitialValues.IniSara_InitialValues("otobaFileName")) = False Then
             MessageBox.Show("おとば用人がインストールされている必要があります。", "おとば用人へ出力", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ' With neither file present the preview closes at once.
+            ' With either file missing the preview closes at once.
             Close()
         Else
             Select Case PrintfromFormName
@@ -2129,7 +2129,7 @@ Public Class frmPrintSara
         xmlNav1 = xmlDoc1.CreateNavigator()
 
         'XSLT変換と結果出力
-        Dim xmlTextWriter1 As New System.Xml.XmlTextWriter(SaraPath & "檀信徒名簿.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Dim xmlTextWriter1 As New System.Xml.XmlTextWriter(SaraPath & "\檀信徒名簿.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
         ' Transform writes straight into the writer, and the CSV is complete only after the Close
         ' below. It is encoded in Shift-JIS, so a reader of the file must use that code page.
         xslt1.Transform(xmlNav1, Nothing, xmlTextWriter1, Nothing)
@@ -3145,6 +3145,7 @@ Public Class frmPrintSara
                 If InStr(PrintChuuinFileName, "otoba3") <> 0 Then
                     ExportsOtoba3()
                     Me.Close()
+                    Exit Sub
                 End If
                 ' These two 年回帳 files also receive Kyounen, CultName and Meinichi in addition to
                 ' Nendo.
