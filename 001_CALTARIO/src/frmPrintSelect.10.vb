@@ -201,7 +201,7 @@ Partial Public Class frmPrintSelect
 
     ''' <summary>
     ''' This clears only the print targets, dates, amount, honorific and title. The receipt date,
-    ''' amounts, name and breakdown fields keep their values.
+    ''' amounts, name and breakdown fields keep their values. The tiles' pictures are released here.
     ''' </summary>
     Private Sub frmPrintSelect_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         '印刷対象クリア
@@ -214,6 +214,7 @@ Partial Public Class frmPrintSelect
         txtToubaKingaku.Text = ""
         ckKeisho.Checked = False
         txtRyoushuTitle.Text = ""
+        DisposePreviewImages()
 
 
     End Sub

@@ -328,4 +328,19 @@ Partial Public Class frmPrintSelect
 
     End Sub
 
+    ''' <summary>
+    ''' Clears every preview slot and disposes the image it held, releasing the file it was loaded from.
+    ''' </summary>
+    Private Sub DisposePreviewImages()
+        For Each box As System.Windows.Forms.PictureBox In New System.Windows.Forms.PictureBox() { _
+                PictureBox1, PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox6, _
+                PictureBox7, PictureBox8, PictureBox9, PictureBox10, PictureBox11, PictureBox12, _
+                PictureBox13, PictureBox14, PictureBox15, PictureBox16, PictureBox17, PictureBox18, _
+                PictureBox19, PictureBox20, PictureBox21, PictureBox22, PictureBox23, PictureBox24}
+            Dim oldImage As System.Drawing.Image = box.Image
+            box.Image = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+        Next
+    End Sub
+
 End Class
