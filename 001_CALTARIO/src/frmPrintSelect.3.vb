@@ -159,7 +159,7 @@ Partial Public Class frmPrintSelect
                 PictureBox10.Image = Image.FromFile(ImagesFilePath & "\領収書\(護)金額あり枠付B53.gif")
                 PictureBox11.Image = Image.FromFile(ImagesFilePath & "\領収書\(護)金額あり枠付B54.gif")
                 PictureBox12.Image = Image.FromFile(ImagesFilePath & "\Excel.gif")
-                PictureBox13.Image = Image.FromFile(ImagesFilePath & "\領収書\(護)金額あり領収書.gif")
+                PictureBox13.Image = Image.FromFile(ImagesFilePath & "\領収書\(護)金額線あり領収書.gif")
                 PictureBox14.Image = Image.FromFile(ImagesFilePath & "\領収書\(護)金額線あり領収書.gif")
                 PictureBox15.Image = Image.FromFile(ImagesFilePath & "\領収書\金額なし線あり領収書.gif")
                 ' Only slot 16 is blanked in this branch.
