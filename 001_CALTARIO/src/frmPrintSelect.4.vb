@@ -99,6 +99,7 @@ Partial Public Class frmPrintSelect
                 Label16.Text = "A46霊年忌短冊A"
                 Label17.Text = ""
                 Label18.Text = ""
+                Label19.Text = ""
             Case Else
                 PictureBox9.Image = Image.FromFile(ImagesFilePath & "\短冊\頭短冊.gif")
                 PictureBox10.Image = Image.FromFile(ImagesFilePath & "\短冊\B5頭短冊.gif")
