@@ -43,9 +43,9 @@ Partial Public Class frmPrintSelect
         Label1.Text = "ハガキタテA"
         Label2.Text = "ハガキヨコ"
         Label3.Text = "長3封筒"
-        Label4.Text = "長4封筒"
+        Label4.Text = "長4封筒下空き"
         Label5.Text = "長3封筒下空き"
-        Label6.Text = "長4封筒下空き"
+        Label6.Text = "長4封筒"
 
 
         ' Tiles 1 to 6 are the same for every caller, while tiles 7 to 21 depend on the form that
