@@ -209,6 +209,7 @@ Public Class frmAccountChange
 
         Try
             KeyID = CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Meisai;", "Meisai", "")
+            If KeyID = 0 Then Exit Sub
 
             ' Withdrawal row for the source account, using the SkamokuNo 99 subject from slot 1:
             ' the amount goes to Shishutukingaku and Kingaku, Shuunyuukingaku is 0, SKouzaKB is 1

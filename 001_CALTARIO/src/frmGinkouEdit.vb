@@ -99,6 +99,7 @@ Public Class frmGinkouEdit
         ' other way round. Row 0 is item 88 (in), row 1 is item 99 (out).
         Dim Deposit As Boolean = (lblKB.Text = "預金")
         KeyID = CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Meisai;", "Meisai", "")
+        If KeyID = 0 Then Exit Sub
         If frmMeisaiInput.InsertMeisai(KeyID, 0, frmMeisaiInput.MeisaiValues(CDate(txtMeisaiDate.Text), dt.Rows(1), False, Kingaku, "", "", _
                 IIf(Deposit, cmb.Text, cmbKouza.Text), IIf(Deposit, cmb.SelectedValue, cmbKouza.SelectedValue), txtMemo1.Text, "", Deposit, KeyID)) Then Exit Sub
         If frmMeisaiInput.InsertMeisai(KeyID + 1, 0, frmMeisaiInput.MeisaiValues(CDate(txtMeisaiDate.Text), dt.Rows(0), True, Kingaku, "", "", _

@@ -149,6 +149,7 @@ Public Class frmMeisaiInput
                               lblKouza.Text, CLng(lblKouzaID.Text), txtMemo1.Text, txtMemo2.Text, True, 0)
         If lblID.Text = "" Then
             KeyID = CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Meisai;", "Meisai", "")
+            If KeyID = 0 Then Exit Sub
             If InsertMeisai(KeyID, CommandDataSet.FormInitRMaxID("SELECT Max(SeiriNo) AS TotalCount FROM Meisai;", "Meisai", ""), Values) Then Exit Sub
         Else
             If ExecuteCommand(KOleDbconnection, "UPDATE Meisai SET " & MeisaiColumns.Replace(",", "=?,") & "=? WHERE ID=?", _

@@ -53,6 +53,7 @@ Public Class frmSaveRef
 
         Try
             MaxID = CLng(FormInitMaxID())
+            If MaxID = 0 Then Exit Sub
             RegistSelect = "SELECT * FROM SqlList"
 
             Select Case FormName

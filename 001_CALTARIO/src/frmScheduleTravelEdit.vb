@@ -44,6 +44,7 @@ Public Class frmScheduleTravelEdit
                 ' The first day takes this ID and each later day adds its day offset, so a
                 ' range of n days uses n consecutive IDs starting here.
                 lblID.Text = FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM ScheduleInputDate;", "ScheduleInputDate", "").ToString
+                If lblID.Text = "0" Then Exit Sub
                 objADP.InsertCommand = New System.Data.OleDb.OleDbCommand("INSERT INTO ScheduleInputDate " & _
                                 "(ID, ScheDate, StartTime, EndTime, Naiyou, HouseNo, HouseName, Kaimyou, Basyo, Memo1, GoogleUpdate) " & _
                                 "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?);", objOleDbconnection)
