@@ -135,6 +135,7 @@ Public Class frmScheduleTravelEdit
         Else
             btnEnd.Text = "上書きして閉じる"
         End If
+        EditLineFlg = False
         FormInit()
         txtNaiyou.Focus()
 
@@ -157,6 +158,7 @@ Public Class frmScheduleTravelEdit
             Case Windows.Forms.DialogResult.No
                 Me.Close()
             Case Windows.Forms.DialogResult.Cancel
+                EditLineFlg = False
         End Select
     End Sub
 
@@ -173,6 +175,7 @@ Public Class frmScheduleTravelEdit
                     RegisterOldEdit()
                 Case Windows.Forms.DialogResult.No
                 Case Windows.Forms.DialogResult.Cancel
+                    e.Cancel = True
             End Select
 
         End If
