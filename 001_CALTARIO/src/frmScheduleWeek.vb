@@ -578,7 +578,7 @@ Public Class frmScheduleWeek
     '--------------------------------------------------------------------------------
     Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         ' The MouseDown handler swaps in the pressed image; this restores the normal one on click.
-        PictureBox2.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\pre-1.gif")
+        SetButtonImage(PictureBox2, ImagesFilePath & "\pre-1.gif")
 
         ' カレンダークリア
         CalanderClear()
@@ -598,7 +598,7 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
-        PictureBox3.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\next-1.gif")
+        SetButtonImage(PictureBox3, ImagesFilePath & "\next-1.gif")
 
         ' カレンダークリア
         CalanderClear()
@@ -618,7 +618,7 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
-        PictureBox4.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\today-1.gif")
+        SetButtonImage(PictureBox4, ImagesFilePath & "\today-1.gif")
 
         ' カレンダークリア
         CalanderClear()
@@ -632,7 +632,7 @@ Public Class frmScheduleWeek
     End Sub
 
     Private Sub PictureBox6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox6.Click
-        PictureBox6.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\prey-1.gif")
+        SetButtonImage(PictureBox6, ImagesFilePath & "\prey-1.gif")
 
         ' カレンダークリア
         CalanderClear()
@@ -645,7 +645,7 @@ Public Class frmScheduleWeek
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        PictureBox5.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\nexty-1.gif")
+        SetButtonImage(PictureBox5, ImagesFilePath & "\nexty-1.gif")
 
         ' カレンダークリア
         CalanderClear()
@@ -665,7 +665,7 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseDown
-        PictureBox3.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\next-2.gif")
+        SetButtonImage(PictureBox3, ImagesFilePath & "\next-2.gif")
     End Sub
 
     '--------------------------------------------------------------------------------
@@ -675,7 +675,7 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseDown
-        PictureBox4.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\today-2.gif")
+        SetButtonImage(PictureBox4, ImagesFilePath & "\today-2.gif")
     End Sub
 
     '--------------------------------------------------------------------------------
@@ -685,7 +685,7 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox2.MouseDown
-        PictureBox2.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\pre-2.gif")
+        SetButtonImage(PictureBox2, ImagesFilePath & "\pre-2.gif")
     End Sub
 
     '--------------------------------------------------------------------------------
@@ -695,7 +695,7 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox6.MouseDown
-        PictureBox6.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\prey-2.gif")
+        SetButtonImage(PictureBox6, ImagesFilePath & "\prey-2.gif")
     End Sub
 
     '--------------------------------------------------------------------------------
@@ -705,7 +705,15 @@ Public Class frmScheduleWeek
     '　説明：
     '--------------------------------------------------------------------------------
     Private Sub PictureBox5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseDown
-        PictureBox5.Image = System.Drawing.Image.FromFile(ImagesFilePath & "\nexty-2.gif")
+        SetButtonImage(PictureBox5, ImagesFilePath & "\nexty-2.gif")
+    End Sub
+
+    Private Sub SetButtonImage(ByVal pb As PictureBox, ByVal filePath As String)
+        Dim oldImage As System.Drawing.Image = pb.Image
+        pb.Image = System.Drawing.Image.FromFile(filePath)
+        If Not oldImage Is Nothing Then
+            oldImage.Dispose()
+        End If
     End Sub
 
     '--------------------------------------------------------------------------------
