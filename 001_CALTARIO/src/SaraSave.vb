@@ -255,35 +255,35 @@ Public Class SaraSave
                 '* "C:\My Documents\TEST.lzh" <-- 本来しているアーカイブ名※常に文字列は""で囲む
                 '* " " <-- 必ず一つスペースを挟む
                 '* "C:\Temp\*.*" <-- 本来しているすべてのファイル
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(0) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(0)) & ""
                 ' Each "a" call adds to the same archive named by the user, so files are added in
                 ' call order. A path containing a space or comma is quoted by AddQuotesToFN.
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(1) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(1)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(2) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(2)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(3) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(3)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(4) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(4)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(5) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(5)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(6) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(6)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(7) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(7)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(8) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(8)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(9) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(9)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(10) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(10)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(11) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(11)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(12) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(12)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
-                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(13) & ""
+                Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(13)) & ""
                 outvar = Unlha(0, Commandline, Console, 5000)
 
                 ' 5科目 
@@ -296,7 +296,7 @@ Public Class SaraSave
                     Case 4, 5, 6, 7, 8, 9, 10
                         Dim i As Integer
                         For i = 0 To iniCnt - 4
-                            Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(14 + i) & ""
+                            Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(14 + i)) & ""
                             outvar = Unlha(0, Commandline, Console, 5000)
                         Next
 
@@ -307,7 +307,7 @@ Public Class SaraSave
                         ' is the full upper end of MDBFileName.
                         Dim i As Integer
                         For i = 0 To 20 - 4
-                            Commandline = "a " & AddQuotesToFN(saveFilename) & " " & MDBFileName(14 + i) & ""
+                            Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(14 + i)) & ""
                             outvar = Unlha(0, Commandline, Console, 5000)
                         Next
 

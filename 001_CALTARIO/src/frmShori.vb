@@ -259,6 +259,14 @@ Public Class frmShori
 
         Dim ChangeHouseNo As String
 
+        ChangeHouseNo = InputBox("家番号を別の家に付け替えます。よろしいですか？", "家番号の確認")
+        If ChangeHouseNo = "" Then
+            Exit Function
+        ElseIf IsNumeric(ChangeHouseNo) = False Then
+            MessageBox.Show(ERRORMSG.InitErrorMsg(3), "入力形式チェック", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Function
+        End If
+
         Cursor.Current = Cursors.WaitCursor
 
         '檀家
@@ -267,10 +275,8 @@ Public Class frmShori
         If CommandDataSet.DeleteSearchCreate(strEDSQL, strBGSQL, "Believer", "") = True Then
             Return True
         Else
-            ' The Believer rows are already deleted when this prompt appears. An empty answer, or
-            ' a non-numeric one, returns the default False, so the form closes with the other
-            ' tables still on the old house number.
-            ChangeHouseNo = InputBox("家番号を別の家に付け替えます。よろしいですか？", "家番号の確認")
+            ' The answer was asked for and checked before the Believer rows were deleted, so an
+            ' empty or non-numeric one never reaches this point.
             If ChangeHouseNo = "" Then
                 Exit Function
             Else
@@ -385,6 +391,66 @@ Public Class frmShori
                         strBGSQL = "SELECT * FROM Meisai"
                         strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
                         If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriI") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriJ") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriK") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriL") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriM") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriN") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriO") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriP") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriQ") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriR") = True Then
+                            Return True
+                        End If
+
+                        strBGSQL = "SELECT * FROM Meisai"
+                        strEDSQL = "UPDATE Meisai SET HouseNo='" & CLng(ChangeHouseNo) & "' WHERE (HouseNo='" & Me.lblHouseNo.Text & "');"
+                        If CommandDataSet.UpdateSearchCreate(strEDSQL, strBGSQL, "Meisai", "KeiriS") = True Then
                             Return True
                         End If
 
@@ -773,9 +839,12 @@ Public Class frmShori
 
                 'mdbファイルを削除
                 Try
-                    ' Any error while deleting the files is swallowed, and End still runs.
+                    ' An error while deleting the files is reported and the program keeps running.
                     Kill("C:\CALTARIO\*.mdb")
                 Catch ex As Exception
+                    Cursor.Current = Cursors.Default
+                    MessageBox.Show("データベースを削除できませんでした。", "出荷時状態に戻す", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End Try
 
                 ' The End that follows stops the program immediately, so the Me.Close below is
@@ -838,9 +907,8 @@ Public Class frmShori
             End If
             sFullPathDest = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             sFullPathSrce = szKindoof
-            ' Only the archive name goes through AddQuotesToFN. The source path from SaraFileName
-            ' is passed as is, so a space in it splits the command line.
-            sCmdLine = "a " & AddQuotesToFN(sPackedFile) & " " & sFullPathSrce & ""
+            ' Both the archive name and the source path from SaraFileName go through AddQuotesToFN.
+            sCmdLine = "a " & AddQuotesToFN(sPackedFile) & " " & AddQuotesToFN(sFullPathSrce) & ""
             ' This call runs synchronously on the UI thread; the Refresh above repaints the form
             ' before it blocks. A return of 0 means success, and anything else is reported as
             ' failure.
