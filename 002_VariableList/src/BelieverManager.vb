@@ -1518,7 +1518,7 @@ Public Class BelieverManager
                 '住所1　上段＋下段（数字付き）
                 If Trim(dView(0).Item("Address1").ToString) & Trim(dView(0).Item("Address2").ToString) = "" Then
                 Else
-                    .Cell("**住所1").Value = Trim(dView(0).Item("Address1").ToString) & Trim(dView(0).Item("Address2").ToString)
+                    .Cell("**住所" & Number_Of_Lines).Value = Trim(dView(0).Item("Address1").ToString) & Trim(dView(0).Item("Address2").ToString)
                 End If
                 '住所1　上段＋下段（縦書き）
                 If strAddress1 & strAddress2 = "" Then
@@ -1663,7 +1663,7 @@ Public Class BelieverManager
                 '住所1　上段＋下段（数字付き）
                 If Trim(dView(0).Item("Address1").ToString) & Trim(dView(0).Item("Address2").ToString) = "" Then
                 Else
-                    .Cell("**住所1").Value = Trim(dView(0).Item("Address1").ToString) & Trim(dView(0).Item("Address2").ToString)
+                    .Cell("**住所" & Number_Of_Lines).Value = Trim(dView(0).Item("Address1").ToString) & Trim(dView(0).Item("Address2").ToString)
                 End If
                 '住所1　上段＋下段（縦書き）
                 If strAddress1 & strAddress2 = "" Then
