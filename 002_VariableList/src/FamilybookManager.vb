@@ -271,9 +271,12 @@ Public Class FamilybookManager
 
             ' Uses the same unquoted numeric house filter as the caller. PaperInSort orders
             ' the members within the house.
-            dViewGenzaiPrint = New DataView(dsGenzaiPrint.Tables("Genzai"), "HouseNo=" + Original_HouseNo + "", PaperInSort, DataViewRowState.CurrentRows)
+            Dim strHouseFilter As String = "HouseNo=" + Original_HouseNo + ""
+            If Original_HouseNo = "0" Then strHouseFilter = "ISNULL(CONVERT(HouseNo, 'System.String'), '') = '' OR HouseNo=0"
+            dViewGenzaiPrint = New DataView(dsGenzaiPrint.Tables("Genzai"), strHouseFilter, PaperInSort, DataViewRowState.CurrentRows)
 
             Dim rowView As DataRowView
+            Dim intRowCount As Integer = 0
             Try
                 For Each rowView In dViewGenzaiPrint
 
@@ -576,13 +579,14 @@ Public Class FamilybookManager
                     If Trim(rowView.Row("Bikou2").ToString) <> "" Then .Cell("**備考2-" & intCntPaper).Value = Trim(rowView.Row("Bikou2").ToString) '備考2
 
                     '取得されている行の数が指定する件数より少ければ次の行に、多ければ次の用紙の先頭行を設定する
+                    intRowCount += 1
                     If intCntPaper < MaxRecord Then
                         boolNext = False
                         intCntPaper += 1
                     Else
                         boolNext = True
                         intCntPaper = 1
-                        .Page.Next(True)
+                        If intRowCount < dViewGenzaiPrint.Count Then .Page.Next(True)
                     End If
                 Next
                 Return False
@@ -763,9 +767,12 @@ Public Class FamilybookManager
 
         ' Uses the same unquoted numeric house filter as the caller. PaperInSort orders the
         ' members within the house.
-        dViewGenzaiPrint = New DataView(dsGenzaiPrint.Tables("Genzai"), "HouseNo=" + Original_HouseNo + "", PaperInSort, DataViewRowState.CurrentRows)
+        Dim strHouseFilter As String = "HouseNo=" + Original_HouseNo + ""
+        If Original_HouseNo = "0" Then strHouseFilter = "ISNULL(CONVERT(HouseNo, 'System.String'), '') = '' OR HouseNo=0"
+        dViewGenzaiPrint = New DataView(dsGenzaiPrint.Tables("Genzai"), strHouseFilter, PaperInSort, DataViewRowState.CurrentRows)
 
         Dim rowView As DataRowView
+        Dim intRowCount As Integer = 0
         Try
             For Each rowView In dViewGenzaiPrint
 
@@ -1059,13 +1066,14 @@ Public Class FamilybookManager
                 If Trim(rowView.Row("Bikou2").ToString) <> "" Then ctrlXlsxReportCtrl.Cell("**備考2-" & intCntPaper).Value = Trim(rowView.Row("Bikou2").ToString) '備考2
 
                 '取得されている行の数が指定する件数より少ければ次の行に、多ければ次の用紙の先頭行を設定する
+                intRowCount += 1
                 If intCntPaper < MaxRecord Then
                     boolNext = False
                     intCntPaper += 1
                 Else
                     boolNext = True
                     intCntPaper = 1
-                    ctrlXlsxReportCtrl.Page.Next(True)
+                    If intRowCount < dViewGenzaiPrint.Count Then ctrlXlsxReportCtrl.Page.Next(True)
                 End If
             Next
             Return False
