@@ -82,8 +82,6 @@ Public Class frmHousespecificFamilybook
             ' lands in the Catch below as a message box.
             Call Setting_Value_House_Specific_Family_Book_VB_Reports5(XlsReportCtrl1, cmbSort.SelectedIndex, Integer.Parse(txtVisibleRow.Text))
 
-            ' ページ終了
-            XlsReportCtrl1.Page.End()
             '★Excel表示タイトル設定
             XlsReportCtrl1.Option.ViewZoom = VBReport.XlsReportCtrl.xlViewZoom.xlFitOnePage  ' 1ページが全て表示されるように設定
             XlsReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
