@@ -53,9 +53,9 @@ Public Class GenzaiManager
     End Try
     ' Only current rows of the Genzai table are used, with no filter or sort, so pages follow the
     ' row order of the file.
-    vwData = New DataView(dstData.Tables("Genzai"), _
-    "", "", DataViewRowState.CurrentRows)
     Try
+      vwData = New DataView(dstData.Tables("Genzai"), _
+      "", "", DataViewRowState.CurrentRows)
       ' Any exception inside the loop stops at that member, shows a message and returns True.
       ' Pages already filled for earlier members stay in the control.
       For Each drowTarget As System.Data.DataRowView In vwData
@@ -94,6 +94,7 @@ Public Class GenzaiManager
                   System.DateTime.Now.Month.ToString & "月" & System.DateTime.Now.Day.ToString & "日"        '[V0.0.7]
           '==========================================================================
           .Cell("**家番号").Value = drowTarget.Row("HouseNo").ToString
+          strSetainushiKana = ""
           Try
             ' The lookup runs only when HouseNo parses as a Long, so the SQL text holds nothing
             ' but that number. A non-numeric HouseNo skips the lookup, and lookup errors are
@@ -405,9 +406,9 @@ Public Class GenzaiManager
       dstData.Dispose()
       Return True
     End Try
-    vwData = New DataView(dstData.Tables("Genzai"), _
-    "", "", DataViewRowState.CurrentRows)
     Try
+      vwData = New DataView(dstData.Tables("Genzai"), _
+      "", "", DataViewRowState.CurrentRows)
       ' An exception at any member stops the loop, shows a message and returns True. Pages already
       ' filled stay in the control.
       For Each drowTarget As System.Data.DataRowView In vwData
@@ -441,6 +442,7 @@ Public Class GenzaiManager
                   System.DateTime.Now.Month.ToString & "月" & System.DateTime.Now.Day.ToString & "日"        '[V0.0.7]
           '==========================================================================
           .Cell("**家番号").Value = drowTarget.Row("HouseNo").ToString
+          strSetainushiKana = ""
           Try
             ' Only a HouseNo that parses as a Long reaches the query, so the SQL holds just that
             ' number.
