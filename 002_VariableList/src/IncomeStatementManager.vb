@@ -243,7 +243,7 @@ Public Class IncomeStatementManager
                 .Cell("**支出残高合計").Value = Shishutsu_Zan
 
                 '収入計-支出計
-                .Cell("**収入計マイナス支出計").Value = Syunyu_Kessan - Shishutsu_Kessan
+                .Cell("**収入計マイナス支出計").Value = If(IsDBNull(Syunyu_Kessan), 0, Syunyu_Kessan) - If(IsDBNull(Shishutsu_Kessan), 0, Shishutsu_Kessan)
             End With
             ' False means success, and callers read True as an error.
             Return False
@@ -481,7 +481,7 @@ Public Class IncomeStatementManager
                 .Cell("**支出残高合計").Value = Shishutsu_Zan
 
                 '収入計-支出計
-                .Cell("**収入計マイナス支出計").Value = Syunyu_Kessan - Shishutsu_Kessan
+                .Cell("**収入計マイナス支出計").Value = If(IsDBNull(Syunyu_Kessan), 0, Syunyu_Kessan) - If(IsDBNull(Shishutsu_Kessan), 0, Shishutsu_Kessan)
             End With
             Return False
         Catch ex As Exception
