@@ -236,7 +236,7 @@ Public Class InitialValues
                     If IsNumeric(Mid(Telephone, Len_As_, 1)) Then
                         Harfsei = Harfsei & Mid("〇一二三四五六七八九", CInt(Mid(Telephone, Len_As_, 1)) + 1, 1)
                     Else
-                        If Mid(Telephone, Len_As_, 1) = "-" Then
+                        If Mid(Telephone, Len_As_, 1) = "-" OrElse Mid(Telephone, Len_As_, 1) = "－" Then
                             Harfsei = Harfsei & "ー"
                         Else
                             Harfsei = Harfsei & Mid(Telephone, Len_As_, 1)
