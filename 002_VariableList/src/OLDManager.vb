@@ -151,7 +151,7 @@ Public Class OldManager
             ' itself.
             Return True
         Finally
-            dTableHouse.Dispose()
+            If dTableHouse IsNot Nothing Then dTableHouse.Dispose()
             dViewHouseQuestion.Dispose()
             dViewHouse.Dispose()
             dsHouseQuestion.Dispose()
@@ -210,10 +210,17 @@ Public Class OldManager
         End Try
         ' Only this household's deceased are taken, in the caller's sort order. The house number
         ' is concatenated unquoted, so it must be numeric.
-        dViewPopulation = New DataView(dsQuestion.Tables("Old"), "HouseNo=" & Original_HouseNo & "", PaperInSort, DataViewRowState.CurrentRows)
+        ' House 0 is the group of rows whose house number is blank or 0.
+        If Original_HouseNo = "0" Then
+            dViewPopulation = New DataView(dsQuestion.Tables("Old"), "ISNULL(CONVERT(HouseNo, 'System.String'), '') IN ('', '0')", PaperInSort, DataViewRowState.CurrentRows)
+        Else
+            dViewPopulation = New DataView(dsQuestion.Tables("Old"), "HouseNo=" & Original_HouseNo & "", PaperInSort, DataViewRowState.CurrentRows)
+        End If
         Try
+            Dim Original_Row_Count As Integer = 0
             For Each drv As DataRowView In dViewPopulation
                 With ctrlXlsReportCtrl
+                    Original_Row_Count += 1
                     ' A new page starts on the first row and after each full page. The household's
                     ' member block is written again on every such page, and the count passed to it
                     ' is 1 for the first page, 2 for the second, and so on.
@@ -402,7 +409,8 @@ Public Class OldManager
                     Else
                         Original_Page_State = True
                         Original_Page_Number = 1
-                        .Page.Next(True)
+                        ' The last page is left open; the caller ends it.
+                        If Original_Row_Count < dViewPopulation.Count Then .Page.Next(True)
                     End If
                 End With
             Next
@@ -496,7 +504,7 @@ Public Class OldManager
             ' itself.
             Return True
         Finally
-            dTableHouse.Dispose()
+            If dTableHouse IsNot Nothing Then dTableHouse.Dispose()
             dViewHouseQuestion.Dispose()
             dViewHouse.Dispose()
             dsHouseQuestion.Dispose()
@@ -555,10 +563,17 @@ Public Class OldManager
         End Try
         ' Only this household's deceased are taken, in the caller's sort order. The house number
         ' is concatenated unquoted, so it must be numeric.
-        dViewPopulation = New DataView(dsQuestion.Tables("Old"), "HouseNo=" & Original_HouseNo & "", PaperInSort, DataViewRowState.CurrentRows)
+        ' House 0 is the group of rows whose house number is blank or 0.
+        If Original_HouseNo = "0" Then
+            dViewPopulation = New DataView(dsQuestion.Tables("Old"), "ISNULL(CONVERT(HouseNo, 'System.String'), '') IN ('', '0')", PaperInSort, DataViewRowState.CurrentRows)
+        Else
+            dViewPopulation = New DataView(dsQuestion.Tables("Old"), "HouseNo=" & Original_HouseNo & "", PaperInSort, DataViewRowState.CurrentRows)
+        End If
         Try
+            Dim Original_Row_Count As Integer = 0
             For Each drv As DataRowView In dViewPopulation
                 With ctrlXlsxReportCtrl
+                    Original_Row_Count += 1
                     ' A new page starts on the first row and after each full page. The household's
                     ' member block is written again on every such page, and the count passed to it
                     ' is 1 for the first page, 2 for the second, and so on.
@@ -747,7 +762,8 @@ Public Class OldManager
                     Else
                         Original_Page_State = True
                         Original_Page_Number = 1
-                        .Page.Next(True)
+                        ' The last page is left open; the caller ends it.
+                        If Original_Row_Count < dViewPopulation.Count Then .Page.Next(True)
                     End If
                 End With
             Next
@@ -755,6 +771,9 @@ Public Class OldManager
         Catch exp As Exception
             MessageBox.Show(exp.Message, "値の設定_VBReports6(家別過去帳/過去帳情報)", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return True
+        Finally
+            dViewPopulation.Dispose()
+            dsQuestion.Dispose()
         End Try
     End Function
 
@@ -1081,13 +1100,15 @@ Public Class OldManager
                     .Cell("**連番数字" & intDetailcount).Value = STripPageCount
 
                     '連票の書き込み
-                    dSBelieverSand = New DataView(dSetBelieverSand.Tables("Believer"), "HouseNo=" & drv.Row("HouseNo").ToString & "", "", DataViewRowState.CurrentRows)
-                    If dSBelieverSand.Count <> 0 Then
-                        ' The slip for this row is written with the same slot number as the list
-                        ' row, so the slip and the row line up on the page. A row whose household
-                        ' has no members gets no slip.
-                        If BelieverManager.InitWrite_Believer_PastBook_List_And_Strip_VB_Reports5(ctrlXlsReportCtrl, dSBelieverSand, drv.Row("HouseNo").ToString, intDetailcount) Then
-                            Return True
+                    If drv.Row("HouseNo").ToString <> "" Then
+                        dSBelieverSand = New DataView(dSetBelieverSand.Tables("Believer"), "HouseNo=" & drv.Row("HouseNo").ToString & "", "", DataViewRowState.CurrentRows)
+                        If dSBelieverSand.Count <> 0 Then
+                            ' The slip for this row is written with the same slot number as the list
+                            ' row, so the slip and the row line up on the page. A row whose household
+                            ' has no members gets no slip.
+                            If BelieverManager.InitWrite_Believer_PastBook_List_And_Strip_VB_Reports5(ctrlXlsReportCtrl, dSBelieverSand, drv.Row("HouseNo").ToString, intDetailcount) Then
+                                Return True
+                            End If
                         End If
                     End If
                     '連票の書き込み『終了』
@@ -1442,13 +1463,15 @@ Public Class OldManager
                     .Cell("**連番数字" & intDetailcount).Value = STripPageCount
 
                     '連票の書き込み
-                    dSBelieverSand = New DataView(dSetBelieverSand.Tables("Believer"), "HouseNo=" & drv.Row("HouseNo").ToString & "", "", DataViewRowState.CurrentRows)
-                    If dSBelieverSand.Count <> 0 Then
-                        ' The slip for this row is written with the same slot number as the list
-                        ' row, so the slip and the row line up on the page. A row whose household
-                        ' has no members gets no slip.
-                        If BelieverManager.InitWrite_Believer_PastBook_List_And_Strip_VB_Reports6(ctrlXlsxReportCtrl, dSBelieverSand, drv.Row("HouseNo").ToString, intDetailcount) Then
-                            Return True
+                    If drv.Row("HouseNo").ToString <> "" Then
+                        dSBelieverSand = New DataView(dSetBelieverSand.Tables("Believer"), "HouseNo=" & drv.Row("HouseNo").ToString & "", "", DataViewRowState.CurrentRows)
+                        If dSBelieverSand.Count <> 0 Then
+                            ' The slip for this row is written with the same slot number as the list
+                            ' row, so the slip and the row line up on the page. A row whose household
+                            ' has no members gets no slip.
+                            If BelieverManager.InitWrite_Believer_PastBook_List_And_Strip_VB_Reports6(ctrlXlsxReportCtrl, dSBelieverSand, drv.Row("HouseNo").ToString, intDetailcount) Then
+                                Return True
+                            End If
                         End If
                     End If
                     '連票の書き込み『終了』
