@@ -74,6 +74,8 @@ Public Class clsKanjiConversion
                                         (atempLng + asuji) * (10000 ^ (ainitem - 21))
                     atempLng = 0
                     asuji = 0
+                Case 25
+                    asuji = 1
             End Select
         Next
 
