@@ -236,9 +236,9 @@ Public Class clsTransliteration
             GoTo FormatAddressUpKanji_Exit
         End Try
 
-        ' Narrows the characters that were widened above. The kanji numerals have no narrow form
-        ' and stay as they are.
-        NewAddress1 = StrConv(AddressP, vbNarrow)
+        ' The widened characters are kept full-width, so the long mark and katakana stay as
+        ' converted.
+        NewAddress1 = AddressP
 
 FormatAddressUpKanji_Exit:
 
@@ -287,7 +287,7 @@ FormatAddressUpKanji_Exit:
             GoTo FormatAddressLowKanji_Exit
         End Try
 
-        NewAddress2 = StrConv(AddressP, vbNarrow)
+        NewAddress2 = AddressP
 
 FormatAddressLowKanji_Exit:
 
@@ -311,7 +311,7 @@ FormatAddressLowKanji_Exit:
         Dim i As Integer
 
         Try
-            ' Unlike the address functions, the result is not narrowed back, so non-digit
+            ' As in the address functions, the result is not narrowed back, so non-digit
             ' characters stay full-width.
             TelephoneW = StrConv(OriginalTelephone, vbWide)
             For i = 1 To Len(TelephoneW)
