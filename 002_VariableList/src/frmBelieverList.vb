@@ -103,6 +103,8 @@ Public Class frmBelieverList
 			XlsxReportCtrl1.Page.Begin("sheet1", "1")
 
 			SetData_xlsx()
+			'処理終了
+			XlsxReportCtrl1.Page.End()
 			'プレビュー用オプション初期化
 			XlsxReportCtrl1.Option.ViewZoom = VBReport6.xlViewZoom.xlViewDefault
 			XlsxReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
