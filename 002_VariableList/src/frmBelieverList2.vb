@@ -143,8 +143,6 @@ Public Class frmBelieverList2
             ' still ended and previewed after a data error.
             Call SetData_xls()
 
-            XlsReportCtrl1.Page.End()
-
             XlsReportCtrl1.Option.ViewZoom = VBReport.XlsReportCtrl.xlViewZoom.emFitOne
             XlsReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
             XlsReportCtrl1.Page.Attr.Size(VBReport.XlsReportCtrl.xlOrientation.emLandscape, 120, Printing.PaperKind.A4)
@@ -589,6 +587,7 @@ Public Class frmBelieverList2
                 XlsxReportCtrl1.Cell("**住所1下段" & intj).Value = Trim(dv(i)("Address2").ToString)
                 XlsxReportCtrl1.Cell("**電話番号1-" & intj).Value = Trim(dv(i)("Telephone").ToString)
                 XlsxReportCtrl1.Cell("**FAX1-" & intj).Value = Trim(dv(i)("Fax").ToString)
+                XlsxReportCtrl1.Cell("**携帯番号1-" & intj).Value = Trim(dv(i)("PTelephone").ToString)
                 XlsxReportCtrl1.Cell("**郵便番号2-" & intj).Value = Trim(dv(i)("CompanyPostalCode").ToString)
                 XlsxReportCtrl1.Cell("**住所2-" & intj).Value = Trim(dv(i)("CompanyAddress1").ToString) & Trim(dv(i)("CompanyAddress2").ToString)
                 XlsxReportCtrl1.Cell("**住所2上段" & intj).Value = Trim(dv(i)("CompanyAddress1").ToString)
