@@ -159,8 +159,7 @@ Public Class frmBelieverList
 				' Closed in Finally so the XML file is released even when parsing fails.
 				stdsource.Close()
 			End Try
-			' If ReadXml failed or the file has no Believer table, Tables returns Nothing and this
-			' line throws, and the outer handler reports it.
+			If ds.Tables("Believer") Is Nothing Then Exit Sub
 			xmlds = ds.Tables("Believer").DefaultView
 
 			' With zero records the loop is skipped and Page.Start is never called.
@@ -248,6 +247,7 @@ Public Class frmBelieverList
 			Finally
 				stdsource.Close()
 			End Try
+			If ds.Tables("Believer") Is Nothing Then Exit Sub
 			xmlds = ds.Tables("Believer").DefaultView
 
 			For rec = 0 To xmlds.Count() - 1

@@ -216,9 +216,7 @@ Public Class frmBelieverList2
             ' FileMode.Open throws when the file is missing, and the outer Catch reports it, so no
             ' record is filled.
             fs = New FileStream(strFN, FileMode.Open)
-            ' A read error is shown here and the stream is still closed. The dataset may then have
-            ' no "Believer" table, Tables returns Nothing, and the next line throws into the outer
-            ' Catch.
+            ' A read error is shown here and the stream is still closed.
             Try
                 ds.ReadXml(fs)
             Catch ex As Exception
@@ -232,6 +230,7 @@ Public Class frmBelieverList2
             '<!-- *****          実行                   ***** -->
             '<!-- *************************************** -->
 
+            If ds.Tables("Believer") Is Nothing Then Exit Try
             dv = ds.Tables("Believer").DefaultView
 
             ' i is the form-level field, not a local. DefaultView has no sort or filter set, so
@@ -536,6 +535,7 @@ Public Class frmBelieverList2
             '<!-- *****          実行                   ***** -->
             '<!-- *************************************** -->
 
+            If ds.Tables("Believer") Is Nothing Then Exit Try
             dv = ds.Tables("Believer").DefaultView
 
             ' Loop counter, page start and 0-for-empty rules match SetData_xls.

@@ -167,7 +167,6 @@ Public Class frmCalendarXls
             ' must have a sheet by that name.
             XlsReportCtrl1.Page.Begin("sheet1", "1") '' ワークブックを指定する
             Call SetData_xls()
-            XlsReportCtrl1.Page.End()
             XlsReportCtrl1.Option.ViewZoom = VBReport.XlsReportCtrl.xlViewZoom.xlAuto
             XlsReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
             XlsReportCtrl1.Page.Attr.Size(VBReport.XlsReportCtrl.xlOrientation.xlLandscape, 120, Printing.PaperKind.A4)
@@ -201,10 +200,10 @@ Public Class frmCalendarXls
             ' must have a sheet by that name.
             XlsxReportCtrl1.Page.Begin("sheet1", "1") '' ワークブックを指定する
             Call SetData_xlsx()
-            XlsxReportCtrl1.Page.End()
             XlsxReportCtrl1.Option.ViewZoom = VBReport6.xlViewZoom.xlAuto
             XlsxReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
             XlsxReportCtrl1.Page.Attr.Size(VBReport6.xlOrientation.xlLandscape, 100, Printing.PaperKind.A4)
+            XlsxReportCtrl1.Page.End()
 
             ' The wait cursor is reset before the preview opens, so it does not stay up during the
             ' preview.
@@ -256,6 +255,7 @@ Public Class frmCalendarXls
                 ' Closing the stream in Finally releases the file even when ReadXml fails.
                 IsStream.Close()
             End Try
+            If myDataSet.Tables("Schedule") Is Nothing Then Exit Try
 
             ' Rows come in the order of the export. DefaultView applies no sort or filter here.
             myDataView = myDataSet.Tables("Schedule").DefaultView
@@ -268,7 +268,7 @@ Public Class frmCalendarXls
                     ' Page.Next, so each page gets at most MaxRow entries.
                     XlsReportCtrl1.Page.Start(1)
                 End If
-                Dim strYY As String
+                Dim strYY As String = ""
                 ' With an empty ScheDate, none of the date, era, weekday or 六曜 cells are set for
                 ' this row. A non-empty value that is not a date makes DateTime.Parse throw, which
                 ' ends the fill through the outer Catch.
@@ -385,6 +385,7 @@ Public Class frmCalendarXls
             Finally
                 IsStream.Close()
             End Try
+            If myDataSet.Tables("Schedule") Is Nothing Then Exit Try
 
             myDataView = myDataSet.Tables("Schedule").DefaultView
             Dim ScheYmd As DateTime
@@ -394,7 +395,7 @@ Public Class frmCalendarXls
                 If Page = True Then '１レコード目もしくは改ヘッダーならば
                     XlsxReportCtrl1.Page.Start(1)
                 End If
-                Dim strYY As String
+                Dim strYY As String = ""
                 If myDataView.Item(i)("ScheDate").ToString <> "" Then
                     ScheYmd = DateTime.Parse(myDataView.Item(i)("ScheDate").ToString)
                     XlsxReportCtrl1.Cell("**日付" & Line).Value = ScheYmd.ToShortDateString

@@ -199,8 +199,7 @@ Public Class frmExcelSelect
                 ' fails.
                 fsData.Close()
             End Try
-            ' If ReadXml failed, there is no "Believer" table. DefaultView then throws, and the
-            ' outer handler shows a second message.
+            If xData.Tables("Believer") Is Nothing Then Exit Sub
             vw = xData.Tables("Believer").DefaultView
             For i = 0 To vw.Count - 1
                 If flgNewpage = True Then
@@ -267,6 +266,7 @@ Public Class frmExcelSelect
             Finally
                 fsData.Close()
             End Try
+            If xData.Tables("Believer") Is Nothing Then Exit Try
             vw = xData.Tables("Believer").DefaultView
             ' Columns read from XML without a schema are inferred as strings, so this sort is
             ' textual. For example, HouseNo "10" sorts before "9".
@@ -368,6 +368,7 @@ Public Class frmExcelSelect
             Finally
                 fsData.Close()
             End Try
+            If xData.Tables("Believer") Is Nothing Then Exit Sub
             vw = xData.Tables("Believer").DefaultView
             For i = 0 To vw.Count - 1
                 If flgNewpage = True Then
@@ -430,6 +431,7 @@ Public Class frmExcelSelect
             Finally
                 fsData.Close()
             End Try
+            If xData.Tables("Believer") Is Nothing Then Exit Try
             vw = xData.Tables("Believer").DefaultView
             ' Sorting is textual here as well, because the inferred XML columns are strings.
             vw.Sort = "SectionCD, HouseNo"
