@@ -116,12 +116,11 @@ Public Class frmExcelSelect
                 Else
                     SetDataSectionGojiList_xls()
                 End If
-                '１枚目の終了
-                .Page.End()
 
                 .Option.ViewZoom = VBReport.XlsReportCtrl.xlViewZoom.xlFit  'プレビュー表示をフィットにする
                 .Option.ViewCaption = "沙羅.NET エクセルプレビュー"
                 .Page.Attr.Size(VBReport.XlsReportCtrl.xlOrientation.xlPortrait, 120, Drawing.Printing.PaperKind.A4)
+                '１枚目の終了
                 .Page.End()
             End With
             ' The cursor is put back before the preview opens.
