@@ -203,7 +203,11 @@ Public Class frmBochimap
             Exit Sub
         End If
 
-        System.Diagnostics.Process.Start(txtFileName1.Text)
+        Try
+            System.Diagnostics.Process.Start(txtFileName1.Text)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "ファイルの表示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
 
     End Sub
 
@@ -214,7 +218,11 @@ Public Class frmBochimap
             Exit Sub
         End If
 
-        System.Diagnostics.Process.Start(txtFileName2.Text)
+        Try
+            System.Diagnostics.Process.Start(txtFileName2.Text)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "ファイルの表示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
 
     End Sub
 
@@ -225,7 +233,11 @@ Public Class frmBochimap
             Exit Sub
         End If
 
-        System.Diagnostics.Process.Start(txtFileName3.Text.ToString())
+        Try
+            System.Diagnostics.Process.Start(txtFileName3.Text.ToString())
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "ファイルの表示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
 
     End Sub
 

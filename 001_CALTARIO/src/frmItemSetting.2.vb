@@ -123,7 +123,11 @@ Partial Public Class frmItemSetting
             ret = MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' Opens the file with its associated program.
-            System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+            Try
+                System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End Try
         End If
     End Sub
 #End Region

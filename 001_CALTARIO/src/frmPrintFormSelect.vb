@@ -285,7 +285,11 @@ Public Class frmPrintFormSelect
             Return
         End If
 
-        System.Diagnostics.Process.Start(txtChuuinFileName.Text.ToString)
+        Try
+            System.Diagnostics.Process.Start(txtChuuinFileName.Text.ToString)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
 
     End Sub
 

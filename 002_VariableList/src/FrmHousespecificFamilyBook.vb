@@ -182,7 +182,11 @@ Public Class frmHousespecificFamilybook
             Exit Sub
         End If
         ' Opens the template in its associated application, normally Excel, for editing.
-        Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(Me.txtFileName.Text.ToString)
+        Try
+            Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(Me.txtFileName.Text.ToString)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
     End Sub
 
     '#################################################################################

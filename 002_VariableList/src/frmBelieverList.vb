@@ -44,7 +44,11 @@ Public Class frmBelieverList
 			MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Information)
 		Else
 			' Opens the template with whatever program is associated with its extension.
-			System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+			Try
+				System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+			Catch ex As Exception
+				MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+			End Try
 		End If
 	End Sub
 

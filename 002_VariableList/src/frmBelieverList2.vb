@@ -91,8 +91,11 @@ Public Class frmBelieverList2
         If txtFileName.Text = "" Then
             MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            ' Process.Start throws if the typed path cannot be opened; this handler has no Catch.
-            System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+            Try
+                System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End Try
         End If
     End Sub
 

@@ -117,7 +117,11 @@ Public Class frmCalendarXls
             Exit Sub
         End If
         ' This opens the template with the program Windows associates with its extension.
-        System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+        Try
+            System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click

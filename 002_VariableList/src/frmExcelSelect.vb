@@ -77,7 +77,11 @@ Public Class frmExcelSelect
         End If
         ' The template opens in whatever program is registered for its extension, which lets the
         ' user edit it in Excel.
-        System.Diagnostics.Process.Start(txtFileName.Text.ToString())
+        Try
+            System.Diagnostics.Process.Start(txtFileName.Text.ToString())
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click

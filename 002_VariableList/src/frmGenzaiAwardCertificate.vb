@@ -80,8 +80,6 @@ Public Class frmGenzaiAwardCertificate
             '変数データを与える(サブルーチンに代入)
             Call GenzaiManager.Setting_Value_Award_Certificate_Printing_VB_Reports5(Me.XlsReportCtrl1)
 
-            Me.XlsReportCtrl1.Page.End()
-
             'プレビュー表示
             Me.XlsReportCtrl1.Option.ViewZoom = VBReport.XlsReportCtrl.xlViewZoom.xlPageWidth            'ページ幅を合わせる
             Me.XlsReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"                      'プレビュータイトル
@@ -230,7 +228,11 @@ Public Class frmGenzaiAwardCertificate
 
         ' The file opens in whatever program Windows associates with its extension. Editing
         ' therefore needs Excel or another handler for .xls/.xlsx.
-        System.Diagnostics.Process.Start(Me.txtFileName.Text.ToString)
+        Try
+            System.Diagnostics.Process.Start(Me.txtFileName.Text.ToString)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
 
     End Sub
 

@@ -159,7 +159,11 @@ Public Class frmIncomeStatement
         End If
         ' Opens the template with the application Windows associates with its extension; the path
         ' is not checked for existence first.
-        System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+        Try
+            System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click

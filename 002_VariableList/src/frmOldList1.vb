@@ -86,7 +86,11 @@ Public Class frmOldList1
             MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' ＊＊＊ Excel OLE 起動 ＊＊＊
-            Call System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+            Try
+                Call System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End Try
         End If
     End Sub
     '印刷

@@ -24,7 +24,11 @@ Public Class frmVariableList
 		If txtFileName.Text = "" Then
 			MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Information)
 		Else
-			System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+			Try
+				System.Diagnostics.Process.Start(txtFileName.Text.ToString)
+			Catch ex As Exception
+				MessageBox.Show(ex.Message, "設計ファイルの編集", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+			End Try
 		End If
 	End Sub
 
