@@ -77,7 +77,6 @@ Public Class frmIncomeStatement
                 ' Title and print date are passed exactly as typed; neither is checked here, so
                 ' empty text goes through as well.
                 IncomeStatementManager.Setting_Value_IncomeStatement_VB_Reports5(XlsReportCtrl1, txtFormTitle.Text, txtPrintDate.Text)
-                .Page.End()
 
                 .Option.ViewZoom = CType(-2, VBReport.XlsReportCtrl.xlViewZoom)
                 .Option.ViewCaption = "沙羅.NET エクセルプレビュー"
