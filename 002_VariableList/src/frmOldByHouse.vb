@@ -62,7 +62,6 @@ Public Class frmOldByHouse
             Call OldManager.Setting_Value_House_Specific_Past_Book_VB_Reports5(XlsReportCtrl1, _
                                                                     cmbSort.SelectedIndex, _
                                                                     Integer.Parse(txtVisibleRow.Text))
-            XlsReportCtrl1.Page.End()
 
             '帳票定義テスト プレビュー機能追加（印刷ダイアログは、起動時に表示）
             With XlsReportCtrl1
