@@ -114,6 +114,7 @@ Public Class frmBochimap
             '************************************************
             txtFileName1.Text = ofdpic.FileName
         End If
+        ofdpic.Dispose()
 
         ' Focus moves on even when the dialog is cancelled. A cancel keeps the previous path in
         ' the box.
@@ -152,6 +153,7 @@ Public Class frmBochimap
             '************************************************
             txtFileName2.Text = ofdpic.FileName
         End If
+        ofdpic.Dispose()
 
         btnSelection3.Focus()
 
@@ -189,6 +191,7 @@ Public Class frmBochimap
             '************************************************
             txtFileName3.Text = ofdpic.FileName
         End If
+        ofdpic.Dispose()
 
         btnRegist.Focus()
 

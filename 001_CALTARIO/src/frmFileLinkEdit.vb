@@ -142,6 +142,7 @@ Public Class frmFileLinkEdit
         If ofd.ShowDialog() = DialogResult.OK Then
             txtFileName.Text = ofd.FileName
         End If
+        ofd.Dispose()
         btnRegister.Focus()
     End Sub
 

@@ -110,6 +110,7 @@ Partial Public Class frmItemSetting
             ' Cancelling the dialog keeps the previously chosen file.
             txtFileName.Text = OpenFileDialog1.FileName
         End If
+        OpenFileDialog1.Dispose()
         btnRegister.Focus()
 
     End Sub

@@ -325,6 +325,7 @@ Partial Public Class frmOldEdit
                     PreView_Xlsx(ofd.FileName)
             End Select
         End If
+        ofd.Dispose()
 
     End Sub
 

@@ -164,6 +164,7 @@ Public Class frmHousespecificFamilybook
         If fOpenFileDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             Me.txtFileName.Text = fOpenFileDialog.FileName
         End If
+        fOpenFileDialog.Dispose()
         Me.btnPrint.Focus()
     End Sub
 

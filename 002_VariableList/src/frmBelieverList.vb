@@ -36,6 +36,7 @@ Public Class frmBelieverList
 			txtFileName.Text = ofd.FileName
 			'キャンセルされたとき、何もしない 
 		End If
+		ofd.Dispose()
 		btnPrint.Focus()
 	End Sub
 

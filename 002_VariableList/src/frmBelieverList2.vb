@@ -81,6 +81,7 @@ Public Class frmBelieverList2
         If ofd.ShowDialog() = DialogResult.OK Then
             txtFileName.Text = ofd.FileName
         End If
+        ofd.Dispose()
         txtVisibleRow.Focus()
     End Sub
 

@@ -102,6 +102,7 @@ Public Class frmCalendarXls
         If theDialog.ShowDialog() = DialogResult.OK Then
             txtFileName.Text = theDialog.FileName
         End If
+        theDialog.Dispose()
         txtVisibleRow.Focus()
     End Sub
 

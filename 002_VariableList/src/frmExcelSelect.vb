@@ -63,6 +63,7 @@ Public Class frmExcelSelect
         If opdFile.ShowDialog() = DialogResult.OK Then
             txtFileName.Text = opdFile.FileName
         End If
+        opdFile.Dispose()
         ' Focus moves to the print button even when the dialog was cancelled, which keeps any
         ' earlier file name.
         btnPrint.Focus()

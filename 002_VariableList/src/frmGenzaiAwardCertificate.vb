@@ -203,6 +203,7 @@ Public Class frmGenzaiAwardCertificate
             'テキストボックスにファイル名設定
             Me.txtFileName.Text = ofd.FileName
         End If
+        ofd.Dispose()
 
         ' Focus moves to Print whether the dialog was confirmed or cancelled.
         Me.btnPrint.Focus()

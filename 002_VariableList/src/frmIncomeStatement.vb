@@ -147,6 +147,7 @@ Public Class frmIncomeStatement
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             txtFileName.Text = OpenFileDialog1.FileName
         End If
+        OpenFileDialog1.Dispose()
         txtFormTitle.Focus()
     End Sub
 

@@ -125,6 +125,7 @@ Public Class frmOldByHouse
         If fn.ShowDialog() = DialogResult.OK Then
             txtFileName.Text = fn.FileName
         End If
+        fn.Dispose()
         btnPrint.Focus()
     End Sub
 

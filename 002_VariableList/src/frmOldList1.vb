@@ -78,6 +78,7 @@ Public Class frmOldList1
             ' Cancelling the dialog keeps the previously chosen file name.
             txtFileName.Text = ofd.FileName
         End If
+        ofd.Dispose()
         txtVisibleRow.Focus()
     End Sub
 
@@ -149,15 +150,13 @@ Public Class frmOldList1
             '　　値設定
             Call Setting_Value_Past_Book_List_And_Strip_VB_Reports5(XlsReportCtrl1, Integer.Parse(txtVisibleRow.Text))
 
-            '　　ページの終了【引数】
-            XlsReportCtrl1.Page.End()
-
             '６）プレビュー表示時倍率【引数】
             XlsReportCtrl1.Option.ViewZoom = VBReport.XlsReportCtrl.xlViewZoom.xlFitToWidth '幅で合わせる
             ' This is the title of the preview window.
             XlsReportCtrl1.Option.ViewCaption = "沙羅.NET エクセルプレビュー"
             XlsReportCtrl1.Page.Attr.Size(VBReport.XlsReportCtrl.xlOrientation.Portrait, 120, Printing.PaperKind.A4) ' A4サイズ印刷
 
+            '　　ページの終了【引数】
             XlsReportCtrl1.Page.End()
 
             '７）砂時計カーソル解除【引数】

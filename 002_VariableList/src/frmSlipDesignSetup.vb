@@ -121,6 +121,7 @@ Public Class frmSlipDesignSetup
             End If
 
         End If
+        cOpenFileDig.Dispose()
 
     End Sub
 

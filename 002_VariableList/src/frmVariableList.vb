@@ -17,6 +17,7 @@ Public Class frmVariableList
 		If ofd.ShowDialog() = DialogResult.OK Then
 			txtFileName.Text = ofd.FileName
 		End If
+		ofd.Dispose()
 		btnPrint.Focus()
 	End Sub
 
