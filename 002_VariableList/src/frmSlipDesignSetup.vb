@@ -130,6 +130,7 @@ Public Class frmSlipDesignSetup
         '選択されているのが入金伝票ならば入金ファイルを開いて、出金伝票なら出金伝票ファイルを開く。
         Dim flgNum As String = Microsoft.VisualBasic.Right(CType(sender, System.Windows.Forms.Button).Name, 1)
 
+        Try
         If flgNum = "1" Then
             ' Only an empty box is refused here. Any other text goes to Process.Start, which opens
             ' the file with its associated program.
@@ -152,6 +153,9 @@ Public Class frmSlipDesignSetup
                 System.Diagnostics.Process.Start(txtFileName3.Text.ToString)
             End If
         End If
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
+        End Try
 
     End Sub
 
