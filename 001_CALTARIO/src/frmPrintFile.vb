@@ -44,20 +44,20 @@ Public Class frmPrintFile
             stream = ofp.OpenFile()
             If Not stream Is Nothing Then
                 Try
-                ' Setting "1" means maximized; any other value means normal.
-                tmpString = IniSara_InitialValues("WindowState").ToString
-                If tmpString = "1" Then
-                    Me.WindowState = FormWindowState.Maximized
-                Else
-                    Me.WindowState = FormWindowState.Normal
-                End If
+                    ' Setting "1" means maximized; any other value means normal.
+                    tmpString = IniSara_InitialValues("WindowState").ToString
+                    If tmpString = "1" Then
+                        Me.WindowState = FormWindowState.Maximized
+                    Else
+                        Me.WindowState = FormWindowState.Normal
+                    End If
 
-                ' The viewer loads the report from its path; the stream only checks that the file
-                ' can be opened.
-                Me.CrystalReportViewer1.ReportSource = ofp.FileName
+                    ' The viewer loads the report from its path; the stream only checks that the file
+                    ' can be opened.
+                    Me.CrystalReportViewer1.ReportSource = ofp.FileName
 
                 Finally
-                stream.Close()
+                    stream.Close()
                 End Try
             End If
         Else

@@ -131,28 +131,28 @@ Public Class frmSlipDesignSetup
         Dim flgNum As String = Microsoft.VisualBasic.Right(CType(sender, System.Windows.Forms.Button).Name, 1)
 
         Try
-        If flgNum = "1" Then
-            ' Only an empty box is refused here. Any other text goes to Process.Start, which opens
-            ' the file with its associated program.
-            If txtFileName1.Text = "" Then
-                System.Windows.Forms.MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-            Else
-                System.Diagnostics.Process.Start(txtFileName1.Text.ToString)
-            End If
+            If flgNum = "1" Then
+                ' Only an empty box is refused here. Any other text goes to Process.Start, which opens
+                ' the file with its associated program.
+                If txtFileName1.Text = "" Then
+                    System.Windows.Forms.MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+                Else
+                    System.Diagnostics.Process.Start(txtFileName1.Text.ToString)
+                End If
 
-        ElseIf flgNum = "2" Then
-            If txtFileName2.Text = "" Then
-                System.Windows.Forms.MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-            Else
-                System.Diagnostics.Process.Start(txtFileName2.Text.ToString)
+            ElseIf flgNum = "2" Then
+                If txtFileName2.Text = "" Then
+                    System.Windows.Forms.MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+                Else
+                    System.Diagnostics.Process.Start(txtFileName2.Text.ToString)
+                End If
+            ElseIf flgNum = "3" Then
+                If txtFileName3.Text = "" Then
+                    System.Windows.Forms.MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+                Else
+                    System.Diagnostics.Process.Start(txtFileName3.Text.ToString)
+                End If
             End If
-        ElseIf flgNum = "3" Then
-            If txtFileName3.Text = "" Then
-                System.Windows.Forms.MessageBox.Show("ファイル名が選択されていません。", "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-            Else
-                System.Diagnostics.Process.Start(txtFileName3.Text.ToString)
-            End If
-        End If
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message, "設計ファイルの編集", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
         End Try
