@@ -96,7 +96,6 @@ Partial Public Class frmFukugen
         Dim ret As Long
         Dim fn As String
         Dim ofd As OpenFileDialog = Nothing
-        Dim output As String
         Try
 
             ofd = New OpenFileDialog()
