@@ -246,7 +246,7 @@ Public Class frmAccountChange
                    "KamokuID" & _
                        ") " & _
                        "VALUES (" & KeyID & ", " & _
-                       If(txtMeisaiDate.Text = "", "Null", "#" & CDate(txtMeisaiDate.Text) & "#").ToString & ", " & _
+                       If(txtMeisaiDate.Text = "", "Null", "#" & CDate(txtMeisaiDate.Text) & "#") & ", " & _
                        IIf(Dbcd(1) = "", 0, Dbcd(1)).ToString & ", " & _
                        IIf(Ckcd(1) = "", 0, Ckcd(1)).ToString & ", " & _
                        IIf(Sbcd(1) = "", 0, Sbcd(1)).ToString & ", " & _
@@ -318,7 +318,7 @@ Public Class frmAccountChange
                    "KamokuID" & _
                        ") " & _
                        "VALUES (" & KeyID & ", " & _
-                       If(txtMeisaiDate.Text = "", "Null", "#" & CDate(txtMeisaiDate.Text) & "#").ToString & ", " & _
+                       If(txtMeisaiDate.Text = "", "Null", "#" & CDate(txtMeisaiDate.Text) & "#") & ", " & _
                        IIf(Dbcd(0) = "", 0, Dbcd(0)).ToString & ", " & _
                        IIf(Ckcd(0) = "", 0, Ckcd(0)).ToString & ", " & _
                        IIf(Sbcd(0) = "", 0, Sbcd(0)).ToString & ", " & _
