@@ -458,7 +458,7 @@ Public Class frmAccountChange
 
     End Sub
 
-    Private Sub frmGinkouEdit_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmAccountChange_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         '終了時のチェック
         Dim Responce As DialogResult
 

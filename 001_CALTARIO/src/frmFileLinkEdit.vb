@@ -525,7 +525,7 @@ Public Class frmFileLinkEdit
         Me.Close()
     End Sub
 
-    Private Sub frmGenzaiEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmFileLinkEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Reached by the title-bar close or any close not preceded by setting the flag. Cancel
         ' here keeps the form open.
         If EditLineFlg = False Then

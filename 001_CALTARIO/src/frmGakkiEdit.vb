@@ -635,7 +635,7 @@ Public Class frmGakkiEdit
     '-----------------------------------------------------------------------------------
     'フォームロード処理
     '-----------------------------------------------------------------------------------
-    Private Sub frmGenzaiEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGakkiEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '備考名の取得
         lblBikou1.Text = InitialValues.IniNow_InitialValues("GakkiBikou1").ToString

@@ -193,7 +193,7 @@ Public Class frmIkkatuMoji
 
     End Sub
 
-    Private Sub frmChikan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIkkatuMoji_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FormInit()
 

@@ -361,7 +361,7 @@ Partial Public Class frmOriginalSlip
     End Sub
 
     ''' <remarks>フォームクロージング時にRepoertの破棄を行うと再度入る　MDIのフォームはこれをするに関わらずクローズされない。親のMDIの処理？</remarks>
-    Private Sub frmMeisaiInput_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+    Private Sub frmOriginalSlip_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         '明細入力画面
         If EditLineFlg = True Then
 

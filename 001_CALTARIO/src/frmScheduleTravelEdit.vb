@@ -129,7 +129,7 @@ Public Class frmScheduleTravelEdit
         End If
     End Sub
 
-    Private Sub frmScheduleEdit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmScheduleTravelEdit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         If KB = False Then
             btnEnd.Text = "登録して閉じる"
         Else
@@ -162,7 +162,7 @@ Public Class frmScheduleTravelEdit
         End Select
     End Sub
 
-    Private Sub frmScheduleEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmScheduleTravelEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         Dim myDialogResult As System.Windows.Forms.DialogResult
 

@@ -791,7 +791,7 @@ Public Class frmBelieverList2
     ''' Disposes both report controls when the form closes. Errors are ignored so closing is never
     ''' blocked.
     ''' </summary>
-    Private Sub frmNenkiList3_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmBelieverList2_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
 
             Me.XlsReportCtrl1.Dispose()
