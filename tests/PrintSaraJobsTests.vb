@@ -1,7 +1,8 @@
 Imports System.Windows.Forms
 
 ' The 中陰表 print of a death record (frmOldEdit's 中陰表 button): frmPrintSara opens the configured
-' report with the parameters PrintChuuin builds from the record.
+' report with the parameters PrintChuuin builds from the record, and the days of mourning that the record's
+' screen works out from the date of death for it.
 Public Class PrintSaraJobsTests
 
     Private Shared ReadOnly Program As Reflection.Assembly = GetType(CALTARIO.frmPrintSara).Assembly
@@ -55,6 +56,17 @@ Public Class PrintSaraJobsTests
         Assert.Contains("ChuuinDay7 = 三月二十一日", lines)
         Assert.Contains("ChuuinDayHG = ", lines)
         Assert.Contains("13Year = 令和十四年", lines)
+    End Sub
+
+    <Fact>
+    Public Sub HundredthDayFallsNinetyNineDaysAfterTheDeath()
+        Using frm As New CALTARIO.frmOldEdit()
+            frm.Show()
+            Find(frm, "txtSeireki").Text = "2020"
+            Find(frm, "txtMonth").Text = "3"
+            Find(frm, "txtDay").Text = "15"
+            Assert.Equal("六月二十二日", Find(frm, "txtDay9").Text)
+        End Using
     End Sub
 
 End Class

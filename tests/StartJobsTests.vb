@@ -1,7 +1,7 @@
 ' The start of the program and the screens it opens that no other file defines: the ended trial's message,
 ' whose はい opens the order page, the start-up password dialog that CheckRegist opens, the one-household
-' screen that Sub Main opens for a house number, and the cash book's entry and deposit dialogs, through the
-' program's own code.
+' screen that Sub Main opens for a house number, the settings file Sub Main exports for the reports, and the
+' cash book's entry and deposit dialogs, through the program's own code.
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 
@@ -98,6 +98,16 @@ Public Class StartJobsTests
             Assert.True(ended)
         End Using
         Assert.Contains("http://www.vendor.example", If(File.Exists(log), File.ReadAllText(log), ""))
+    End Sub
+
+    <Fact>
+    Public Sub TheStartExportsEachNumberLabelOfTheDeathRegisterUnderItsOwnName()
+        Directory.CreateDirectory("C:\CALTARIO\bin\Reports")
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "KakoSuu1=墓地面積" & vbCrLf & "KakoSuu2=納骨数" & vbCrLf)
+        CALTARIO.CreatingXML.CreateAIniFile_XML()
+        Dim xml = File.ReadAllText("C:\CALTARIO\bin\Reports\IniFileList.xml")
+        Assert.Contains("<KakoSuu1>墓地面積</KakoSuu1>", xml)
+        Assert.Contains("<KakoSuu2>納骨数</KakoSuu2>", xml)
     End Sub
 
     ''' <summary>Builds the shipped databases into a new folder and points caltario.ini at them.</summary>
