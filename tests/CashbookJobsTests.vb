@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ' The cash-book jobs opened from the main menu's entries as its clicks open them, on the first cash book
 ' (the one the menu's Load chooses), with databases built afresh for each test by 001_CALTARIO/db/build.sh
-' and named in caltario.ini. Every question is answered はい.
+' and named in caltario.ini. Every question is answered はい unless a test answers it itself.
 Public Class CashbookJobsTests
     Implements IDisposable
 
@@ -96,6 +96,52 @@ Public Class CashbookJobsTests
         End Using
         Assert.Null(Failure)
         Assert.Equal("1|預入 / 2|引出 / 3|御布施 / 4|雑費", Sql("SaraKeiri", "SELECT ID, SkamokuName FROM MasterKoumoku ORDER BY ID"))
+    End Sub
+
+    <Fact>
+    Public Sub TransferWithTheDateClearedIsSavedWithoutADate()
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "現金・口座別明細")
+            WhenShown(Sub(dlg)
+                          Find(dlg, "txtMeisaiDate").Text = ""
+                          Find(dlg, "numKingaku").Focus()
+                          Find(dlg, "numKingaku").Text = "12000"
+                          CType(Find(dlg, "cmbKouza2"), ComboBox).SelectedValue = 2
+                          Press(dlg, "btnRegister")
+                      End Sub)
+            Tool(frm, "口座間移動")
+        End Using
+        Assert.Null(Failure)
+        Assert.Equal("|99|12000|1 / |88|12000|2", Sql("SaraKeiri", "SELECT MeisaiDate, SkamokuNo, Kingaku, KouzaID FROM Meisai ORDER BY ID"))
+    End Sub
+
+    <Fact>
+    Public Sub EntryClosedFromItsMenuWithoutSavingIsNotWritten()
+        Using menu As New CALTARIO.mainmenu, no As New Timer With {.Interval = 50}, frm = FromTheMenu(menu, "記帳しないデータの入力")
+            AddHandler no.Tick, Sub()
+                                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "保存の確認").ToList()
+                                        box.DialogResult = DialogResult.No
+                                    Next
+                                End Sub
+            no.Start()
+            Find(frm, "numKingaku").Focus()
+            Find(frm, "numKingaku").Text = "5000"
+            frm.Menu.MenuItems.Cast(Of MenuItem).Single(Function(m) m.Text = "閉じる").PerformClick()
+        End Using
+        Assert.Equal("0", Sql("SaraKeiri", "SELECT COUNT(*) FROM Meisai"))
+    End Sub
+
+    <Fact>
+    Public Sub EntryWithACompanyChosenIsSavedAsTheCompanys()
+        Sql("SaraKeiri", "INSERT INTO MasterCompany (ID, Name) VALUES (5, '山田工務店');")
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "記帳しないデータの入力")
+            Find(frm, "numKingaku").Focus()
+            Find(frm, "numKingaku").Text = "5000"
+            ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "山田工務店")
+            Press(frm, "btnCompany")
+            Press(frm, "btnRegister")
+        End Using
+        Assert.Null(Failure)
+        Assert.Equal("山田工務店|5|2", Sql("SaraKeiri", "SELECT Setainushi, HouseNo, SetainushiKB FROM Meisai"))
     End Sub
 
     <Fact>

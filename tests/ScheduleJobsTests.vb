@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 
 ' The weekly schedule (週間スケジュール): the week shown is the one of the base date, Monday first.
+' A day's schedule (frmScheduleEdit) opens the trip entry (frmScheduleTravelEdit) from its button.
 Public Class ScheduleJobsTests
 
     Private Shared Sub Click(ByVal ctl As Control)
@@ -58,6 +59,33 @@ Public Class ScheduleJobsTests
                 Assert.Contains("・週間テスト法事", frm.Controls.Find("TextBox" & pane, True)(0).Text)
             End Using
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TripCancelledAtTheSaveQuestionStaysOpenWhenClosedAgain()
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "SaraFileName=C:\CALTARIO\CALTARIO.mdb" & vbCrLf)
+        CALTARIO.SetOleDbconnection.ConnectionText("")
+        Module1("LabelDate", "")
+        Dim answer = DialogResult.Cancel
+        Dim stillOpen As Boolean
+        Using t As New Timer With {.Interval = 50}, frm As New CALTARIO.frmScheduleEdit()
+            AddHandler t.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "保存の確認").ToList()
+                                       box.DialogResult = answer
+                                   Next
+                               End Sub
+            t.Start()
+            frm.Show()
+            WhenShown(Of CALTARIO.frmScheduleTravelEdit)(Sub(trip)
+                                                            Find(trip, "txtNaiyou").Text = "研修旅行"
+                                                            Press(trip, "btnEnd")
+                                                            trip.Close()
+                                                            stillOpen = trip.Visible
+                                                            answer = DialogResult.No
+                                                        End Sub)
+            Press(frm, "btnTravel")
+        End Using
+        Assert.True(stillOpen)
     End Sub
 
 End Class
