@@ -261,6 +261,16 @@ Public Class VariableListPrintTests
     End Sub
 
     <Fact>
+    Public Sub IncomeStatementGivesTheIncomeAsTheBalanceWhenNoExpenseIsInUse()
+        Sql("SaraKeiri", "UPDATE MasterKoumoku SET ShiyouFg = 0 WHERE ShuushiKB = 2; " &
+            "INSERT INTO MasterKoumoku (ID, ShuushiKB, ShiyouFg, Hyoujijun, Narabi, SkamokuName, Yosan, Kessan) VALUES (5, 1, -1, 5, 1, '布施', 500, 700)")
+        For Each ext In {".xls", ".xlsx"}
+            Dim book = PrintFromMenu("収支計算書(エクセル)", Template("収支" & ext, "Sheet1", "B8", "**収入決算額合計", "D8", "**収入計マイナス支出計"))
+            Assert.Equal({"700", "700"}, {"B8", "D8"}.Select(Function(a) Text(book, "1", a)))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub OldListWritesTheDeceasedRowsPerPage()
         Sql("CALTARIO", "INSERT INTO Old (ID, HouseNo, BuddhistName, BelieverName, DeathAge) VALUES (3, 6, '釈三', NULL, 70), (1, 5, '釈一', '山田一', 80), (2, 5, '釈二', NULL, -2)")
         For Each ext In {".xls", ".xlsx"}
@@ -269,6 +279,17 @@ Public Class VariableListPrintTests
                 "txtVisibleRow", "2")
             Assert.Equal({"1", "釈一", "山田一", "80", "1", "釈二", "当歳"}, {"A1", "A2", "B2", "C2", "D2", "A3", "C3"}.Select(Function(a) Text(book, "1", a)))
             Assert.Equal({"2", "釈三", "3", ""}, {"A1", "A2", "D2", "A3"}.Select(Function(a) Text(book, "2", a)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OldListWritesEachRowsHouseholdAddressOnThatRow()
+        Sql("CALTARIO", "INSERT INTO Believer (HouseNo, FamilyName, Name, Address1, Address2) VALUES (5, '山田', '一郎', '東町', '1番'), (6, '田中', '二郎', '西町', '2番'); " &
+            "INSERT INTO Old (ID, HouseNo, BuddhistName) VALUES (1, 5, '釈一'), (2, 6, '釈二')")
+        For Each ext In {".xls", ".xlsx"}
+            Dim book = PrintFromMenu("過去帳短冊(エクセル)", Template("過去帳一覧" & ext, "Sheet1",
+                "A1", "**法名1", "B1", "**住所1", "A2", "**法名2", "B2", "**住所2"), "txtVisibleRow", "2")
+            Assert.Equal({"釈一", "東町1番", "釈二", "西町2番"}, {"A1", "B1", "A2", "B2"}.Select(Function(a) Text(book, "1", a)))
         Next
     End Sub
 
@@ -285,6 +306,17 @@ Public Class VariableListPrintTests
     End Sub
 
     <Fact>
+    Public Sub OldByHousePrintsTheDeceasedWithoutAHouseNumberToo()
+        Sql("CALTARIO", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (5, '山田', '一郎'); " &
+            "INSERT INTO Old (ID, HouseNo, BuddhistName, Seireki, Tuki, Hi) VALUES (1, 5, '釈一', 1990, 1, 1), (2, NULL, '釈無', 1995, 1, 1)")
+        For Each ext In {".xls", ".xlsx"}
+            Dim book = PrintFromMenu("家別過去帳(エクセル)", Template("家別過去帳" & ext, "Sheet1", "A1", "**世帯主名", "A2", "**法名1", "B2", "**通番1"))
+            Assert.Equal({"", "釈無", "2"}, {"A1", "A2", "B2"}.Select(Function(a) Text(book, "1", a)))
+            Assert.Equal({"山田　一郎", "釈一", "1"}, {"A1", "A2", "B2"}.Select(Function(a) Text(book, "2", a)))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub FamilyBookStartsEachHouseOnItsOwnSheet()
         Sql("CALTARIO", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (5, '山田', '一郎'), (6, '佐藤', '三郎')")
         Sql("Genzai2004", "INSERT INTO Genzai (ID, HouseNo, DankaNo, BirthNen, FamilyName, Name) VALUES (31, 5, '2', 1950, '山田', '花子'), (32, 5, '1', 1960, '山田', '一郎'), (33, 6, '1', NULL, NULL, '三郎')")
@@ -294,6 +326,17 @@ Public Class VariableListPrintTests
                 "A2", "**通番1", "B2", "**氏名1", "A3", "**通番2", "B3", "**氏名2"))
             Assert.Equal({"32", "山田　一郎", "31", "山田　花子"}, {"A2", "B2", "A3", "B3"}.Select(Function(a) Text(book, "1", a)))
             Assert.Equal({"33", "三郎", ""}, {"A2", "B2", "A3"}.Select(Function(a) Text(book, "2", a)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub FamilyBookPrintsTheMembersWithoutAHouseNumberToo()
+        Sql("CALTARIO", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (5, '山田', '一郎')")
+        Sql("Genzai2004", "INSERT INTO Genzai (ID, HouseNo, DankaNo, BirthNen, FamilyName, Name) VALUES (31, 5, '1', 1950, '山田', '一郎'), (32, NULL, '1', 1960, '佐藤', '花子')")
+        For Each ext In {".xls", ".xlsx"}
+            Dim book = PrintFromMenu("家別現在帳(エクセル)", Template("家族台帳" & ext, "Sheet1", "A2", "**通番1", "B2", "**氏名1"))
+            Assert.Equal({"32", "佐藤　花子"}, {"A2", "B2"}.Select(Function(a) Text(book, "1", a)))
+            Assert.Equal({"31", "山田　一郎"}, {"A2", "B2"}.Select(Function(a) Text(book, "2", a)))
         Next
     End Sub
 
