@@ -1,6 +1,7 @@
 ' Jobs done by typing into an entry form: the cash book's transfer between accounts (frmAccountChange),
 ' on the databases that 001_CALTARIO/db/build.sh builds, and Enter moving on to the next field of a new
-' household (frmBelcho3) and a new death record (frmOldEdit), opened as the main menu opens them.
+' household (frmBelcho3) and a new death record (frmOldEdit), opened as the main menu opens them; and the
+' death record's rites checked after the settings in caltario.ini.
 Imports System.Windows.Forms
 
 Public Class EntryFormJobsTests
@@ -106,6 +107,15 @@ Public Class EntryFormJobsTests
     Public Sub EnterInANewDeathRecordsFieldMovesOnToTheNextField()
         Using frm = OpenedFromTheMenu(Of CALTARIO.frmOldEdit)("frmKako")
             Assert.Equal({"15", "5"}, Typed(frm, "txtBYear", "15" & vbCr & "5", "txtBYear", "txtBMonth"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckingTheWholeScheduleChecksEachRiteAsItsOwnSettingSays()
+        File.AppendAllText(Ini, "Day7boolean=False" & vbCrLf & "Day27boolean=True" & vbCrLf)
+        Using frm = OpenedFromTheMenu(Of CALTARIO.frmOldEdit)("frmKako")
+            Press(frm, "btnAllsche")
+            Assert.Equal({False, True}, {"CB1", "CB2"}.Select(Function(c) CType(Find(frm, c), CheckBox).Checked))
         End Using
     End Sub
 

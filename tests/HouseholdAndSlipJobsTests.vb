@@ -1,9 +1,9 @@
 Imports System.Windows.Forms
 
-' Jobs of the household screen (frmBelcho2), the death register's editor and the cash book's slips, each
-' opened as the program opens it (the main menu's entry, or frmBelcho2 as Sub Main opens it for a house
-' number), on the databases tests/run builds into C:\CALTARIO with the settings an install ships.
-' Every question is answered はい.
+' Jobs of the household screen (frmBelcho2), a household moved to another number (frmShori), the death
+' register's editor and the cash book's slips, each opened as the program opens it (the main menu's entry,
+' or frmBelcho2 as Sub Main opens it for a house number), on the databases tests/run builds into
+' C:\CALTARIO with the settings an install ships. Every question is answered はい.
 Public Class HouseholdAndSlipJobsTests
 
     Public Sub New()
@@ -78,6 +78,33 @@ Public Class HouseholdAndSlipJobsTests
         End Using
         Assert.Equal("1901|柊　誠", Sql("CALTARIO.mdb", "SELECT HouseNo, FamilyName FROM Old WHERE BuddhistName = '釋真如'"))
         Assert.Equal("1901|柊　誠", Sql("Genzai2004.mdb", "SELECT HouseNo, Setainushi FROM Genzai WHERE Name = '結衣'"))
+    End Sub
+
+    <Fact>
+    Public Sub AHouseholdMovedToAnotherNumberTakesItsCashBookEntriesAlong()
+        Dim ini = File.ReadAllText("C:\CALTARIO\caltario.ini")
+        File.AppendAllText("C:\CALTARIO\caltario.ini", "AccountingNoCount=10" & vbCrLf)
+        Sql("CALTARIO.mdb", "INSERT INTO Believer (HouseNo, FamilyName, Name) VALUES (1911, '楠', '進');")
+        Sql("SaraKeiriJ.mdb", "INSERT INTO Meisai (ID, HouseNo) VALUES (1911, '1911');")
+        ' The house numbers asked for, typed in and confirmed.
+        Dim typeIn = Sub(houseNo As String) WhenShown(Sub(dlg)
+                                                           dlg.Controls.OfType(Of TextBox)().Single().Text = houseNo
+                                                           dlg.AcceptButton.PerformClick()
+                                                       End Sub)
+        Try
+            Using menu As New CALTARIO.mainmenu, answer = Yes()
+                typeIn("1911")
+                Using frm = FromTheMenu(menu, "世帯の削除・データの初期化")
+                    CType(Find(frm, "RadioButton2"), RadioButton).Checked = True
+                    typeIn("1912")
+                    Press(frm, "btnNext")
+                End Using
+            End Using
+        Finally
+            File.WriteAllText("C:\CALTARIO\caltario.ini", ini)
+        End Try
+        Assert.Null(Failure)
+        Assert.Equal("1912", Sql("SaraKeiriJ.mdb", "SELECT HouseNo FROM Meisai WHERE ID = 1911"))
     End Sub
 
     <Fact>

@@ -69,6 +69,47 @@ Public Class PrintSelectJobsTests
     End Sub
 
     <Fact>
+    Public Sub EnvelopeCaptionsNameTheLayoutTheirTilePrints()
+        File.WriteAllText(Ini, "[Startup]" & vbCrLf)
+        ' As the main menu's 印刷 → はがき sets them.
+        Module1("PrintfromFG", "Hagaki")
+        Module1("PrintfromFormName", "frmSearchPrint")
+        Dim printed As New List(Of String)
+        For Each label In {"Label4", "Label6"}
+            Dim caption As String = ""
+            Dim lines = Viewer(Sub(frm)
+                                   caption = Find(frm, label).Text
+                                   Click(Find(frm, label))
+                               End Sub,
+                               Sub()
+                                   Using frm As New CALTARIO.frmPrintSelect
+                                       frm.ShowDialog()
+                                   End Using
+                               End Sub)
+            printed.Add(caption & " " & lines(0))
+        Next
+        Assert.Equal({"長4封筒下空き Report: C:\CALTARIO\bin\Reports\封筒\長4封筒下空き.rpt",
+                      "長4封筒 Report: C:\CALTARIO\bin\Reports\封筒\長4封筒.rpt"}, printed.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TheLinedReceiptTileShowsTheLinedReceiptsPreview()
+        ' A preview told apart from the plain receipt's by its size.
+        Using bmp As New Drawing.Bitmap(2, 2), s As New MemoryStream()
+            bmp.Save(s, Drawing.Imaging.ImageFormat.Gif)
+            File.WriteAllBytes("C:\CALTARIO\bin\Images\領収書\(護)金額線あり領収書.gif", s.ToArray())
+        End Using
+        ' As the death register's 印刷パターン選択 sets them.
+        Module1("PrintfromFG", "Ryoushu")
+        Module1("PrintfromFormName", "frmOldEdit")
+        Using frm As New CALTARIO.frmPrintSelect
+            frm.Show()
+            Assert.Equal("(護)金額線あり領収書", Find(frm, "Label13").Text)
+            Assert.Equal(New Drawing.Size(2, 2), CType(Find(frm, "PictureBox13"), PictureBox).Image.Size)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CashBookPrintTilePrintsTheLedgerOfTheChosenBook()
         Directory.CreateDirectory("C:\CALTARIO\bin\Reports")
         File.WriteAllText(Ini, "[Startup]" & vbCrLf)
