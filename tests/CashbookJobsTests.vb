@@ -116,13 +116,7 @@ Public Class CashbookJobsTests
 
     <Fact>
     Public Sub EntryClosedFromItsMenuWithoutSavingIsNotWritten()
-        Using menu As New CALTARIO.mainmenu, no As New Timer With {.Interval = 50}, frm = FromTheMenu(menu, "記帳しないデータの入力")
-            AddHandler no.Tick, Sub()
-                                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "保存の確認").ToList()
-                                        box.DialogResult = DialogResult.No
-                                    Next
-                                End Sub
-            no.Start()
+        Using menu As New CALTARIO.mainmenu, no = SaveQuestionAnswered(Function() DialogResult.No), frm = FromTheMenu(menu, "記帳しないデータの入力")
             Find(frm, "numKingaku").Focus()
             Find(frm, "numKingaku").Text = "5000"
             frm.Menu.MenuItems.Cast(Of MenuItem).Single(Function(m) m.Text = "閉じる").PerformClick()

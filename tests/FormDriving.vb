@@ -1,9 +1,9 @@
 Imports System.Windows.Forms
 
 ' The tests' one copy of the helpers that drive the program's forms as a user would: a control found by
-' name, a button pressed, a main-menu entry opened, message boxes answered はい, dialogs handled once
-' shown; and a database in C:\CALTARIO queried. What a dialog's handling threw is kept in Failure,
-' which each test class asserting it clears when it starts.
+' name, a button pressed, a main-menu entry opened, message boxes answered はい (the save question as a
+' test says), dialogs handled once shown; and a database in C:\CALTARIO queried. What a dialog's
+' handling threw is kept in Failure, which each test class asserting it clears when it starts.
 Friend Module FormDriving
 
     ''' <summary>What the handling of a dialog given to WhenShown threw, Nothing if nothing.</summary>
@@ -47,6 +47,18 @@ Friend Module FormDriving
                                    ElseIf f.GetType().Name = "MessageBoxForm" Then
                                        f.DialogResult = DialogResult.Yes
                                    End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ' Answers every 保存の確認 question with what answer gives at that moment, until disposed.
+    Friend Function SaveQuestionAnswered(ByVal answer As Func(Of DialogResult)) As Timer
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "保存の確認").ToList()
+                                   box.DialogResult = answer()
                                Next
                            End Sub
         t.Start()

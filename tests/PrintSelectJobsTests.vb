@@ -14,6 +14,13 @@ Public Class PrintSelectJobsTests
         Module1("KOleDbconnection", Nothing)
     End Sub
 
+    ' The print screen as the main menu shows it.
+    Private Shared Sub ShowPrintSelect()
+        Using frm As New CALTARIO.frmPrintSelect
+            frm.ShowDialog()
+        End Using
+    End Sub
+
     ' Runs start; on the print selection it opens, does what the user does and then closes it, and
     ' returns the lines the viewer showed.
     Private Shared Function Viewer(ByVal onPrintSelect As Action(Of Form), ByVal start As Action) As String()
@@ -56,11 +63,7 @@ Public Class PrintSelectJobsTests
                                CType(frm.Controls.Find("chkTacHouseNo", True)(0), CheckBox).Checked = True
                                Click(frm.Controls.Find("Label3", True)(0))
                            End Sub,
-                           Sub()
-                               Using frm As New CALTARIO.frmPrintSelect
-                                   frm.ShowDialog()
-                               End Using
-                           End Sub)
+                           AddressOf ShowPrintSelect)
         Assert.Equal("Report: C:\CALTARIO\bin\Reports\宛名\WGB984.rpt", lines(0))
         Assert.Contains("TanzakuAtena = 殿", lines)
         Assert.Contains("TacHouseNo = True", lines)
@@ -81,11 +84,7 @@ Public Class PrintSelectJobsTests
                                    caption = Find(frm, label).Text
                                    Click(Find(frm, label))
                                End Sub,
-                               Sub()
-                                   Using frm As New CALTARIO.frmPrintSelect
-                                       frm.ShowDialog()
-                                   End Using
-                               End Sub)
+                               AddressOf ShowPrintSelect)
             printed.Add(caption & " " & lines(0))
         Next
         Assert.Equal({"長4封筒下空き Report: C:\CALTARIO\bin\Reports\封筒\長4封筒下空き.rpt",

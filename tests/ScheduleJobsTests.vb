@@ -68,13 +68,7 @@ Public Class ScheduleJobsTests
         Module1("LabelDate", "")
         Dim answer = DialogResult.Cancel
         Dim stillOpen As Boolean
-        Using t As New Timer With {.Interval = 50}, frm As New CALTARIO.frmScheduleEdit()
-            AddHandler t.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "保存の確認").ToList()
-                                       box.DialogResult = answer
-                                   Next
-                               End Sub
-            t.Start()
+        Using t = SaveQuestionAnswered(Function() answer), frm As New CALTARIO.frmScheduleEdit()
             frm.Show()
             WhenShown(Of CALTARIO.frmScheduleTravelEdit)(Sub(trip)
                                                             Find(trip, "txtNaiyou").Text = "研修旅行"
