@@ -98,4 +98,40 @@ Public Class HostJobsTests
         Assert.Equal("対応書庫ではありません", ex.Message)
     End Sub
 
+    <Fact>
+    Public Sub BackupOpensWithoutTheArchiverToCopyAndReportsADatabaseItCouldNotAdd()
+        ' No archiver DLL to copy to the system folder, and a register the settings name but the disk lacks.
+        Dim dlls = {"C:\CALTARIO\UNLHA32.DLL", Environment.GetFolderPath(Environment.SpecialFolder.System) & "\UNLHA32.DLL"}
+        For Each dll In dlls.Where(Function(f) File.Exists(f)) : File.Move(dll, dll & ".away") : Next
+        File.WriteAllText("C:\CALTARIO\caltario.ini", "[Startup]" & vbCrLf & "AtenaFileName=C:\CALTARIO\NoSuchAtena.mdb" & vbCrLf)
+        CALTARIO.SetOleDbconnection.ConnectionText("")
+        For Each folder In {"pic", "filelink"} : Directory.CreateDirectory("C:\CALTARIO\" & folder) : Next
+        Dim arc = Path.Combine(Environment.GetEnvironmentVariable("WINHOST_ROOT"), "backup" & Guid.NewGuid().ToString("N") & ".lzh")
+        Dim said = ""
+        Dim answer As New Timer With {.Interval = 50}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                        Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text.StartsWith("SaraData"))
+                                        If name IsNot Nothing Then
+                                            name.Text = arc
+                                            f.AcceptButton.PerformClick()
+                                        ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                            said = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                            f.DialogResult = DialogResult.OK
+                                        End If
+                                    Next
+                                End Sub
+        Try
+            Using menu As New CALTARIO.mainmenu, frm = FromTheMenu(menu, "バックアップ")
+                answer.Start()
+                CType(frm.Controls.Find("Button3", True)(0), Button).PerformClick()
+            End Using
+        Finally
+            answer.Dispose()
+            For Each dll In dlls.Where(Function(f) File.Exists(f & ".away")) : File.Move(dll & ".away", dll) : Next
+        End Try
+        Assert.True(File.Exists(arc))
+        Assert.Equal("バックアップを失敗しました。", said)
+    End Sub
+
 End Class

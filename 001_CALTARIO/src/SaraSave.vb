@@ -125,8 +125,13 @@ Public Class SaraSave
         Dim strUnlha32dllPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.System).ToString & "\UNLHA32.DLL"
         If Not System.IO.File.Exists(strUnlha32dllPath) Then
             ' The DllImport declarations load "unlha32" by name, so a copy is placed in the system
-            ' folder when none is there. The True argument allows overwriting.
-            System.IO.File.Copy("C:\CALTARIO\UNLHA32.DLL", strUnlha32dllPath, True)
+            ' folder when none is there. The True argument allows overwriting. Without the source
+            ' or the rights to the system folder no copy is made, and the DLL check of the backup
+            ' tells the user.
+            Try
+                System.IO.File.Copy("C:\CALTARIO\UNLHA32.DLL", strUnlha32dllPath, True)
+            Catch ex As Exception
+            End Try
         End If
 
     End Sub
@@ -258,33 +263,33 @@ Public Class SaraSave
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(0)) & ""
                 ' Each "a" call adds to the same archive named by the user, so files are added in
                 ' call order. A path containing a space or comma is quoted by AddQuotesToFN.
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(1)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(2)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(3)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(4)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(5)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(6)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(7)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(8)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(9)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(10)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(11)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(12)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(13)) & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
 
                 ' 5科目 
                 Select Case iniCnt
@@ -297,7 +302,7 @@ Public Class SaraSave
                         Dim i As Integer
                         For i = 0 To iniCnt - 4
                             Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(14 + i)) & ""
-                            outvar = Unlha(0, Commandline, Console, 5000)
+                            outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                         Next
 
                         ' 19科目 
@@ -308,7 +313,7 @@ Public Class SaraSave
                         Dim i As Integer
                         For i = 0 To 20 - 4
                             Commandline = "a " & AddQuotesToFN(saveFilename) & " " & AddQuotesToFN(MDBFileName(14 + i)) & ""
-                            outvar = Unlha(0, Commandline, Console, 5000)
+                            outvar = outvar Or Unlha(0, Commandline, Console, 5000)
                         Next
 
                 End Select
@@ -319,7 +324,7 @@ Public Class SaraSave
                 Dim fnameNoYMD As String = "c:\caltario\*.ini"
                 ' The wildcard is passed to the DLL as is, unquoted.
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & fnameNoYMD & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
 
                 Me.ProgressBar1.Value = 76
 
@@ -327,7 +332,7 @@ Public Class SaraSave
                 Commandline = "a -x1 -r2 " & AddQuotesToFN(saveFilename) & " ""C:\caltario\"" ""xls_user"""
                 ' The base folder and folder name are wrapped in literal double quotes here, apart
                 ' from AddQuotesToFN.
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
 
                 Me.ProgressBar1.Value = 80
 
@@ -335,19 +340,19 @@ Public Class SaraSave
                 'XMLファイルを上記のファイルに追加する
                 fnameNoYMD = "c:\caltario\*.xml"
                 Commandline = "a " & AddQuotesToFN(saveFilename) & " " & fnameNoYMD & ""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
 
                 Me.ProgressBar1.Value = 86
 
                 'picフォルダを上記のファイルに追加する
                 Commandline = "a -x1 -r2 " & AddQuotesToFN(saveFilename) & " ""C:\caltario\"" ""pic"""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
 
                 Me.ProgressBar1.Value = 92
 
                 'filelinkフォルダを上記のファイルに追加する
                 Commandline = "a -x1 -r2 " & AddQuotesToFN(saveFilename) & " ""C:\caltario\"" ""filelink"""
-                outvar = Unlha(0, Commandline, Console, 5000)
+                outvar = outvar Or Unlha(0, Commandline, Console, 5000)
 
                 Me.ProgressBar1.Value = 96
 
@@ -357,8 +362,8 @@ Public Class SaraSave
 
                 Me.Cursor = Cursors.Default
 
-                ' outvar is overwritten by every Unlha call, so this message depends only on the
-                ' return value of the last call (the filelink folder). 0 means success.
+                ' Every Unlha result is Or-ed into outvar, so this message says success (0) only
+                ' when no call failed.
                 If outvar = 0 Then
                     MessageBox.Show("終了しました。", "バックアップ", _
                                                             MessageBoxButtons.OK, _
