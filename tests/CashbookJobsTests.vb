@@ -99,6 +99,30 @@ Public Class CashbookJobsTests
     End Sub
 
     <Fact>
+    Public Sub ItemMovedUnderAnotherMajorItemTakesTheNextNumberThereAndLeavesTheOtherItemsLines()
+        Sql("SaraKeiri", $"INSERT INTO Meisai (ID, MeisaiDate, DkamokuNo, CkamokuNo, SkamokuNo, SkoumokuName, Shuunyuukingaku, Shishutukingaku, Kingaku, Hyouzijun, KouzaID, KamokuID) VALUES (2, '{Date.Today:yyyy-MM-dd} 00:00:00', 1, 1, 1, 'お布施', 3000, 0, 3000, 2, 1, 3), (3, '{Date.Today:yyyy-MM-dd} 00:00:00', 2, 1, 1, '雑費', 0, 500, 500, 3, 1, 4);")
+        Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "現金・口座別明細")
+            SelectLine(frm, 2)
+            WhenShown(Sub(line)
+                          WhenShown(Sub(item)
+                                        CType(Find(item, "lstShuushiKB"), ComboBox).SelectedItem = "支出"
+                                        ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "支出")
+                                        Press(item, "btnDList")
+                                        ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "寺院支出")
+                                        Press(item, "btnCList")
+                                        Press(item, "btnRegister")
+                                    End Sub)
+                          Press(line, "btnKamoku")
+                      End Sub)
+            Tool(frm, "訂正")
+        End Using
+        Assert.Null(Failure)
+        ' 雑費 already holds 2-1-1, so the moved お布施 becomes 2-1-2.
+        Assert.Equal("3|2|1|2 / 4|2|1|1", Sql("SaraKeiri", "SELECT ID, DkamokuNo, CkamokuNo, SkamokuNo FROM MasterKoumoku WHERE ID IN (3, 4) ORDER BY ID"))
+        Assert.Equal("雑費", Sql("SaraKeiri", "SELECT SkoumokuName FROM Meisai WHERE ID = 3"))
+    End Sub
+
+    <Fact>
     Public Sub TransferWithTheDateClearedIsSavedWithoutADate()
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "現金・口座別明細")
             WhenShown(Sub(dlg)

@@ -16,6 +16,11 @@ Public Class frmKamokuSettingEdit
     ''' </summary>
     Private Shared EditLineFlg As Boolean = False
 
+    ''' <summary>
+    ''' The major and middle numbers of the item as FormInitEdit read it, "major,middle".
+    ''' </summary>
+    Private LoadedNumbers As String
+
     Private Sub FormInit()
         Me.txtDKamoku.Text = ""
         Me.txtCKamoku.Text = ""
@@ -74,6 +79,7 @@ Public Class frmKamokuSettingEdit
                 Me.lblCID.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("CkamokuNo").ToString
                 Me.lblDID.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("DkamokuNo").ToString
                 Me.lblSID.Text = DS.Tables("MasterKoumoku").DefaultView(0).Item("SkamokuNo").ToString
+                LoadedNumbers = Me.lblDID.Text & "," & Me.lblCID.Text
                 ' Only "0" means not in use; any other stored value, including an empty one,
                 ' checks 使用する.
                 If (DS.Tables("MasterKoumoku").DefaultView(0).Item("ShiyouFg").ToString = "0") Then
@@ -207,6 +213,9 @@ Public Class frmKamokuSettingEdit
                 ' A True result ends the save at this point.
                 If RegisterSearchCreate(str2, str1, "MasterKoumoku", "") Then Exit Sub
             Else                                        'データの更新
+                ' An item moved under another major or middle number takes the next minor number
+                ' there, as a new item does, so that it keeps numbers of its own.
+                If LoadedNumbers <> Me.lblDID.Text & "," & Me.lblCID.Text Then Call FormInitSkamokuNo()
                 'データの設定（MasterKoumoku更新文）
                 str1 = "SELECT * FROM MasterKoumoku"
                 str2 = "UPDATE MasterKoumoku SET ShuushiKB=" & IIf(Me.lstShuushiKB.SelectedItem.ToString = "収入", 1, IIf(Me.lstShuushiKB.SelectedItem.ToString = "支出", 2, 3)).ToString & _
