@@ -23,6 +23,16 @@ Public Class ListSettingsJobsTests
     End Sub
 
     <Fact>
+    Public Sub AHouseholdItemChosenAsAMemorialListKeySortsByTheHouseholdsColumn()
+        Using menu As New CALTARIO.mainmenu
+            Dim sort = FromTheMenu(menu, "並び替え(年忌)")
+            CType(sort.Controls.Find("lstSort1", True)(0), ComboBox).SelectedValue = "Koumoku1"
+            CType(sort.Controls.Find("btnSort", True)(0), Button).PerformClick()
+        End Using
+        Assert.StartsWith("Believer.Koumoku1, ", CALTARIO.InitialValues.IniSort_InitialValues("SortSaveNenki").ToString())
+    End Sub
+
+    <Fact>
     Public Sub AColumnMovedUpOrDownStaysTickedForTheExport()
         Using menu As New CALTARIO.mainmenu
             Dim csv = FromTheMenu(menu, "CSV書き出し(過去帳)")

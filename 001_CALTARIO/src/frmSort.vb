@@ -421,7 +421,7 @@ Public Class frmSort
                         bunsyou1 = "OldPrint.Seireki DESC, OldPrint.Tuki, OldPrint.Hi"
                     Case "Tuki"
                         bunsyou1 = "OldPrint.Tuki, OldPrint.Hi"
-                    Case "HouseNo", "SectionCD", "SectionName", "Koumoku1, Koumoku2, Koumoku3, Koumoku4, Koumoku5, Koumoku6, Koumoku7, Koumoku8, Koumoku9, Koumoku10, Koumoku11, Koumoku12, Koumoku13, Koumoku14, Koumoku15", "Assortment"
+                    Case "HouseNo", "SectionCD", "SectionName", "Koumoku1", "Koumoku2", "Koumoku3", "Koumoku4", "Koumoku5", "Koumoku6", "Koumoku7", "Koumoku8", "Koumoku9", "Koumoku10", "Koumoku11", "Koumoku12", "Koumoku13", "Koumoku14", "Koumoku15", "Assortment"
                         ' Columns owned by the household record take the Believer. prefix; all
                         ' other keys become OldPrint columns.
                         bunsyou1 = "Believer." & wrCell1
@@ -434,7 +434,7 @@ Public Class frmSort
                         bunsyou2 = "OldPrint.Seireki DESC, OldPrint.Tuki, OldPrint.Hi"
                     Case "Tuki"
                         bunsyou2 = "OldPrint.Tuki, OldPrint.Hi"
-                    Case "HouseNo", "SectionCD", "SectionName", "Koumoku1, Koumoku2, Koumoku3, Koumoku4, Koumoku5, Koumoku6, Koumoku7, Koumoku8, Koumoku9, Koumoku10, Koumoku11, Koumoku12, Koumoku13, Koumoku14, Koumoku15", "Assortment"
+                    Case "HouseNo", "SectionCD", "SectionName", "Koumoku1", "Koumoku2", "Koumoku3", "Koumoku4", "Koumoku5", "Koumoku6", "Koumoku7", "Koumoku8", "Koumoku9", "Koumoku10", "Koumoku11", "Koumoku12", "Koumoku13", "Koumoku14", "Koumoku15", "Assortment"
                         bunsyou2 = "Believer." & wrCell2
                     Case Else
                         bunsyou2 = "OldPrint." & wrCell2
@@ -445,7 +445,7 @@ Public Class frmSort
                         bunsyou3 = "OldPrint.Seireki DESC, OldPrint.Tuki, OldPrint.Hi"
                     Case "Tuki"
                         bunsyou3 = "OldPrint.Tuki, OldPrint.Hi"
-                    Case "HouseNo", "SectionCD", "SectionName", "Koumoku1, Koumoku2, Koumoku3, Koumoku4, Koumoku5, Koumoku6, Koumoku7, Koumoku8, Koumoku9, Koumoku10, Koumoku11, Koumoku12, Koumoku13, Koumoku14, Koumoku15", "Assortment"
+                    Case "HouseNo", "SectionCD", "SectionName", "Koumoku1", "Koumoku2", "Koumoku3", "Koumoku4", "Koumoku5", "Koumoku6", "Koumoku7", "Koumoku8", "Koumoku9", "Koumoku10", "Koumoku11", "Koumoku12", "Koumoku13", "Koumoku14", "Koumoku15", "Assortment"
                         bunsyou3 = "Believer." & wrCell3
                     Case Else
                         bunsyou3 = "OldPrint." & wrCell3
