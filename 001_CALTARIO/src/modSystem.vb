@@ -715,14 +715,14 @@ Module modSystem
                 Else
                     lMsg = CB_FINDSTRING
                 End If
-                LookupItem = SendMessagebyString(ctl.hWnd, lMsg, -1, sItem)
+                LookupItem = SendMessagebyString(ctl.Handle.ToInt32(), lMsg, -1, sItem)
             Case "ListBox"      'リストボックスの時
                 If lFlag = True Then
                     lMsg = LB_FINDSTRINGEXACT
                 Else
                     lMsg = LB_FINDSTRING
                 End If
-                LookupItem = SendMessagebyString(ctl.hWnd, lMsg, -1, sItem)
+                LookupItem = SendMessagebyString(ctl.Handle.ToInt32(), lMsg, -1, sItem)
         End Select
 
     End Function
@@ -780,15 +780,20 @@ Module modSystem
                 MyKey.SetValue("string", Password)
         End Select
         MyKey = Nothing
-        MyKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Rhizome\Sara\PWD")
-        Select Case PasswordType
-            Case 1
-                MyKey.SetValue("wachtwoord", Password)
-            Case Else
-                MyKey.SetValue("string", Password)
+        ' A user without administrator rights cannot write the machine-wide key; the user's key
+        ' above, which CheckRegist and CheckPasswd read first, then holds the password alone.
+        Try
+            MyKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Rhizome\Sara\PWD")
+            Select Case PasswordType
+                Case 1
+                    MyKey.SetValue("wachtwoord", Password)
+                Case Else
+                    MyKey.SetValue("string", Password)
 
-        End Select
-        MyKey.Close()
+            End Select
+            MyKey.Close()
+        Catch exc As Exception
+        End Try
 
         MsgBox("パスワードを設定しました。", 0, "沙羅.NET 起動パスワードの設定")
     End Sub
