@@ -60,6 +60,17 @@ Public Class CashbookJobsTests
         grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
     End Sub
 
+    ' The item editor of the line of that ID, opened as 訂正 and then the line editor's 科目編集 open it, and
+    ' handled by edit.
+    Private Shared Sub EditTheLinesItem(ByVal frm As Form, ByVal id As Integer, ByVal edit As Action(Of Form))
+        SelectLine(frm, id)
+        WhenShown(Sub(line)
+                      WhenShown(edit)
+                      Press(line, "btnKamoku")
+                  End Sub)
+        Tool(frm, "訂正")
+    End Sub
+
     <Fact>
     Public Sub DepositLineCorrectedOpensTheDepositEditorWithItsAmountAndAccount()
         Dim opened = ""
@@ -84,15 +95,10 @@ Public Class CashbookJobsTests
     Public Sub ItemRenamedFromTheLineEditorIsTheLinesItem()
         Sql("SaraKeiri", $"INSERT INTO Meisai (ID, MeisaiDate, DkamokuNo, CkamokuNo, SkamokuNo, SkoumokuName, Shuunyuukingaku, Shishutukingaku, Kingaku, Hyouzijun, KouzaID, KamokuID) VALUES (2, '{Date.Today:yyyy-MM-dd} 00:00:00', 1, 1, 1, 'お布施', 3000, 0, 3000, 2, 1, 3);")
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "現金・口座別明細")
-            SelectLine(frm, 2)
-            WhenShown(Sub(line)
-                          WhenShown(Sub(item)
-                                        Find(item, "txtSKamoku").Text = "御布施"
-                                        Press(item, "btnRegister")
-                                    End Sub)
-                          Press(line, "btnKamoku")
-                      End Sub)
-            Tool(frm, "訂正")
+            EditTheLinesItem(frm, 2, Sub(item)
+                                         Find(item, "txtSKamoku").Text = "御布施"
+                                         Press(item, "btnRegister")
+                                     End Sub)
         End Using
         Assert.Null(Failure)
         Assert.Equal("1|預入 / 2|引出 / 3|御布施 / 4|雑費", Sql("SaraKeiri", "SELECT ID, SkamokuName FROM MasterKoumoku ORDER BY ID"))
@@ -102,19 +108,14 @@ Public Class CashbookJobsTests
     Public Sub ItemMovedUnderAnotherMajorItemTakesTheNextNumberThereAndLeavesTheOtherItemsLines()
         Sql("SaraKeiri", $"INSERT INTO Meisai (ID, MeisaiDate, DkamokuNo, CkamokuNo, SkamokuNo, SkoumokuName, Shuunyuukingaku, Shishutukingaku, Kingaku, Hyouzijun, KouzaID, KamokuID) VALUES (2, '{Date.Today:yyyy-MM-dd} 00:00:00', 1, 1, 1, 'お布施', 3000, 0, 3000, 2, 1, 3), (3, '{Date.Today:yyyy-MM-dd} 00:00:00', 2, 1, 1, '雑費', 0, 500, 500, 3, 1, 4);")
         Using menu As New CALTARIO.mainmenu, answer = Yes(), frm = FromTheMenu(menu, "現金・口座別明細")
-            SelectLine(frm, 2)
-            WhenShown(Sub(line)
-                          WhenShown(Sub(item)
-                                        CType(Find(item, "lstShuushiKB"), ComboBox).SelectedItem = "支出"
-                                        ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "支出")
-                                        Press(item, "btnDList")
-                                        ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "寺院支出")
-                                        Press(item, "btnCList")
-                                        Press(item, "btnRegister")
-                                    End Sub)
-                          Press(line, "btnKamoku")
-                      End Sub)
-            Tool(frm, "訂正")
+            EditTheLinesItem(frm, 2, Sub(item)
+                                         CType(Find(item, "lstShuushiKB"), ComboBox).SelectedItem = "支出"
+                                         ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "支出")
+                                         Press(item, "btnDList")
+                                         ChooseWhenShown(Of CALTARIO.frmSearchMaster)("Name", "寺院支出")
+                                         Press(item, "btnCList")
+                                         Press(item, "btnRegister")
+                                     End Sub)
         End Using
         Assert.Null(Failure)
         ' 雑費 already holds 2-1-1, so the moved お布施 becomes 2-1-2.
